@@ -1,0 +1,5 @@
+Module modBasic
+
+    Public gstrDataFolder As String
+
+End Module

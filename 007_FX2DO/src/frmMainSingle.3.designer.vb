@@ -1,0 +1,4 @@
+Partial Class frmMainSingle
+    Inherits System.Windows.Forms.Form
+
+End Class

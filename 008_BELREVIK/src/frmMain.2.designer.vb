@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblNumber As System.Windows.Forms.Label
+    Friend WithEvents lblElementsTitle As System.Windows.Forms.Label
+    Friend WithEvents lblinfoTitle As System.Windows.Forms.Label
+    Friend WithEvents lblElementsGoeTitle As System.Windows.Forms.Label
+    Friend WithEvents lblPcPoint1 As System.Windows.Forms.Label
+    Friend WithEvents lblTimerTitle As System.Windows.Forms.Label
+    Friend WithEvents lblTimer As System.Windows.Forms.Label
+    Friend WithEvents lblTimeTitle As System.Windows.Forms.Label
+    Friend WithEvents lblTime As System.Windows.Forms.Label
+    Friend WithEvents pnlPcBase1 As System.Windows.Forms.Panel
+    Friend WithEvents btnPc1 As System.Windows.Forms.Button
+    Friend WithEvents pnlSendBase As System.Windows.Forms.Panel
+    Friend WithEvents btnSend As System.Windows.Forms.Button
+    Friend WithEvents pnlPcBase5 As System.Windows.Forms.Panel
+    Friend WithEvents lblPcPoint5 As System.Windows.Forms.Label
+    Friend WithEvents btnPc5 As System.Windows.Forms.Button
+    Friend WithEvents pnlPcBase4 As System.Windows.Forms.Panel
+    Friend WithEvents lblPcPoint4 As System.Windows.Forms.Label
+    Friend WithEvents btnPc4 As System.Windows.Forms.Button
+    Friend WithEvents pnlPcBase3 As System.Windows.Forms.Panel
+    Friend WithEvents lblPcPoint3 As System.Windows.Forms.Label
+    Friend WithEvents btnPc3 As System.Windows.Forms.Button
+    Friend WithEvents pnlPcBase2 As System.Windows.Forms.Panel
+    Friend WithEvents lblPcPoint2 As System.Windows.Forms.Label
+    Friend WithEvents btnPc2 As System.Windows.Forms.Button
+    Friend WithEvents btnDed As System.Windows.Forms.Button
+    Friend WithEvents pnlStatusBase As System.Windows.Forms.Panel
+    Friend WithEvents pnlGoeBase As System.Windows.Forms.Panel
+    Friend WithEvents btnGOE6 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE5 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE4 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE3 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE2 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE1 As System.Windows.Forms.Button
+    Friend WithEvents btnGOE0 As System.Windows.Forms.Button
+    Friend WithEvents lblStatus0 As System.Windows.Forms.Label
+    Friend WithEvents lblStatusTitle As System.Windows.Forms.Label
+    Friend WithEvents lblStatus12 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus11 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus10 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus9 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus8 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus7 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus6 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus5 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus4 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus3 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus2 As System.Windows.Forms.Label
+    Friend WithEvents lblStatus1 As System.Windows.Forms.Label
+    Friend WithEvents lblAdditionalInfoTitle As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblInfo15 As System.Windows.Forms.Label
+    Friend WithEvents lblHalf14 As System.Windows.Forms.Label
+    Friend WithEvents lblTrim14 As System.Windows.Forms.Label
+    Friend WithEvents lblInfo14 As System.Windows.Forms.Label
+    Friend WithEvents lblHalf13 As System.Windows.Forms.Label
+    Friend WithEvents lblTrim13 As System.Windows.Forms.Label
+    Friend WithEvents lblInfo13 As System.Windows.Forms.Label
+    Friend WithEvents pnlRecord As System.Windows.Forms.Panel
+    Friend WithEvents btnRecord As System.Windows.Forms.Button
+    Friend WithEvents btnDuplicate As System.Windows.Forms.Button
+    Friend WithEvents btnReStart As System.Windows.Forms.Button
+    Friend WithEvents btnUndo As System.Windows.Forms.Button
+    Friend WithEvents btnInsert As System.Windows.Forms.Button
+    Friend WithEvents btnSplit As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnTrimIn As System.Windows.Forms.Button
+    Friend WithEvents btnTrimOut As System.Windows.Forms.Button
+    Friend WithEvents btnRewind As System.Windows.Forms.Button
+    Friend WithEvents btnRewindSlow As System.Windows.Forms.Button
+    Friend WithEvents btnResume As System.Windows.Forms.Button
+    Friend WithEvents btnPlaySlow As System.Windows.Forms.Button
+    Friend WithEvents btnPlay As System.Windows.Forms.Button
+    Friend WithEvents btnPlaySuperSlow As System.Windows.Forms.Button
+    Friend WithEvents lblInfo00 As System.Windows.Forms.Label
+    Friend WithEvents btnElement17 As System.Windows.Forms.Button
+    Friend WithEvents btnElement18 As System.Windows.Forms.Button
+    Friend WithEvents btnNo18 As System.Windows.Forms.Button
+    Friend WithEvents btnNo17 As System.Windows.Forms.Button
+    Friend WithEvents lblInfo17 As System.Windows.Forms.Label
+    Friend WithEvents lblInfo18 As System.Windows.Forms.Label
+    Friend WithEvents lblTrim17 As System.Windows.Forms.Label
+    Friend WithEvents lblTrim18 As System.Windows.Forms.Label
+    Friend WithEvents lblHalf17 As System.Windows.Forms.Label
+    Friend WithEvents lblHalf18 As System.Windows.Forms.Label
+    Friend WithEvents pnlTime As System.Windows.Forms.Panel
+    Friend WithEvents picCurrentLine As System.Windows.Forms.PictureBox
+    Friend WithEvents picDevide As System.Windows.Forms.PictureBox
+    Friend WithEvents picTime As System.Windows.Forms.PictureBox
+    Friend WithEvents lblSkatingTimeTitle As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentTimeTitle As System.Windows.Forms.Label
+    Friend WithEvents lblSkatingTime As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentTime As System.Windows.Forms.Label
+    Friend WithEvents timReverse As System.Windows.Forms.Timer
+    Friend WithEvents GcResize As GrapeCity.Win.Components.GcResize
+    Friend WithEvents timTcpConnect As System.Windows.Forms.Timer
+    Friend WithEvents ComnetSocket As Global.ComnetSocket.ComnetSocket
+    Friend WithEvents timCheckAlive As System.Windows.Forms.Timer
+    Friend WithEvents btnQuit As System.Windows.Forms.Button
+    Friend WithEvents lblRecStartTime As System.Windows.Forms.Label
+    Friend WithEvents timSockOut As System.Windows.Forms.Timer
+    Friend WithEvents btnDeviceInitial As System.Windows.Forms.Button
+End Class
