@@ -129,7 +129,7 @@ Public Class frmMain
         Do
             System.Threading.Thread.Sleep(2000)
             Try
-                targetApp = System.Diagnostics.Process.Start(strFolder + "\" + pstrExeName)
+                targetApp = System.Diagnostics.Process.Start(strFolder + "/" + pstrExeName)
                 'プロセスの再起動
                 WriteTextLog("frmMain", "ExeKickProc()", "", "プログラム[" & pstrExeName & "]の起動は成功です.")
                 Exit Do
@@ -161,7 +161,7 @@ Public Class frmMain
 
         lblStatus.Text += ControlChars.CrLf + "現在のプログラムを保存します -- "
         Try
-            File.Copy(appPath & "\" & pstrExeName, appPath & "\" & nsw, True)
+            File.Copy(appPath & "/" & pstrExeName, appPath & "/" & nsw, True)
             WriteTextLog("frmMain", "MainProc", "", "更新対象Exeのバックアップコピー成功:" & pstrExeName & "→" & nsw)
             lblStatus.Text += "成功"
         Catch ex As Exception
@@ -178,7 +178,7 @@ Public Class frmMain
 
         lblStatus.Text += ControlChars.CrLf + "更新対象の新しいプログラムをコピーします -- "
         Try
-            File.Copy(gstrDataFolder & "\NewExe\" & pstrExeName, appPath & "\" & pstrExeName, True)
+            File.Copy(gstrDataFolder & "/NewExe/" & pstrExeName, appPath & "/" & pstrExeName, True)
             WriteTextLog("frmMain", "MainProc", "", "NewExeフォルダの最新プログラムをExeフォルダにコピー成功:" & pstrExeName)
             lblStatus.Text += "成功"
         Catch ex As Exception

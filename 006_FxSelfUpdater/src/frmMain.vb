@@ -122,7 +122,7 @@ Public Class frmMain
         Do While 1
             System.Threading.Thread.Sleep(2000)
             Try
-                proc = System.Diagnostics.Process.Start(strFolder & "\" & pstrExeName)
+                proc = System.Diagnostics.Process.Start(strFolder & "/" & pstrExeName)
                 WriteTextLog("frmMain", "ExeKickProc()", "", "プログラム[" & pstrExeName & "]の起動は成功です.")
             Catch ex As Exception
                 WriteTextLog("frmMain", "ExeKickProc()", ex.Message, "プログラム[" & pstrExeName & "]の起動に失敗しました.")
@@ -148,7 +148,7 @@ cont01:
         ''-------------------------------------------------------------
         lblStatus.Text += vbCrLf & "現在のプログラムを保存します -- "
         Try
-            System.IO.File.Move(appPath & "\" & pstrExeName, appPath & "\" & BackFileName)
+            System.IO.File.Move(appPath & "/" & pstrExeName, appPath & "/" & BackFileName)
             WriteTextLog("frmMain", "MainProc", "", "更新対象のExeのリネーム成功:" & pstrExeName & "→" & BackFileName)
             lblStatus.Text += "成功"
         Catch ex As Exception
@@ -162,7 +162,7 @@ cont01:
         ''-------------------------------------------------------------
         lblStatus.Text += vbCrLf & "更新対象の新しいプログラムをコピーします -- "
         Try
-            System.IO.File.Copy(gstrDataFolder & "\NewExe\" & pstrExeName, appPath & "\" & pstrExeName)
+            System.IO.File.Copy(gstrDataFolder & "/NewExe/" & pstrExeName, appPath & "/" & pstrExeName)
             WriteTextLog("frmMain", "MainProc", "", "NewExeの最新プログラムをExeにコピー成功:" & pstrExeName)
             lblStatus.Text += "成功"
         Catch ex As Exception

@@ -10,7 +10,7 @@ Module modLog
             'エラーメッセージにもログメッセージにも何もなかったので即抜け
             Exit Sub
         End If
-        Dim pstrLogFolder As String = gstrDataFolder & "\Logs\FxSelfUpdater"
+        Dim pstrLogFolder As String = gstrDataFolder & "/Logs/FxSelfUpdater"
         Try
             System.IO.Directory.CreateDirectory(pstrLogFolder)
         Catch ex As Exception
@@ -18,7 +18,7 @@ Module modLog
         End Try
 
         Dim sw As StreamWriter
-        strLogFile = pstrLogFolder & "\" & Now.ToString("yyyy-MM-dd")
+        strLogFile = pstrLogFolder & "/" & Now.ToString("yyyy-MM-dd")
         sw = New StreamWriter(strLogFile & ".txt", True, System.Text.Encoding.Default)
         sw.Write(Now.ToString("yyyy/MM/dd") & ",")
         sw.Write(Now.ToString("HH:mm:ss") & ",")
@@ -47,9 +47,9 @@ Module modLog
         Dim swLog As StreamWriter
         Dim strLog As String
 
-        Dim logdir As String = gstrDataFolder & "\Logs"
+        Dim logdir As String = gstrDataFolder & "/Logs"
 
-        strLog = logdir & "\Logs_" & Format(Now, "yyyy-MM-dd") & ".txt"
+        strLog = logdir & "/Logs_" & Format(Now, "yyyy-MM-dd") & ".txt"
 
         swLog = New StreamWriter(strLog, True)
 
