@@ -14,7 +14,7 @@ Module modLog
         Dim streamWriter As System.IO.StreamWriter = Nothing
 
         ' The local date in the name starts a new file each day.
-        strLogFile = Application.StartupPath & "\SetupLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
+        strLogFile = Application.StartupPath & "/SetupLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
 
         ' Append creates a missing file and writes at its end. ReadWrite sharing lets other
         ' handles open the log meanwhile. A failure here reaches the caller with nothing to close.
@@ -46,7 +46,7 @@ Module modLog
         Dim fileStream As System.IO.FileStream = Nothing
         Dim streamWriter As System.IO.StreamWriter = Nothing
 
-        strLogFile = Application.StartupPath & "\SetupLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
+        strLogFile = Application.StartupPath & "/SetupLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
 
         fileStream = New System.IO.FileStream(strLogFile, System.IO.FileMode.Append _
                                                         , System.IO.FileAccess.Write, System.IO.FileShare.ReadWrite)

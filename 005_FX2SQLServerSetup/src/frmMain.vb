@@ -239,9 +239,9 @@ Public Class frmMain
         lblResult3.Refresh()
 
         ' Deleted whether or not the earlier steps succeeded, since the file holds SAPWD.
-        If (File.Exists(".\" & pstrConfigFile)) Then
+        If (File.Exists("./" & pstrConfigFile)) Then
             Try
-                File.Delete(".\" & pstrConfigFile)
+                File.Delete("./" & pstrConfigFile)
                 Call modLog.WriteTextLog("frmMain", "MainProc", "", "コンフィグ削除成功.")
             Catch ex As Exception
                 Call modLog.WriteTextLog("frmMain", "MainProc", "", "コンフィグ削除失敗.")
@@ -276,15 +276,15 @@ Public Class frmMain
         ' file is not treated as an error.
         Try
 
-            If (File.Exists(".\" & pstrConfigFile)) Then
+            If (File.Exists("./" & pstrConfigFile)) Then
                 ' A failure here is ignored; the StreamWriter below overwrites an existing file.
                 Try
-                    File.Delete(".\" & pstrConfigFile)
+                    File.Delete("./" & pstrConfigFile)
                 Catch ex As Exception
                 End Try
             End If
 
-            Dim st As New StreamWriter(".\" & pstrConfigFile)
+            Dim st As New StreamWriter("./" & pstrConfigFile)
 
             st.WriteLine("[OPTIONS]")
             st.WriteLine("IAcceptSQLServerLicenseTerms = ""True""")
@@ -366,7 +366,7 @@ Public Class frmMain
             p.StartInfo.FileName = "SETUP.EXE"
             ' The file name is written out here rather than taken from pstrConfigFile, so both
             ' must name the same file. Both paths resolve against the working directory.
-            p.StartInfo.Arguments = "/QS /ConfigurationFile=.\ConfigurationFile.ini"
+            p.StartInfo.Arguments = "/QS /ConfigurationFile=./ConfigurationFile.ini"
             ' Raises Exited on the UI thread, so pbolSQLServerDone is only touched there. The
             ' event waits for the wait loop's DoEvents.
             p.SynchronizingObject = Me
