@@ -7,8 +7,8 @@ Module Module1
     ''' <summary>
     ''' Layout file used unless the Comnet install mode selects LAYOUT_FILE_COMNET instead.
     ''' </summary>
-    Public LAYOUT_FILE As String = "c:\FX2Spg\Spg2Layout_kyoto.ini"
-    Public LAYOUT_FILE_COMNET As String = "c:\FX2Spg\Spg2Layout_1920_BB.ini" ' ｺﾑnet中継用ｲﾝｽﾄｰﾙ時のレイアウトファイル
+    Public LAYOUT_FILE As String = "c:/FX2Spg/Spg2Layout_kyoto.ini"
+    Public LAYOUT_FILE_COMNET As String = "c:/FX2Spg/Spg2Layout_1920_BB.ini" ' ｺﾑnet中継用ｲﾝｽﾄｰﾙ時のレイアウトファイル
     ''' <summary>
     ''' "none" is also what IniReadStr returns for a missing key, so both mean "not set".
     ''' </summary>
@@ -128,7 +128,7 @@ Module Module1
 
     Public gstrWriteLog As String
 
-    Public gstrLogFolder As String = "c:\FX2SPG\Logs"
+    Public gstrLogFolder As String = "c:/FX2SPG/Logs"
 
     Public gstrSeasonBest(0 To 5) As String
     Public gstrPersonalBest(0 To 5) As String
@@ -151,11 +151,11 @@ Module Module1
         Try
             ' CreateDirectory does nothing if the folder exists. Errors are swallowed here; the
             ' FileStream open below then throws to the caller.
-            System.IO.Directory.CreateDirectory(gstrLogFolder & "\" & strFolder)
+            System.IO.Directory.CreateDirectory(gstrLogFolder & "/" & strFolder)
         Catch ex As Exception
         End Try
 
-        Dim strFile As String = gstrLogFolder & "\" & strFolder & "\FX2VC_" & Now().ToString("yyyy-MM-dd") & ".txt"
+        Dim strFile As String = gstrLogFolder & "/" & strFolder & "/FX2VC_" & Now().ToString("yyyy-MM-dd") & ".txt"
         ' Append creates the file if it is missing. ReadWrite sharing lets other handles read or
         ' append while this one is open.
         Dim fs As New System.IO.FileStream(strFile, _
@@ -243,7 +243,7 @@ Module Module1
         Dim strFile As String = ""
         ' One file per hour. This folder is not created here; it must already exist or the open
         ' throws.
-        strFile = "c:\FX2SPG\Exe\Logs\" & Now().ToString("yyyy-MM-dd_HH") & "_SPG_Recv.txt"
+        strFile = "c:/FX2Spg/Exe/Logs/" & Now().ToString("yyyy-MM-dd_HH") & "_SPG_Recv.txt"
 
         Dim fs As New System.IO.FileStream(strFile, _
              System.IO.FileMode.Append, System.IO.FileAccess.Write, System.IO.FileShare.ReadWrite)

@@ -2,22 +2,6 @@ Option Explicit On
 Module Module2
 
     ' .ini ﾌｧｲﾙ用
-    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" ( _
-         ByVal lpApplicationName As String, _
-         ByVal lpKeyName As String, _
-         ByVal lpDefault As String, _
-         ByVal lpReturnedString As System.Text.StringBuilder, _
-         ByVal nSize As Integer, _
-         ByVal lpFileName As String) As Integer
-    ''' <summary>
-    ''' The ANSI (A) entry points convert strings through the system code page, so characters
-    ''' outside that code page do not round-trip.
-    ''' </summary>
-    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
-         ByVal lpAppName As String, _
-         ByVal lpKeyName As String, _
-         ByVal lpString As String, _
-         ByVal lpFileName As String) As Long
 
     ' .ini ﾌｧｲﾙ名
     Public gstrIniFile As String
@@ -90,7 +74,7 @@ Module Module2
                   strDefault, _
                   objStr, _
                   objStr.Capacity, _
-                  "c:\FX2Spg\Exe\FX2Spg.ini")
+                  "c:/FX2Spg/Exe/FX2Spg.ini")
 
         IniReadStr2 = Trim(objStr.ToString())
 
@@ -107,7 +91,7 @@ Module Module2
                   strSection, _
                   strKey, _
                   strData, _
-                  "c:\FX2Spg\Exe\FX2Spg.ini")
+                  "c:/FX2Spg/Exe/FX2Spg.ini")
 
     End Sub
 

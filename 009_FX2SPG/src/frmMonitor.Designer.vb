@@ -36,6 +36,7 @@ Partial Class frmMonitor
         Me.picMonitor.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picMonitor.TabIndex = 0
         Me.picMonitor.TabStop = False
+        Me.picMonitor.WaitOnLoad = True
         '
         'frmMonitor
         '

@@ -12,7 +12,7 @@ Public Class frmMonitor
     End Sub
 
     Public Sub DispMonitor()
-        picMonitor.ImageLocation = "C:\Fx2Spg\monitor.png"
+        picMonitor.ImageLocation = "c:/FX2Spg/monitor.png"
 
         ' Pending window messages, such as repainting the new image, are processed here before the
         ' caller continues.

@@ -295,7 +295,7 @@ Partial Public Class frmScreen
         g.Dispose()
 
         Dim dtm As Date = DateTime.Now
-        Dim strDirectory As String = "c:\FX2SPG\ScreenCapture\" & Now.ToString("yyyyMMdd")
+        Dim strDirectory As String = "c:/FX2SPG/ScreenCapture/" & Now.ToString("yyyyMMdd")
         If System.IO.Directory.Exists(strDirectory) Then
         Else
             Try
@@ -308,7 +308,7 @@ Partial Public Class frmScreen
         'Imageオブジェクトを保存する
         'フォーマットはJPEG形式
         Dim strFileName As String = dtm.ToString("yyyMMddTHHmmssff") + "_" + strCommand + ".jpg"
-        Dim FileNameToSave As String = strDirectory + "\" + strFileName
+        Dim FileNameToSave As String = strDirectory + "/" + strFileName
         bmp.Save(FileNameToSave, System.Drawing.Imaging.ImageFormat.Jpeg)
         'リソースを解放する
         bmp.Dispose()

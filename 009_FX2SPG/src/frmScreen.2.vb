@@ -3,12 +3,12 @@ Imports System.Drawing.Text
 Partial Public Class frmScreen
   Inherits System.Windows.Forms.Form
 
-  Private Sub Form1_Load(sender As System.Object, e As System.EventArgs)
+  Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     ' The fixed settings file only says which layout file to use. After the next two lines, every
     ' IniReadStr call reads from that layout file instead, so this switch must come before any
     ' layout value is read.
-    gstrIniFile = "c:\FX2Spg\Exe\FX2Spg.ini"
+    gstrIniFile = "c:/FX2Spg/Exe/FX2Spg.ini"
     Dim strIni As String = IniReadStr("Settings", "LayoutFile")
     gstrIniFile = strIni
 
@@ -110,7 +110,7 @@ Partial Public Class frmScreen
     If gstrMainGraphic.Trim() = "none" Then
       ' The name comes from the form size; for example, 1920x1080 gives
       ' C:\FX2Spg\Graphics\1920x1080.jpg. If that file is missing, it falls back to none.
-      gstrMainGraphic = "C:\FX2Spg\Graphics\" & Me.Width & "x" & Me.Height & ".jpg"
+      gstrMainGraphic = "C:/FX2Spg/Graphics/" & Me.Width & "x" & Me.Height & ".jpg"
 
       If System.IO.File.Exists(gstrMainGraphic) = False Then
         gstrMainGraphic = "none"

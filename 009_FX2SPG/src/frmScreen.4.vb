@@ -160,7 +160,7 @@ Partial Public Class frmScreen
                 ' pstrFlagsExtension in gstrFlagsFolder. A missing file throws in the Bitmap
                 ' constructor, the error is caught, and the row is drawn without a flag.
                 strFlagFile = strTeamCd & "." & pstrFlagsExtension
-                strFlagPath = gstrFlagsFolder & "\" & strFlagFile
+                strFlagPath = gstrFlagsFolder & "/" & strFlagFile
 
                 Try
                     Dim bmp As Bitmap = New Bitmap(strFlagPath)
@@ -500,7 +500,7 @@ Partial Public Class frmScreen
                 strFlagFile = vntDataArray(3) & "." & pstrFlagsExtension
                 ' Official flags use the file with the "lf_" prefix, unlike the team ranking
                 ' flags. The flag is drawn at Flag_Position and does not shift the name.
-                strFlagPath = gstrFlagsFolder & "\" & "lf_" & strFlagFile
+                strFlagPath = gstrFlagsFolder & "/" & "lf_" & strFlagFile
 
 
                 Try
@@ -543,7 +543,7 @@ Partial Public Class frmScreen
             strPhotoFile = Replace(strPhotoFile, " ", "")
             strPhotoFile = Replace(strPhotoFile, "　", "")
 
-            strPhotoPath = gstrPhotosFolder & "\judges\" & strPhotoFile & ".jpg"
+            strPhotoPath = gstrPhotosFolder & "/judges/" & strPhotoFile & ".jpg"
 
             ' Photo_Left and Photo_Top are read only when the file exists. Otherwise the Bitmap
             ' constructor below throws, the error is caught and no photo is drawn.

@@ -112,7 +112,7 @@ Partial Public Class frmScreen
             ' Flag_Right_Gap becomes pintLength, which pushes the name to the right. If the file
             ' fails to load, pintLength stays 0.
             Dim pstrFlag As String = "lf_" & gstrClubName1 & "." & pstrFlagsExtension
-            Dim pstrFlagPath As String = gstrFlagsFolder & "\" & pstrFlag
+            Dim pstrFlagPath As String = gstrFlagsFolder & "/" & pstrFlag
             Try
                 Dim MyImage As New Bitmap(pstrFlagPath)
                 ' Flag_Zoom is a percentage already scaled by gdblScreenForceFactor. For example,
@@ -257,9 +257,9 @@ Partial Public Class frmScreen
             ' Photo files are named after the skater names with all spaces removed and the text
             ' made full-width. Pairs join the two names with "_".
             If gstrCategory <> "P" And gstrCategory <> "D" Then
-                pstrPhotoPath = gstrPhotosFolder & "\" & ReplaceSpace(gstrCompName1) & ".jpg"
+                pstrPhotoPath = gstrPhotosFolder & "/" & ReplaceSpace(gstrCompName1) & ".jpg"
             Else
-                pstrPhotoPath = gstrPhotosFolder & "\" & ReplaceSpace(gstrCompName1) & "_" & ReplaceSpace(gstrCompName2) & ".jpg"
+                pstrPhotoPath = gstrPhotosFolder & "/" & ReplaceSpace(gstrCompName1) & "_" & ReplaceSpace(gstrCompName2) & ".jpg"
             End If
             '
             If File.Exists(pstrPhotoPath) Then
@@ -292,7 +292,7 @@ Partial Public Class frmScreen
         If gstrUsingKenki = "yes" Then
             ' This image is looked up by the first club name and drawn at its native size, with no
             ' zoom.
-            pstrPhotoPath = gstrKenkiFolder & "\" & gstrClubName1 & ".jpg"
+            pstrPhotoPath = gstrKenkiFolder & "/" & gstrClubName1 & ".jpg"
             If File.Exists(pstrPhotoPath) Then
                 '
                 If gstrCategory = "P" Or gstrCategory = "D" Then

@@ -144,7 +144,7 @@ Partial Public Class frmScreen
             ' 120-pixel flag at zoom 50 with gap 8 shifts the name by 68.
             If gstrUsingNationalFlag = "yes" Then
                 mstrFlagName = mstrCountry & "." & pstrFlagsExtension
-                mstrFilePicture = gstrFlagsFolder & "\" & "lf_" & mstrFlagName
+                mstrFilePicture = gstrFlagsFolder & "/" & "lf_" & mstrFlagName
                 Try
                     Dim mimgBackGround As New Bitmap(mstrFilePicture)
                     g.DrawImage(mimgBackGround, mintNoX, mintCurrentPositionY + mintFlag_Top_Gap,
@@ -436,7 +436,7 @@ Partial Public Class frmScreen
                 ' The flag comes from column 4 and uses the same lf_ file naming as the start
                 ' list.
                 mstrFlagName = "lf_" & strResults(mintNo, 4) & "." & pstrFlagsExtension
-                mstrFilePicture = gstrFlagsFolder & "\" & mstrFlagName
+                mstrFilePicture = gstrFlagsFolder & "/" & mstrFlagName
                 Try
                     Dim mimgBackGround As New Bitmap(mstrFilePicture)
                     g.DrawImage(mimgBackGround, mintNoX, mintCurrentPositionY + mintFlag_Top_Gap,

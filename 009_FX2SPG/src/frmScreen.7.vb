@@ -245,7 +245,7 @@ Partial Public Class frmScreen
             ' The flag file is "lf_" + gstrClubName1 + "." + pstrFlagsExtension in
             ' gstrFlagsFolder.
             strFilePattern = gstrClubName1 & "." & pstrFlagsExtension
-            strFullPath = gstrFlagsFolder & "\lf_" & strFilePattern
+            strFullPath = gstrFlagsFolder & "/lf_" & strFilePattern
 
             ' If the flag cannot be loaded or drawn, intNationalFlagWidth stays 0 and the name
             ' starts at the configured X.

@@ -150,7 +150,7 @@ Partial Public Class frmScreen
                 ' gstrFlagsFolder. This line is outside the Try, so that field must exist and have
                 ' at least three characters.
                 strFrom = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
-                strFlagName = gstrFlagsFolder & "\" & strFrom
+                strFlagName = gstrFlagsFolder & "/" & strFrom
                 Try
                     '   Show flag
                     Dim bmpBack As New Bitmap(strFlagName)
@@ -521,7 +521,7 @@ Partial Public Class frmScreen
                 '   X position of flag
                 If gstrUsingNationalFlag = "yes" Then
                     strFrom = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
-                    strFlagName = gstrFlagsFolder & "\" & strFrom
+                    strFlagName = gstrFlagsFolder & "/" & strFrom
                     Try
                         '   Show flag
                         Dim bmpBack As New Bitmap(strFlagName)

@@ -144,7 +144,7 @@ Partial Public Class frmScreen
 
             '   Check Flag File
             FileFlags = Country(RankIndex).ToLower & "." & pstrFlagsExtension
-            flagFile = gstrFlagsFolder & "\lf_" & FileFlags
+            flagFile = gstrFlagsFolder & "/lf_" & FileFlags
             If FileFlags.IndexOfAny(Path.GetInvalidFileNameChars()) < 0 AndAlso File.Exists(flagFile) Then
                 Try
                     Dim FlagBmp = New System.Drawing.Bitmap(flagFile)

@@ -35,7 +35,7 @@ Public Class frmStart
     ' Switch gstrIniFile to the main ini only for this write, then restore it, so DelaySec always
     ' lands in FX2Spg.ini whatever gstrIniFile points at.
     Dim strWork As String = gstrIniFile
-    gstrIniFile = "c:\FX2Spg\Exe\FX2Spg.ini"
+    gstrIniFile = "c:/FX2Spg/Exe/FX2Spg.ini"
 
     IniWriteStr("Settings", "DelaySec", gstrDelaySec)
 
@@ -97,8 +97,8 @@ Public Class frmStart
 
 
     Try
-      System.IO.Directory.CreateDirectory("C:\FX2Spg\Exe")
-      System.IO.Directory.CreateDirectory("C:\FX2Spg\Exe\Logs")
+      System.IO.Directory.CreateDirectory("c:/FX2Spg/Exe")
+      System.IO.Directory.CreateDirectory("c:/FX2Spg/Exe/Logs")
     Catch ex As Exception
       'Do nothing
     End Try
@@ -109,7 +109,7 @@ Public Class frmStart
 
     ' The ini path must be set before any IniReadStr call. Each setting read as "none" gets a
     ' default that is written back, so the file fills itself in on first run.
-    gstrIniFile = "c:\FX2Spg\Exe\FX2Spg.ini"
+    gstrIniFile = "c:/FX2Spg/Exe/FX2Spg.ini"
     gstrIP1 = IniReadStr("Settings", "IP")
     If gstrIP1 = "none" Then
       If gstrIP1 = "none" Then
@@ -316,7 +316,7 @@ Public Class frmStart
     '# EXE更新（FTPを使っている場合　→　工事中）
     Dim bolFtpConnect As Boolean  '2023.1.12 Add
     'FluentFTP.dllが存在するか確認してから、ライブラリバージョンの接続チェックをスキップ
-    Dim strFluentFtpDllPath As String = Application.StartupPath & "\FluentFTP.dll"
+    Dim strFluentFtpDllPath As String = Application.StartupPath & "/FluentFTP.dll"
     ' Without the DLL, bolFtpConnect stays False and the whole update check below is skipped.
     If IO.File.Exists(strFluentFtpDllPath) Then
       bolFtpConnect = cFtpCheckConnectByFluent(gstrIP1)
@@ -377,7 +377,7 @@ Public Class frmStart
       'Kenki ---------------------------------------------------------------------
       gstrKenkiFolder = IniReadStr("Settings", "KenkiFolder")
       If gstrKenkiFolder = "none" Then
-        gstrKenkiFolder = "c:\FxSpgExData\kenki"
+        gstrKenkiFolder = "c:/FxSpgExData/kenki"
         IniWriteStr("Settings", "KenkiFolder", gstrKenkiFolder)
       End If
 
@@ -404,7 +404,7 @@ Public Class frmStart
       Debug.Write("gstrUsingPhoto=" + gstrUsingPhoto)
 
       '2024.1.2　debug writeできて非表示になる
-      Debug.Write(modUpdate.GetFileVersion("c:\windows\notepad.exe"))
+      Debug.Write(modUpdate.GetFileVersion("c:/windows/notepad.exe"))
       Debug.Write(My.Application.Info.Version.Build.ToString)
       Debug.Write(My.Application.Info.Version.Revision.ToString)
       Debug.Write(System.IO.Directory.GetCurrentDirectory())
@@ -438,7 +438,7 @@ Public Class frmStart
   End Function
 
   Private Sub プログラムToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles プログラムToolStripMenuItem.Click
-    System.Diagnostics.Process.Start("C:\FX2Spg\Exe\FX2Spg.ini")
+    System.Diagnostics.Process.Start("c:/FX2Spg/Exe/FX2Spg.ini")
   End Sub
 
   Private Sub レイアウト制御ファイルの起動ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles レイアウト制御ファイルの起動ToolStripMenuItem.Click
@@ -466,7 +466,7 @@ Public Class frmStart
 
   Private Sub OpenLogsFolderOToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenLogsFolderOToolStripMenuItem.Click
 
-    Dim foldername As String = "c:\FX2SPG\Exe\Logs"
+    Dim foldername As String = "c:/FX2Spg/Exe/Logs"
     Process.Start("EXPLORER.EXE", foldername)
   End Sub
 
@@ -480,7 +480,7 @@ Public Class frmStart
     If ans = DialogResult.Cancel Then
       Exit Sub
     End If
-    Dim f As String = "c:\FX2SPG\Exe\Logs"
+    Dim f As String = "c:/FX2Spg/Exe/Logs"
     'フォルダ内のすべてのファイルを削除する
     For Each p As String In System.IO.Directory.GetFiles(f)
       System.IO.File.Delete(p)

@@ -21,7 +21,7 @@ Module modCapture
         Dim img As Image
 
         img = CaptureControl(frmScreen)
-        img.Save("C:\Fx2Spg\monitor.png")
+        img.Save("c:/FX2Spg/monitor.png")
         img.Dispose()
 
     End Sub
