@@ -55,7 +55,6 @@ Partial Public Class frmMain
     Friend WithEvents btnCtrlQuarter As System.Windows.Forms.Button
 
     Public pintSelectedPC As Integer
-    Private pintVideoStatus As Integer
     ''' <summary>
     ''' A new form starts with pintVideoStatus at 0, the same value as DO_NONE. No constant here
     ''' uses 2.
@@ -88,38 +87,23 @@ Partial Public Class frmMain
     Public lblElmNv() As Label
     Public lblElmInfo() As Label
     Public lblElm2nd() As Label
-    ''' <summary>
-    ''' Under Option Strict On this Object field cannot be used in arithmetic, comparisons or as an
-    ''' array bound without an explicit conversion such as CInt, since late binding is not allowed.
-    ''' </summary>
-    Private STATUS_MAX As Object
     '--画面の解像度に応じた画面調整用---------------------
     '------------------------------------------------------
-    ''' <summary>
-    ''' pintAliveCountOld has no counterpart ending in 2, unlike the other connection fields around
-    ''' it.
-    ''' </summary>
-    Private pintAliveCount2 As Integer
-    Private pintAliveCountOld As Integer
-    Private pbolConnect2 As Boolean
     ''' <summary>
     ''' These start as Nothing. The &amp; operator treats Nothing as an empty string, but calling a
     ''' member such as Length on it throws.
     ''' </summary>
     Private pstrRecvRemain As String
     Private pstrRecvRemain2 As String
-    Private pintVideoReviewPos As Integer
     Private pbolSocketSendComplete As Boolean
     Private pbolSocketSendComplete2 As Boolean
     '--ビデオ要素用の追加-----------
     Public pintVideoElementNo As Integer
-    Public pstrWeAtType As String
     '-------------------------------
     '--コンボアイテム(加減点理由)の初期読み込み用----
     Private pintDedStep As Integer
     '------------------------------------------------
     '--タイマー時間表示モード-------------------------
-    Private psngDoRecordTimingGap As Single
     Public pstrPrevNormalQuit As String
     Private pintKindOfTimer As Integer
     ''' <summary>

@@ -3,7 +3,7 @@ Partial Public Class frmMainDance
 
 #Region "Form"
 
-    Private Sub frmMain_Load(sender As Object, e As EventArgs)
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '-tag dance notes to button, > for boundary
         TabControl1.SizeMode = TabSizeMode.Fixed

@@ -539,7 +539,7 @@ Public Class frmMainPatternDance
 
     End Sub
 
-    Private Sub btnKP1_Click(sender As Object, e As EventArgs)
+    Friend Sub btnKP1_Click(sender As Object, e As EventArgs)
 
         ' No key point is written when the element box is empty, when the button's Tag is empty,
         ' or when the element contains "PSt".
@@ -598,7 +598,7 @@ Public Class frmMainPatternDance
     ''' Key points 2 to 4 only edit a "+kp" group that already exists. The character at position n
     ''' after "+kp" holds the mark for key point n.
     ''' </summary>
-    Private Sub btnKP2_Click(sender As Object, e As EventArgs)
+    Friend Sub btnKP2_Click(sender As Object, e As EventArgs)
 
         If frmMain.txtElement.Text = "" _
        Or sender.Tag.ToString.Trim = "" Then Exit Sub
@@ -645,7 +645,7 @@ Public Class frmMainPatternDance
         frmMain.btnNext1.Focus()
     End Sub
 
-    Private Sub btnKP3_Click(sender As Object, e As EventArgs)
+    Friend Sub btnKP3_Click(sender As Object, e As EventArgs)
 
         If frmMain.txtElement.Text = "" Then Exit Sub
 
@@ -694,7 +694,7 @@ Public Class frmMainPatternDance
 
     End Sub
 
-    Private Sub btnKP4_Click(sender As Object, e As EventArgs)
+    Friend Sub btnKP4_Click(sender As Object, e As EventArgs)
 
         If frmMain.txtElement.Text = "" Then Exit Sub
 

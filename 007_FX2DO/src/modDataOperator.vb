@@ -43,6 +43,10 @@ Module modDataOperator
     Public gintTcFallIndex As Int32
     Public gbolJsfLowClassLevelFix As Boolean
     Public gstrRecPlayGap As String
+    Public gintNoVideo As Integer
+    Public gstrVideoStreamPath As String
+    Public gstrScreenWidth As String = Screen.PrimaryScreen.Bounds.Width.ToString
+    Public gstrScreenHeight As String = Screen.PrimaryScreen.Bounds.Height.ToString
 
     Public MAX_ELEMENT As Integer = 16
 
@@ -126,7 +130,7 @@ Module modDataOperator
         'Directory Name must be Full Path of the folder
         gstrVideoFolder = FXIniFileReadStr("Settings", "VideoFolder", "none")
         If gstrVideoFolder = "none" Then
-            gstrVideoFolder = "c:\FX2DO\Video"
+            gstrVideoFolder = "c:/FX2DO/Video"
             FXIniFileWrite("Settings", "VideoFolder", gstrVideoFolder)
         End If
         WriteAppLog("VideoFolder=" & gstrVideoFolder)

@@ -4,22 +4,8 @@
 ''' reassign.
 ''' </summary>
 Module modIniFileCtrl
-    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" ( _
-        ByVal lpApplicationName As String, _
-        ByVal lpKeyName As String, _
-        ByVal lpDefault As String, _
-        ByVal lpReturnedString As System.Text.StringBuilder, _
-        ByVal nSize As Integer, _
-        ByVal lpFileName As String ) As Int32
-
-    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
-        ByVal lpAppName As String, _
-        ByVal lpKeyName As String, _
-        ByVal lpString As String, _
-        ByVal lpFileName As String ) As Int64
-
-    Public gstrIniFileName As String = "C:\FX2DO\FX2Do.ini"
-    Public gstrIniFileNameDeductions As String = "C:\FX2DO\FX2DoDeductions.ini"
+    Public gstrIniFileName As String = "c:/FX2DO/FX2Do.ini"
+    Public gstrIniFileNameDeductions As String = "c:/FX2DO/FX2DoDeductions.ini"
 
     ''' <summary>
     ''' INI ファイルから文字列を取得する関数です。

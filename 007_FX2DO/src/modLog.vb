@@ -6,14 +6,14 @@ Imports System.IO
 ''' </summary>
 Module modLog
 
-    Public gstrLogsFolder As String = "c:\FX2DO\Logs"
+    Public gstrLogsFolder As String = "c:/FX2DO/Logs"
     Public gstrOpeLogFileName As String = "None"
 
     ''' <summary>LogファイルにOperationLogを記入します。</summary>
     Public Sub WriteOpeLog(ByVal strLog As String)
         ' The folder name and the file name each read Now separately, so an entry written across
         ' midnight can land in a file dated differently from its folder.
-        Dim strFolderName As String = gstrLogsFolder & "\" & "OpeLog" & "\" & Now.ToString("yyyy-MM-dd")
+        Dim strFolderName As String = gstrLogsFolder & "/" & "OpeLog" & "/" & Now.ToString("yyyy-MM-dd")
 
         ' フォルダ生成
         If System.IO.Directory.Exists(strFolderName) = False Then
@@ -35,7 +35,7 @@ Module modLog
             gstrOpeLogFileName = "None"
         End If
 
-        Dim strOutputFileName As String = strFolderName & "\" & "DO_OpeLog_" & gstrOpeLogFileName & "_" & Now.ToString("yyyy-MM-dd") & ".txt"
+        Dim strOutputFileName As String = strFolderName & "/" & "DO_OpeLog_" & gstrOpeLogFileName & "_" & Now.ToString("yyyy-MM-dd") & ".txt"
         ' Append creates a missing file. FileShare.ReadWrite lets other handles keep the same file
         ' open for reading or writing while this entry is added.
         Dim fs As New System.IO.FileStream( _
@@ -74,7 +74,7 @@ Module modLog
 
     ''' <summary>LogファイルにApplicationLogを記入します。</summary>
     Public Sub WriteAppLog(ByVal strLog As String)
-        Dim strFolderName As String = gstrLogsFolder & "\" & "AppLog" & "\" & Now.ToString("yyyy-MM-dd")
+        Dim strFolderName As String = gstrLogsFolder & "/" & "AppLog" & "/" & Now.ToString("yyyy-MM-dd")
 
         ' フォルダ生成
         If System.IO.Directory.Exists(strFolderName) = False Then
@@ -89,7 +89,7 @@ Module modLog
         '---------------------------------------------------------------------------------------
         '---------------------------------------------------------------------------------------
         '1. FileStream オブジェクトの作成
-        Dim strOutputFileName As String = strFolderName & "\" & "DO_AppLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
+        Dim strOutputFileName As String = strFolderName & "/" & "DO_AppLog_" & Now.ToString("yyyy-MM-dd") & ".txt"
         Dim fs As New System.IO.FileStream( _
             strOutputFileName, _
             System.IO.FileMode.Append, _
@@ -124,7 +124,7 @@ Module modLog
 
     ''' <summary>LogファイルにSocketLogを記入します。</summary>
     Public Sub WriteSocketLog(ByVal strStat As String, ByVal strLog As String)
-        Dim strFolderName As String = gstrLogsFolder & "\" & "SockLog" & "\" & Now.ToString("yyyy-MM-dd")
+        Dim strFolderName As String = gstrLogsFolder & "/" & "SockLog" & "/" & Now.ToString("yyyy-MM-dd")
 
         ' フォルダ生成
         If System.IO.Directory.Exists(strFolderName) = False Then
@@ -153,7 +153,7 @@ Module modLog
         ' give PDO_SockLog_<yyyyMMdd>_130509-123_S_Quote.txt. strStat needs at least one character
         ' or Substring throws, and entries with the same stat and name in one millisecond append
         ' to the same file.
-        Dim strOutputFileName As String = strFolderName & "\" & "PDO_SockLog" & "_" & Now.ToString("yyyyMMdd_HHmmss-fff") & "_" & strStat.Substring(0, 1) & "_" & arrLogPack(0) & ".txt"
+        Dim strOutputFileName As String = strFolderName & "/" & "PDO_SockLog" & "_" & Now.ToString("yyyyMMdd_HHmmss-fff") & "_" & strStat.Substring(0, 1) & "_" & arrLogPack(0) & ".txt"
         Dim fs As New System.IO.FileStream( _
             strOutputFileName, _
             System.IO.FileMode.Append, _
@@ -188,7 +188,7 @@ Module modLog
 
     ''' <summary>LogファイルにSocketLogを記入します。</summary>
     Public Sub WriteSocketLog2(ByVal strStat As String, ByVal strLog As String)
-        Dim strFolderName As String = gstrLogsFolder & "\" & "SockLog" & "\" & Now.ToString("yyyy-MM-dd")
+        Dim strFolderName As String = gstrLogsFolder & "/" & "SockLog" & "/" & Now.ToString("yyyy-MM-dd")
 
         ' フォルダ生成
         If System.IO.Directory.Exists(strFolderName) = False Then
@@ -213,7 +213,7 @@ Module modLog
 
         ' Same rules as WriteSocketLog. The BDO_ prefix keeps these files apart from the PDO_
         ' files in the shared SockLog folder.
-        Dim strOutputFileName As String = strFolderName & "\" & "BDO_SockLog" & "_" & Now.ToString("yyyyMMdd_HHmmss-fff") & "_" & strStat.Substring(0, 1) & "_" & arrLogPack(0) & ".txt"
+        Dim strOutputFileName As String = strFolderName & "/" & "BDO_SockLog" & "_" & Now.ToString("yyyyMMdd_HHmmss-fff") & "_" & strStat.Substring(0, 1) & "_" & arrLogPack(0) & ".txt"
         Dim fs As New System.IO.FileStream( _
             strOutputFileName, _
             System.IO.FileMode.Append, _
@@ -271,6 +271,9 @@ Module modLog
                 p.Close()
 
             End Using
+            Dim strFolderName As String = gstrLogsFolder & "/" & "MemoryLog" & "/" & Now.ToString("yyyy-MM-dd")
+            System.IO.Directory.CreateDirectory(strFolderName)
+            System.IO.File.AppendAllText(strFolderName & "/" & "MemoryLog_" & Now.ToString("yyyy-MM-dd") & ".txt", Now.ToString("HH:mm:ss.fff") & "," & MemoryInfo & vbCrLf)
 
         Catch ex As Exception
 
@@ -284,7 +287,7 @@ Module modLog
 
         ' Each call gets its own file named by time to the millisecond. Calls within the same
         ' millisecond append to one file because the writer opens in append mode.
-        Dim CFolderName As String = gstrLogsFolder & "\" & "CriticalLog" & "\" & Now.ToString("yyyy-MM-dd")
+        Dim CFolderName As String = gstrLogsFolder & "/" & "CriticalLog" & "/" & Now.ToString("yyyy-MM-dd")
         ' フォルダ生成
         If System.IO.Directory.Exists(CFolderName) = False Then
             Try
@@ -297,7 +300,7 @@ Module modLog
         Dim FileName As String = Now.ToString("yyyyMMdd_HHmmss-fff") & ".txt"
 
         'ファイル生成
-        Dim swCriticalLog As System.IO.StreamWriter = New System.IO.StreamWriter(CFolderName & "\" & FileName, True, System.Text.Encoding.GetEncoding("UTF-8"))
+        Dim swCriticalLog As System.IO.StreamWriter = New System.IO.StreamWriter(CFolderName & "/" & FileName, True, System.Text.Encoding.GetEncoding("UTF-8"))
         Dim strCriticalLog As String = ""
         ' ClassCode and StartingOrder are padded to two digits, e.g. 7 becomes "07". SegmentCode
         ' is written unpadded.

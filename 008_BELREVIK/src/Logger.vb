@@ -11,7 +11,7 @@ Public Class Logger
     ''' <summary>
     ''' ログファイル出力先フォルダ
     ''' </summary>
-    Public Property LogDirectory As String = "..\Logs"
+    Public Property LogDirectory As String = "../Logs"
 
     Private Property Logging As Logging
 
@@ -24,9 +24,9 @@ Public Class Logger
 
         ' ".\Logs" is relative to the working directory. It is moved under "Past" in the log
         ' folder; a failure, for example when "Past" already exists, leaves it in place.
-        If Directory.Exists(".\Logs") Then
+        If Directory.Exists("./Logs") Then
             Try
-                My.Computer.FileSystem.MoveDirectory(".\Logs", Path.Combine(LogDirectory, "Past"))
+                My.Computer.FileSystem.MoveDirectory("./Logs", Path.Combine(LogDirectory, "Past"))
             Catch ex As Exception
 
             End Try

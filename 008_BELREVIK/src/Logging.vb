@@ -71,7 +71,7 @@ Public Class Logging
                             If _msgQueue.Count > 0 Then
                                 ' The queue is copied and cleared under the lock, and files are
                                 ' written outside it, so callers never wait on file I/O.
-                                lst = _msgQueue.ToList(Of LogArgs)
+                                lst = _msgQueue.ToList()
                                 _msgQueue.Clear()
                             End If
                         End SyncLock

@@ -52,6 +52,8 @@ Public Class ctrlVideo
 
         ' メディアオープンイベントをリンク
         AddHandler pccVideoPlayer.CustomProperty.OnMediaOpened, AddressOf VideoPlay_OnMediaOpened
+        AddHandler pccVideoPlayer.CustomProperty.OnMediaFailed, AddressOf VideoPlay_OnMediaFailed
+        AddHandler pccVideoPlayer.CustomProperty.OnImmediateElement, AddressOf VideoPlay_OnImmediateElement
 
         ' --- 以下Video関係初期化
 
@@ -940,7 +942,7 @@ Public Class ctrlVideo
         MessageBox.Show("Video playback failed.")
     End Sub
 
-    Private Sub VideoPlay_OnImmediateElement(ByVal sender As Object, ByVal e As Models.ImmediateElementEventArgs)
+    Private Sub VideoPlay_OnImmediateElement(ByVal sender As Object, ByVal e As ViewModels.ImmediateElementEventArgs)
         ' 親クラスのボタン押下処理を呼出
         frmMain.DoElmClicked(e.Request)
     End Sub

@@ -21,18 +21,19 @@ Public Class frmMessageBox
     Private Sub btnYes_Click(sender As Object, e As EventArgs) Handles btnYes.Click
         gLogger.WriteAppLog("Yes is clicked on MessageBox.", gclsInitRS.IdentificationCode)
         gLogger.WriteOpeLog("Click Yes on MessageBox.", gclsInitRS.IdentificationCode)
-        Me.DialogResult = DialogResult.Yes
-        ' This must be set before Close, because Close raises FormClosing, which would otherwise
-        ' replace the result with Yes.
+        ' This must be set before DialogResult and Close: either can raise FormClosing (Mono raises
+        ' it as soon as a modal form's DialogResult is set), which would otherwise replace the
+        ' result with Yes.
         pbolQuit = True
+        Me.DialogResult = DialogResult.Yes
         Me.Close()
     End Sub
 
     Private Sub btnNo_Click(sender As Object, e As EventArgs) Handles btnNo.Click
         gLogger.WriteAppLog("No is clicked on MessageBox.", gclsInitRS.IdentificationCode)
         gLogger.WriteOpeLog("Click No on MessageBox.", gclsInitRS.IdentificationCode)
-        Me.DialogResult = DialogResult.No
         pbolQuit = True
+        Me.DialogResult = DialogResult.No
         Me.Close()
     End Sub
 
@@ -45,8 +46,8 @@ Public Class frmMessageBox
         frmMain.VideoResetVideoProc()
         ' The maintenance actions return No, so the caller does not treat them as confirming the
         ' close.
-        Me.DialogResult = DialogResult.No
         pbolQuit = True
+        Me.DialogResult = DialogResult.No
         Me.Close()
     End Sub
 
@@ -55,8 +56,8 @@ Public Class frmMessageBox
         gLogger.WriteOpeLog("Click Video load on MessageBox.", gclsInitRS.IdentificationCode)
         EnableBtn(False)
         frmMain.ViewLoading(AddressOf frmMain.InitializeVideoController)
-        Me.DialogResult = DialogResult.No
         pbolQuit = True
+        Me.DialogResult = DialogResult.No
         Me.Close()
     End Sub
 
@@ -71,8 +72,8 @@ Public Class frmMessageBox
                 frmMain.ViewLoading(AddressOf frmMain.InitializeVideoController)
             End If
         End If
-        Me.DialogResult = DialogResult.No
         pbolQuit = True
+        Me.DialogResult = DialogResult.No
         Me.Close()
     End Sub
 
@@ -81,8 +82,8 @@ Public Class frmMessageBox
         gLogger.WriteOpeLog("Click Reset on MessageBox.", gclsInitRS.IdentificationCode)
         EnableBtn(False)
         frmMain.ResetProc()
-        Me.DialogResult = DialogResult.No
         pbolQuit = True
+        Me.DialogResult = DialogResult.No
         Me.Close()
     End Sub
 

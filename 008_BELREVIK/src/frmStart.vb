@@ -354,6 +354,7 @@ Public Class frmStart
             gLogger.WriteOpeLog("Click Cancel on MessageBox.", gclsInitRS.IdentificationCode)
             Return
         End If
+        gLogger.DeleteAllLogs()
     End Sub
 
 

@@ -105,6 +105,17 @@ Module modCommon
             fiSource.Delete()
         End If
     End Sub
+    ''' <summary>
+    ''' Deletes the files in stFolder that match stPattern (for example "*.avi"); a missing folder
+    ''' is ignored.
+    ''' </summary>
+    Public Sub DeleteFile(ByVal stFolder As String, ByVal stPattern As String)
+        If Directory.Exists(stFolder) Then
+            For Each stFile As String In Directory.GetFiles(stFolder, stPattern)
+                DeleteFile(stFile)
+            Next
+        End If
+    End Sub
     Public Sub DeleteDirectory(ByVal path As String)
         Dim di As New System.IO.DirectoryInfo(path)
 

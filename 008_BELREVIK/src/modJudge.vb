@@ -1213,6 +1213,41 @@ Module modJudge
     End Sub
 
     ''' <summary>
+    ''' Reads back what WriteElementTitle stored for row intPos: the element text and the
+    ''' additional-mark flag ("1" shown, "0" hidden).
+    ''' </summary>
+    Public Function ReadElementTitle(ByVal intPos As Integer) As String()
+        Dim strValue As String = CStr(ReadRegistry("Elements", "No" & Format(intPos, "00"), ":"))
+        Dim intColon As Integer = strValue.LastIndexOf(":")
+        If intColon < 0 Then Return {strValue, "0"}
+        Return {strValue.Substring(0, intColon), strValue.Substring(intColon + 1)}
+    End Function
+    Public Function ReadGOETitle(ByVal intPos As Integer) As String
+        Return CStr(ReadRegistry("GOE", "No" & Format(intPos, "00"), ""))
+    End Function
+    Public Function ReadPCSTitle(ByVal intPos As Integer) As String
+        Return CStr(ReadRegistry("PCS", "No" & Format(intPos, "00"), ""))
+    End Function
+
+    ''' <summary>
+    ''' The marks line as recoverymarks reads it back: FrJsAllMarks:judge ID:function, 16 GOEs
+    ''' (fields 3 to 18), 5 PCs (19 to 23), the Help and Sent flags (1/0), then the identification
+    ''' code. strGOE and strPC are indexed from 1.
+    ''' </summary>
+    Public Function MakeAllMarksLine(ByVal strJudgeID As String, ByVal strFunction As String, ByVal strGOE() As String,
+                                     ByVal strPC() As String, ByVal bolHelp As Boolean, ByVal bolSent As Boolean) As String
+        Dim strLine As String = "FrJsAllMarks:" & strJudgeID & ":" & strFunction
+        For i As Integer = 1 To 16
+            strLine &= ":" & strGOE(i)
+        Next
+        For i As Integer = 1 To 5
+            strLine &= ":" & strPC(i)
+        Next
+        strLine &= ":" & If(bolHelp, "1", "0") & ":" & If(bolSent, "1", "0")
+        Return gclsInitRS.AddCmdIdentificationCode(strLine)
+    End Function
+
+    ''' <summary>
     ''' Clears the stored rows: elements get ":", while GOE and PCS get "".
     ''' </summary>
     Public Sub resetTitleRegistry()

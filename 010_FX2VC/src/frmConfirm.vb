@@ -33,19 +33,20 @@ Public Class frmConfirm
     End Sub
 
     Private Sub btnYes_Click(sender As Object, e As EventArgs) Handles btnYes.Click
-        ' Hide, not Close, keeps the form so the caller can read pstrAnswer afterwards; Load never
-        ' clears it.
+        ' Ending the dialog through DialogResult, not Close, keeps the form so the caller can read
+        ' pstrAnswer afterwards; Load never clears it. (A bare Hide leaves the calling form
+        ' disabled under Mono.)
         pstrAnswer = "yes"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         pstrAnswer = "cancel"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
         pstrAnswer = "reset"
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
     End Sub
 End Class

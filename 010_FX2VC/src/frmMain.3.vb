@@ -177,12 +177,18 @@ Partial Public Class frmMain
             ' clicking a focused button a second time.
             e.SuppressKeyPress = True
             pbolKeyUp = False
+            pbolKeyHandled = True
 
         End If
 
     End Sub
 
+    Private pbolKeyHandled As Boolean
+
     Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        ' A key that KeyDown acted on is not also a click of the focused button on its release.
+        If pbolKeyHandled Then e.Handled = True
+        pbolKeyHandled = False
         pbolKeyUp = True
     End Sub
 
@@ -328,7 +334,7 @@ Partial Public Class frmMain
         VideoGrabber.FrameGrabber = TFrameGrabber.anAverageBitmap
 
 
-        gstrVideoFileName = gstrVideoFolder & "\FX2VC_" & Now.ToString("yyyyMMdd_HHmmss") & gstrExtention    '録画ファイル名をパスつきで設定
+        gstrVideoFileName = gstrVideoFolder & "/FX2VC_" & Now.ToString("yyyyMMdd_HHmmss") & gstrExtention    '録画ファイル名をパスつきで設定
 
         ' The recorder is started and paused at once so it is ready in a paused state. Because a
         ' pause creates a new file, each later resume writes a fresh file. The 100 ms sleep gives
@@ -371,6 +377,7 @@ Partial Public Class frmMain
 
         timMemory.Interval = 2000
         timMemory.Enabled = True
+        AddHandler My.Computer.Network.NetworkAvailabilityChanged, AddressOf Network_NetworkAvailabilityChanged
     End Sub
 
     Private Sub Network_NetworkAvailabilityChanged(sender As Object, e As Devices.NetworkAvailableEventArgs)

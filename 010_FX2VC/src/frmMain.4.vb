@@ -306,7 +306,7 @@ Partial Public Class frmMain
                         End If
                     Loop
                     ' The next recording file is named from the current second.
-                    newfilename = gstrVideoFolder & "\" & "FX2VC_" & DateAndTime.Now.ToString("yyyyMMdd_HHmmss") & gstrExtention
+                    newfilename = gstrVideoFolder & "/" & "FX2VC_" & DateAndTime.Now.ToString("yyyyMMdd_HHmmss") & gstrExtention
                     WriteAppLog("次回録画時のファイル名は[" & Path.GetFileName(newfilename) & "]")
                     ComnetSocket.Enabled = True
                 End With
@@ -315,7 +315,7 @@ Partial Public Class frmMain
 			If gbolTestPlayVideo = False Then
 				VideoPlayer.PlayerFileName = playfilename
 			Else
-				VideoPlayer.PlayerFileName = "c:\FX2VC\test.mp4"
+				VideoPlayer.PlayerFileName = "c:/FX2VC/test.mp4"
 			End If
 			Call OpenPlayPlayer()
             gstrVideoFileName = newfilename
@@ -359,7 +359,7 @@ Partial Public Class frmMain
 			If Math.Abs(DateDiff(DateInterval.Second, pdtTimeOut, Now)) > 3 Then
 				If pbolDoVideoUsed = False Then
 					WriteAppLog("【エラー】プレーヤのファイルオープンがタイムアウトしました。[" & Path.GetFileName(gstrVideoFileName) & "]")
-					VideoPlayer.PlayerFileName = gstrDoVideoFolder & "\" & gstrDoVideoFileName
+					VideoPlayer.PlayerFileName = gstrDoVideoFolder & "/" & gstrDoVideoFileName
 					WriteAppLog("プレーヤのファイルオープンの対象をDOのファイルに変更しました。[" & gstrDoVideoFolder & "\" & gstrDoVideoFileName & "]")
 					pbolDoVideoUsed = True
 					pdtTimeOut = Now

@@ -112,9 +112,9 @@ Partial Public Class frmMain
             Debug.WriteLine(e.Delta)
             If e.Delta > 0 Then
                 ' 100000 units of 100 ns move the paused picture by 10 ms per wheel notch.
-                VideoGrabber.SetPlayerTimePosition(VideoGrabber.GetPlayerTimePosition + 100000)
+                VideoPlayer.SetPlayerTimePosition(VideoPlayer.GetPlayerTimePosition + 100000)
             Else
-                VideoGrabber.SetPlayerTimePosition(VideoGrabber.GetPlayerTimePosition - 100000)
+                VideoPlayer.SetPlayerTimePosition(VideoPlayer.GetPlayerTimePosition - 100000)
 
             End If
         End If
@@ -477,7 +477,7 @@ Partial Public Class frmMain
             If gstrVCName = "VC" Then
                 Call SendSockdata("FrVcDelete:" & pintPointedElementPos)
             Else
-                Call SendSockdata("FrVcTrimStart-S:" & pintPointedElementPos)
+                Call SendSockdata("FrVcDelete-S:" & pintPointedElementPos)
             End If
         Else
 
@@ -501,6 +501,46 @@ Partial Public Class frmMain
         WriteCutTime(0)
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Splits the pointed element at the player's position: it keeps [in, now], the next slot
+    ''' gets [now, out] and the later elements move down one slot, as InsertProc does.
+    ''' </summary>
+    Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
+        Dim i, j As Integer
+        Dim strCurTime As String
+
+        If pbolClientMode = False Then
+            If gstrVCName = "VC" Then
+                Call SendSockdata("FrVcSplit:" & pintPointedElementPos)
+            Else
+                Call SendSockdata("FrVcSplit-S:" & pintPointedElementPos)
+            End If
+        End If
+        j = pintPointedElementPos
+        If j < 1 Or j >= MAX_ELEMENT Then
+            Exit Sub
+        End If
+        strCurTime = ConvTimeLong2Str(VideoPlayer.PlayerTimePosition / 10000, 1)
+        If Not (pstrCutTime(j * 2 - 1) < strCurTime And strCurTime < pstrCutTime(j * 2)) Then
+            Exit Sub
+        End If
+
+        For i = MAX_ELEMENT - 1 To j + 1 Step -1
+            lblTrims(i + 1).Text = lblTrims(i).Text
+            pstrCutTime(((i + 1) * 2) - 1) = pstrCutTime(i * 2 - 1)
+            pstrCutTime((i + 1) * 2) = pstrCutTime(i * 2)
+        Next i
+        pstrCutTime((j + 1) * 2 - 1) = strCurTime
+        pstrCutTime((j + 1) * 2) = pstrCutTime(j * 2)
+        pstrCutTime(j * 2) = strCurTime
+        lblTrims(j).Text = pstrCutTime(j * 2 - 1) & vbNewLine & pstrCutTime(j * 2)
+        lblTrims(j + 1).Text = pstrCutTime((j + 1) * 2 - 1) & vbNewLine & pstrCutTime((j + 1) * 2)
+
+        TimeLineDraw()
+        SendCutTime()
+        WriteCutTime(0)
     End Sub
 
     Private Sub WriteElementTitle(ByVal intPos As Integer)

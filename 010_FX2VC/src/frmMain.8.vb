@@ -6,13 +6,6 @@ Partial Public Class frmMain
 
     ' flags and status variables
 
-    Private Delegate Sub ClearElementsInvoker(ByVal no As Integer)
-    Private Delegate Sub CloseMeInvoker()
-    Private Delegate Sub DeleteLineInvoker(ByVal no As Object)
-    Private Delegate Sub DispInfoInvoker(ByVal no As Integer)
-    Private Delegate Sub DispNetworkStatusInvoker(ByVal strWhich As String, ByVal strStatus As String, ByVal col As System.Drawing.Color)
-    Private Delegate Sub InsertLineInvoker(ByVal no As Object)
-    Private Delegate Sub ResetProcInvoker()
     Private Delegate Sub SetElementsInvoker(ByVal no As Integer, ByVal str As String)
 
     Private Sub VideoPlayer_OnFrameProgress(ByVal sender As Object, ByVal e As VidGrab.TOnFrameProgressEventArgs) Handles VideoPlayer.OnFrameProgress

@@ -9,8 +9,6 @@ Imports GrapeCity.Win.Components
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    'Windows フォーム デザイナが必要です。
-    Private components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' The fields ending in 2 (socket, timers, connect, send and alive flags, receive remainder)
@@ -39,7 +37,6 @@ Partial Public Class frmMain
     Friend WithEvents lblDurationTitle As Label
     Friend WithEvents btnInitialVideo As Button
 
-    Private pbolKeyUp As Boolean
     Private pbolClientMode As Boolean
     Private pbolQuit As Boolean
     Private pbolConnect As Boolean
@@ -47,10 +44,7 @@ Partial Public Class frmMain
 
     Private pbolSocketSendComplete As Boolean
     Private pbolSocketSendComplete2 As Boolean
-    Private pbolNetworkExist As Boolean
 
-    Private pbol2ndHalfBonus As Boolean
-    Private pbolChangeSubToMain As Boolean
 
     Private pstrRecvRemain As String
     Private pstrRecvRemain2 As String
@@ -64,14 +58,8 @@ Partial Public Class frmMain
 
     Private pstrCompetitorName As String
 
-    Private pintAliveCount As Integer
-    Private pintAliveCount2 As Integer
 
-    Private pbolRecordingComplete As Boolean
-    Private pbolPlayerOpened As Boolean
-    Private pbolRecordingPaused As Boolean
 
-    Private pbolForceStopByReset As Boolean
 
     ''' <summary>
     ''' Until a start time is stored this holds DateTime.MinValue, so any elapsed time measured from
@@ -79,14 +67,8 @@ Partial Public Class frmMain
     ''' </summary>
     Private pdtRecordStartTime As DateTime
 
-    ''' <summary>
-    ''' This array is also Nothing until it is assigned.
-    ''' </summary>
-    Private pstrCutTime() As String
 
     Private pintCurrent As Integer
-    Private pintLineOld As Integer
-    Private pintDoIndicatePos As Integer
 
     ''' <summary>
     ''' These arrays are declared without bounds and are Nothing until assigned. Indexing one
@@ -115,8 +97,6 @@ Partial Public Class frmMain
     Private Const VC_PAUSE As Integer = 5
     Private Const VC_RESET As Integer = -2
 
-    Private pbolZoom As Boolean
-    Private pdblZoom As Double
 
     Private pintXpos As Integer
     Private pintYpos As Integer
@@ -127,13 +107,11 @@ Partial Public Class frmMain
     Private pintStatus As Integer
 
     Private pintSelectedElementPos As Integer
-    Private pintPrevSelectedElementPos As Integer
     Private pintPointedElementPos As Integer
 
     Private pdblTimeLineScale As Double
     Private plngDuration As Long
     Private plngCurrentPos As Long
-    Private plngPerformGap As Long
 
     Private pdblElePosSt As Double
     Private pdblElePosEd As Double
@@ -142,19 +120,10 @@ Partial Public Class frmMain
 
     Private pbolRepeat As Boolean
 
-    ''' <summary>
-    ''' Both stopwatches are Nothing until created, and calling a member before that throws.
-    ''' </summary>
-    Private pSw As Stopwatch
-    Private pSw1 As Stopwatch
 
     Private plngCurrent As Long
-    Public pstrPanelNameData() As String
-    Public pstrPanelNationData() As String
     Public pintPanelMaxJudge As Integer
 
-    Private pstrTrimKind As String
 
-    Private pintVideoRecRetryCt As Integer
 
 End Class

@@ -83,8 +83,8 @@ Public Class frmSaver
     End Sub
 
     ''' <summary>
-    ''' Relies on Load having filled lblFuncs and lblNames. Each name entry must not be Nothing,
-    ''' since Trim is called on it.
+    ''' Relies on Load having filled lblFuncs and lblNames. A name entry still Nothing (no panel
+    ''' data received yet) counts as empty.
     ''' </summary>
     Public Sub DispPanelData()
         lblCategory.Text = frmMain.pstrCategoryTitle
@@ -108,7 +108,7 @@ Public Class frmSaver
         lblNames(15).Text = frmMain.pstrPanelNameData(15) & " (" & frmMain.pstrPanelNationData(15) & ")"
 
         For c As Integer = 21 To 25
-            If frmMain.pstrPanelNameData(c).Trim() = "" Then
+            If Trim(frmMain.pstrPanelNameData(c)) = "" Then
                 lblFuncs(c).Visible = False
                 lblNames(c).Visible = False
             Else
@@ -121,7 +121,7 @@ Public Class frmSaver
         For c As Integer = 1 To 12
             ' A judge row is shown only if it has a name and its number is within
             ' pintPanelMaxJudge.
-            If frmMain.pstrPanelNameData(c).Trim() = "" Or c > frmMain.pintPanelMaxJudge Then
+            If Trim(frmMain.pstrPanelNameData(c)) = "" Or c > frmMain.pintPanelMaxJudge Then
                 lblFuncs(c).Visible = False
                 lblNames(c).Visible = False
             Else

@@ -158,5 +158,22 @@ namespace GalmeVik.ViewModels
             }
         }
 
+        /// <summary>
+        /// Places the slider at value (0 to 1 of the clip, kept within that range) on a bar
+        /// barWidth pixels wide: the thumb's left edge moves over barWidth - ThumbWidth, the
+        /// progress line reaches value * barWidth.
+        /// </summary>
+        public void SetValue(double value, double barWidth)
+        {
+            if (double.IsNaN(value) || value < 0d)
+                value = 0d;
+            else if (value > 1d)
+                value = 1d;
+
+            SliderValue = value;
+            HPos = value * System.Math.Max(0d, barWidth - ThumbWidth);
+            ProgressPosition = value * barWidth;
+        }
+
     }
 }

@@ -250,7 +250,9 @@ namespace GalmeVik.ViewModels
                 if (this.PlayerVG != null) {
                     if (value != null && value != "") {
                         PlayerVG.PlayerFileName = value;
-                        PlayerVG.OpenPlayer();
+                        if (!PlayerVG.OpenPlayer() && this.OnMediaFailed != null) {
+                            this.OnMediaFailed(this, EventArgs.Empty);
+                        }
                     } else {
                         PlayerVG.PlayerFileName = null;
                     }
@@ -3911,7 +3913,9 @@ namespace GalmeVik.ViewModels
         public delegate void MediaOpenedDelegate(object sender, System.EventArgs e);
         public delegate void PlayerStateChangedDelegate(object sender, TOnPlayerStateChangedEventArgs e);
         public delegate void ImmediateElementDelegate(object sender, ImmediateElementEventArgs e);
+        public delegate void MediaFailedDelegate(object sender, System.EventArgs e);
         public event MediaOpenedDelegate OnMediaOpened;
+        public event MediaFailedDelegate OnMediaFailed;
         public event PlayerStateChangedDelegate OnPlayerStateChanged;
         public event ImmediateElementDelegate OnImmediateElement;
     }

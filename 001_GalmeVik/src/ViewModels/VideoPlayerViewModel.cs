@@ -189,6 +189,7 @@ namespace GalmeVik.ViewModels
             FollowingRequestCommand = new DelegateCommand(FollowingRequest, CanFollowingRequest);
 
             MediaOpenedCommand = new DelegateCommand(MediaOpened, CanMediaOpened);
+            MediaFailedCommand = new DelegateCommand(MediaFailed, CanMediaFailed);
             SourceUpdatedCommand = new DelegateCommand(SourceUpdated, CanSourceUpdated);
             LoadedCommand = new DelegateCommand(Loaded, CanLoaded);
 
@@ -202,6 +203,7 @@ namespace GalmeVik.ViewModels
 
             ThumbSizeChangedCommand = new DelegateCommand(ThumbSizeChanged, CanThumbSizeChanged);
             PlayerSizeChangedCommand = new DelegateCommand(PlayerSizeChanged, CanPlayerSizeChanged);
+            PlayerImageSizeChangedCommand = new DelegateCommand(PlayerImageSizeChanged, CanPlayerImageSizeChanged);
 
             MeasuringHoldChangedCommand = new DelegateCommand(MeasuringHoldChanged, CanMeasuringHoldChanged);
             MeasuringHoldClosedCommand = new DelegateCommand(MeasuringHoldClosed, CanMeasuringHoldClosed);
@@ -282,7 +284,8 @@ namespace GalmeVik.ViewModels
                     if (value != null && value != "")
                     {
                         VgPlayer.PlayerFileName = value;
-                        VgPlayer.OpenPlayer();
+                        if (!VgPlayer.OpenPlayer())
+                            MediaFailedCommand.Execute(VgPlayer);
                     }
                     else
                     {

@@ -1,0 +1,19 @@
+Partial Class frmMainSingle
+    Inherits System.Windows.Forms.Form
+
+    ' Every element button (jumps, +REP/+SEQ/+COMBO, spin types and levels, steps, choreo) shares
+    ' one handler keyed by its Tag.
+    Private Sub frmMainSingle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        TabControl1.DrawMode = TabDrawMode.OwnerDrawFixed
+        WireElementButtons(Me, AddressOf btnElement_Click)
+    End Sub
+
+    Private Sub btnElement_Click(sender As Object, e As EventArgs)
+        PushElement(sender.Tag.ToString)
+        frmMain.btnNext1.Focus()
+    End Sub
+
+    Private Sub TabControl1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControl1.DrawItem
+        DrawTabItem(sender, e)
+    End Sub
+End Class
