@@ -1,6 +1,6 @@
-' Stand-in for the kernel32 private-profile (INI file) functions GetPrivateProfileString,
-' WritePrivateProfileString and GetPrivateProfileInt, in managed code (Mono's marshalling of a
-' Declare string breaks on Japanese text). Parts link this file in place of their Declare lines.
+' Stand-in for the kernel32 private-profile (INI file) functions GetPrivateProfileString and
+' WritePrivateProfileString, in managed code (Mono's marshalling of a Declare string breaks on
+' Japanese text). Parts link this file in place of their Declare lines.
 ' Sections and keys match case-insensitively; a rewrite keeps every other line (comments too).
 ' A file is read as UTF-8 when its bytes are valid UTF-8, else as Shift_JIS (code page 932, the
 ' Japanese system code page), and written back in the encoding it was read in; new files are UTF-8.
@@ -79,27 +79,11 @@ Friend Module PrivateProfile
     End Function
 
     ''' <summary>Copies the key's value (or lpDefault) into lpReturnedString, at most nSize - 1
-    ''' characters, and returns the count. A null section lists the sections, a null key the
-    ''' section's keys, each ended by a null character.</summary>
+    ''' characters, and returns the count.</summary>
     Public Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String,
                                             ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-        Dim result As String
-        If lpAppName Is Nothing OrElse lpKeyName Is Nothing Then
-            Dim enc As Encoding = Nothing
-            Dim lines As List(Of String) = ReadLines(lpFileName, enc)
-            Dim names As New StringBuilder
-            Dim last As Integer
-            Dim first As Integer = If(lpAppName Is Nothing, 0, FindSection(lines, lpAppName, last))
-            If lpAppName Is Nothing Then last = lines.Count
-            For i As Integer = Math.Max(first, 0) To If(first < 0, -1, last - 1)
-                Dim n As String = If(lpAppName Is Nothing, SectionOf(lines(i)), KeyOf(lines(i)))
-                If n IsNot Nothing Then names.Append(n).Append(ChrW(0))
-            Next
-            result = names.ToString()
-        Else
-            result = Lookup(lpAppName, lpKeyName, lpFileName)
-            If result Is Nothing Then result = If(lpDefault, "").TrimEnd()
-        End If
+        Dim result As String = Lookup(lpAppName, lpKeyName, lpFileName)
+        If result Is Nothing Then result = If(lpDefault, "").TrimEnd()
         If nSize <= 0 Then Return 0
         If result.Length > nSize - 1 Then result = result.Substring(0, nSize - 1)
         lpReturnedString.Length = 0
@@ -148,20 +132,6 @@ Friend Module PrivateProfile
             Return 0
         End Try
         Return 1
-    End Function
-
-    ''' <summary>The key's value as a whole number (leading digits; 0 when there are none or it is
-    ''' negative), or nDefault when the key is missing.</summary>
-    Public Function GetPrivateProfileInt(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal nDefault As Integer,
-                                         ByVal lpFileName As String) As Integer
-        Dim v As String = Lookup(lpAppName, lpKeyName, lpFileName)
-        If v Is Nothing Then Return nDefault
-        Dim n As Integer = 0
-        For Each ch As Char In v
-            If ch < "0"c OrElse ch > "9"c Then Exit For
-            n = n * 10 + AscW(ch) - 48
-        Next
-        Return n
     End Function
 
 End Module

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Threading
-
 ' frmMain: start, connection to RS (primary ComnetSocket, backup ComnetSocket2), the receive and
 ' send rings of modWinsock, setup and the element rows.
 Partial Public Class frmMain
@@ -41,10 +39,6 @@ Partial Public Class frmMain
 
         lblStatus = New Label() {lblStatus0, lblStatus1, lblStatus2, lblStatus3, lblStatus4, lblStatus5, lblStatus6,
                                  lblStatus7, lblStatus8, lblStatus9, lblStatus10, lblStatus11, lblStatus12}
-        For wintIndex As Integer = 0 To 25
-            pstrPanelNameData(wintIndex) = ""
-            pstrPanelNationData(wintIndex) = ""
-        Next
 
         CreateElementRows()
 
@@ -62,10 +56,8 @@ Partial Public Class frmMain
         End If
 
         '--socket----------------------------------
-        timSockIn.Interval = 30
         timSockOut.Interval = 30
         timCheckAlive.Interval = 1000
-        timCheckAlive2.Interval = 1000
         timTcpConnect.Interval = 500
         timTcpConnect2.Interval = 500
         timTimer.Interval = 1000
@@ -141,8 +133,9 @@ Partial Public Class frmMain
         SetElementPositionProc(CInt(sender.Tag))
     End Sub
 
-    ' Hosts the element-input form of the category in pnlElements: M/L singles, P pairs, D dance
-    ' (segments 1 and 2 are the pattern dance). Any other category keeps the singles form.
+    ' Hosts the element-input form of the category in pnlElements, filling it (the form's GcResize
+    ' scales its buttons): M/L singles, P pairs, D dance (segments 1 and 2 are the pattern dance).
+    ' Any other category keeps the singles form.
     Private Sub ShowElementsForm()
         Dim frm As Form
         Select Case gstrCategory
@@ -163,7 +156,7 @@ Partial Public Class frmMain
         If frm.Parent IsNot pnlElements Then
             frm.TopLevel = False
             frm.FormBorderStyle = FormBorderStyle.None
-            frm.Location = New Point(0, 0)
+            frm.Dock = DockStyle.Fill
             pnlElements.Controls.Add(frm)
         End If
         frm.Show()
@@ -180,7 +173,6 @@ Partial Public Class frmMain
         ShowElementsForm()
         pnlFallInElement.Visible = (gstrCategory = "D")
         pnlPcBase1.Enabled = True
-        lblElementNum.Text = MAX_ELEMENT & " Elements"
     End Sub
 
     ' Back to an empty sheet for the next skater.

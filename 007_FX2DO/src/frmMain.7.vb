@@ -68,9 +68,9 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Marks and clear"
-    ' q < << e ! V * on the last element of the line (Tag of the button); the same mark again takes
-    ' it off. q, < and << replace each other, as do e and !. e is only for flip and lutz, V only for
-    ' spins.
+    ' q < << e ! V * (Tag of the button) on the last element of the line, before its ending
+    ' (+REP/+SEQ/+COMBO); the same mark again takes it off. q, < and << replace each other, as do e
+    ' and !. e is only for flip and lutz, V only for spins.
     Private Sub btnCtrlMark_Click(sender As Object, e As EventArgs) Handles btnCtrlQuarter.Click, btnCtrlUnder.Click, btnCtrlDown.Click, btnCtrlEdge.Click, btnCtrlAttention.Click, btnCtrlVforSpin.Click, btnCtrlAsterisk.Click
         Dim strMark As String
         Select Case sender.Tag.ToString
@@ -82,7 +82,8 @@ Partial Public Class frmMain
             Case "v" : strMark = "V"
             Case Else : strMark = "*"
         End Select
-        Dim strParts() As String = Split(txtElement.Text, "+")
+        Dim strEnding As String = LineEnding(txtElement.Text)
+        Dim strParts() As String = Split(txtElement.Text.Substring(0, txtElement.Text.Length - strEnding.Length), "+")
         Dim strLast As String = strParts(strParts.Length - 1)
         If strLast = "" Then Exit Sub
         Dim strBase As String = strLast.TrimEnd("q"c, "<"c, "e"c, "!"c, "*"c, "V"c)
@@ -105,7 +106,7 @@ Partial Public Class frmMain
         Next
         If strOld <> strMark Then strMarks &= strMark
         strParts(strParts.Length - 1) = strBase & strMarks
-        txtElement.Text = Join(strParts, "+")
+        txtElement.Text = Join(strParts, "+") & strEnding
         WriteOpeLog("Click " & sender.Tag.ToString)
     End Sub
 

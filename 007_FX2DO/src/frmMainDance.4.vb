@@ -163,7 +163,7 @@ Partial Public Class frmMainDance
     ''' This handler only runs when the TabControl's DrawMode is owner-draw. The selected tab is
     ''' drawn white on blue, and the others black on white.
     ''' </summary>
-    Private Sub TabControl1_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
+    Friend Sub TabControl1_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
         Dim tabCon As TabControl = CType(sender, TabControl) 'タブコントロールを取得する
         Dim itemText As String = tabCon.TabPages(e.Index).Text 'タブの名前を取得する
         '選択されているか調べる

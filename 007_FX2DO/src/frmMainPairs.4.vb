@@ -2,11 +2,9 @@ Partial Public Class frmMainPairs
     Inherits System.Windows.Forms.Form
 
     ' Every element button (jumps, throws, twists, lifts, death spirals, spins, pair spins, pivot,
-    ' steps, choreo) shares one handler keyed by its Tag. The Twists page is created by the
-    ' designer but was never put into the tab control.
+    ' steps, choreo) shares one handler keyed by its Tag.
     Private Sub frmMainPairs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TabControl1.DrawMode = TabDrawMode.OwnerDrawFixed
-        If Not TabControl1.TabPages.Contains(TabPage6) Then TabControl1.TabPages.Add(TabPage6)
         WireElementButtons(Me, AddressOf btnElement_Click)
     End Sub
 
@@ -15,7 +13,8 @@ Partial Public Class frmMainPairs
         frmMain.btnNext1.Focus()
     End Sub
 
+    ' The tabs are drawn as on the dance form.
     Private Sub TabControl1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControl1.DrawItem
-        DrawTabItem(sender, e)
+        frmMainDance.TabControl1_DrawItem(sender, e)
     End Sub
 End Class

@@ -13,7 +13,8 @@ Partial Class frmMainSingle
         frmMain.btnNext1.Focus()
     End Sub
 
+    ' The tabs are drawn as on the dance form.
     Private Sub TabControl1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControl1.DrawItem
-        DrawTabItem(sender, e)
+        frmMainDance.TabControl1_DrawItem(sender, e)
     End Sub
 End Class

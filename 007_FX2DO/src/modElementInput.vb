@@ -1,21 +1,19 @@
 ' What an element button of the singles and pairs input forms writes into frmMain.txtElement
-' (the button's Tag), and the owner-drawn tabs of those forms.
+' (the button's Tag).
 Module modElementInput
 
-    ' Tags: "+REP"/"+SEQ"/"+COMBO" end a jump line; "O_x"/"C_x"/"F_x" are spin types (x replaces
-    ' the type of the spin on the line, its level kept); "2p"/"3p" the positions of a combination
-    ' spin; a spin level ("CSp3") keeps the line's spin type; a jump after a jump makes a
-    ' combination ("3Lz+3T"); any other element (throw, twist, lift, death spiral, pair spin, pivot,
-    ' step, choreo) stands alone. CheckPushedNext moves to the next row when the element is of
-    ' another kind than the row's.
+    ' Tags: "+REP"/"+SEQ"/"+COMBO" end a jump line (a jump pressed after one takes its place, as
+    ' a lift takes the place of "+COMBO" on the dance form); "O_x"/"C_x"/"F_x" are spin types (x
+    ' replaces the type of the spin on the line, its level kept); "2p"/"3p" the positions of a
+    ' combination spin; a spin level ("CSp3") keeps the line's spin type; a jump after a jump makes
+    ' a combination ("3Lz+3T"); any other element (throw, twist, lift, death spiral, pair spin,
+    ' pivot, step, choreo) stands alone. CheckPushedNext moves to the next row when the element is
+    ' of another kind than the row's.
     Public Sub PushElement(ByVal strTag As String)
         Dim strNow As String = frmMain.txtElement.Text
         If strTag.StartsWith("+") Then
             If strNow = "" Then Exit Sub
-            Dim strOld As String = ""
-            For Each s As String In New String() {"+REP", "+SEQ", "+COMBO"}
-                If strNow.EndsWith(s) Then strOld = s
-            Next
+            Dim strOld As String = LineEnding(strNow)
             strNow = strNow.Substring(0, strNow.Length - strOld.Length)
             frmMain.txtElement.Text = If(strOld = strTag, strNow, strNow & strTag)
         ElseIf strTag.Length > 2 AndAlso strTag.Substring(1, 1) = "_" Then
@@ -38,8 +36,10 @@ Module modElementInput
             frmMain.txtElement.Text = strNow.TrimEnd("B"c, "1"c, "2"c, "3"c, "4"c) & strTag.Substring(strTag.Length - 1)
         ElseIf IsJump(strTag) Then
             CheckPushedNext(strTag)
-            If IsJump(frmMain.txtElement.Text) Then
-                frmMain.txtElement.Text &= "+" & strTag
+            Dim strJumps As String = frmMain.txtElement.Text
+            strJumps = strJumps.Substring(0, strJumps.Length - LineEnding(strJumps).Length)
+            If IsJump(strJumps) Then
+                frmMain.txtElement.Text = strJumps & "+" & strTag
             Else
                 frmMain.txtElement.Text = strTag
             End If
@@ -49,24 +49,19 @@ Module modElementInput
         End If
     End Sub
 
-    ' What follows the spin type: the positions of a combination spin and the level ("3p4").
+    ' What follows the spin type: the positions of a combination spin, the level and marks ("3p4").
     Private Function SpinRest(strSpin As String) As String
-        Dim strLevel As String = StripSpinWithLevel(strSpin).Substring(StripSpin(strSpin).Length)
-        Dim i As Integer = strSpin.IndexOf("CoSp")
-        If i >= 0 AndAlso strSpin.Substring(i + 4).Contains("p") Then
-            Return strSpin.Substring(i + 4, 2) & strLevel
-        End If
-        Return strLevel
+        Dim strType As String = StripSpin(strSpin)
+        Return strSpin.Substring(strSpin.IndexOf(strType) + strType.Length)
     End Function
 
-    ' Owner-drawn tab headers: the selected tab white on blue, the others black on white.
-    Public Sub DrawTabItem(sender As Object, e As DrawItemEventArgs)
-        Dim tabCon As TabControl = CType(sender, TabControl)
-        Dim selected As Boolean = (e.State And DrawItemState.Selected) = DrawItemState.Selected
-        Dim sf As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
-        e.Graphics.FillRectangle(If(selected, Brushes.Blue, Brushes.White), e.Bounds)
-        e.Graphics.DrawString(tabCon.TabPages(e.Index).Text, e.Font, If(selected, Brushes.White, Brushes.Black), e.Bounds, sf)
-    End Sub
+    ' The ending ("+REP", "+SEQ" or "+COMBO") that closes a jump line, or "".
+    Public Function LineEnding(strLine As String) As String
+        For Each s As String In New String() {"+REP", "+SEQ", "+COMBO"}
+            If strLine.EndsWith(s) Then Return s
+        Next
+        Return ""
+    End Function
 
     ' The element buttons (named btn..., with a Tag) of an input form, for its shared handler.
     Public Sub WireElementButtons(parent As Control, handler As EventHandler)

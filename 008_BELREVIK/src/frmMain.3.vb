@@ -12,12 +12,9 @@ Partial Public Class frmMain
 
     ''' <summary>EWX flags for ExitWindowsEx; bit values, combined with Or.</summary>
     Public Enum ExitWindows As Integer
-        LogOff = 0
-        ShutDown = 1
         Reboot = 2
         Force = 4
         PowerOff = 8
-        ForceIfHung = 16
     End Enum
 
     ''' <summary>TOKEN_PRIVILEGES with one LUID_AND_ATTRIBUTES entry (4 + 8 + 4 bytes).</summary>
@@ -228,23 +225,21 @@ Partial Public Class frmMain
     ''' time measurement (video) and the second-half banner.
     ''' </summary>
     Private Sub CreateAdditionalControls()
-        pnlAddController = New Panel With {.Location = New Point(btnDed.Left, pnlStatusBase.Top - 2), .Size = New Size(400, 0), .Visible = False}
-        btnLiftTimeViolation = New Button With {.Text = "Lift Time", .Location = btnHelp.Location, .Size = New Size(btnSend.Width, 40),
+        btnLiftTimeViolation = New Button With {.Text = "Lift Time", .Location = New Point(pnlSendBase.Left, pnlSendBase.Top - 44), .Size = New Size(btnSend.Width, 40),
                                                 .BackColor = Color.DimGray, .ForeColor = Color.White, .Visible = False}
         btnMeasurementProgramTime = New Button With {.Text = "Measure", .Location = New Point(lblTimeTitle.Left, lblTimeTitle.Bottom + 4),
                                                      .Size = New Size(lblTimeTitle.Width, 30), .BackColor = Color.DimGray, .ForeColor = Color.White, .Visible = False}
-        btnLiftTimeViolation.Location = New Point(pnlSendBase.Left, pnlSendBase.Top - 44)
         AddHandler btnLiftTimeViolation.Click, AddressOf btnLiftTimeViolation_Click
         AddHandler btnMeasurementProgramTime.Click, AddressOf btnMeasurementProgramTime_Click
         pnlSecondHalf = New Panel With {.Bounds = pnlVideo.Bounds, .Visible = False}
         lblSecondHalf = New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
         pnlSecondHalf.Controls.Add(lblSecondHalf)
-        Me.Controls.AddRange(New Control() {pnlAddController, btnLiftTimeViolation, btnMeasurementProgramTime, pnlSecondHalf})
+        Me.Controls.AddRange(New Control() {btnLiftTimeViolation, btnMeasurementProgramTime, pnlSecondHalf})
         pnlSecondHalf.BringToFront()
 
         ' The banner flashes every SecondHalfInterval ms for SecondHalfViewTime seconds; the
         ' timer runs on a pool thread, so each tick is marshalled onto the UI thread.
-        timSecondHalf = New System.Timers.Timer(Math.Max(100, CInt(Val(gstrSecondHalfInterval))))
+        timSecondHalf = New System.Timers.Timer(CInt(Val(gstrSecondHalfInterval)))
         AddHandler timSecondHalf.Elapsed, Sub() If Me.IsHandleCreated Then Me.BeginInvoke(New MethodInvoker(AddressOf SecondHalfTick))
     End Sub
 
@@ -257,7 +252,7 @@ Partial Public Class frmMain
         End If
         If pintSecondHalfTimerCounter = 1 Then
             lblSecondHalf.Text = gstrSecondHalfText & " " & pstrSecondHalfStartNum
-            lblSecondHalf.Font = New Font("Arial", Math.Max(8, CSng(Val(gstrSecondHalfFontSize))), FontStyle.Bold)
+            lblSecondHalf.Font = New Font("Arial", CSng(Val(gstrSecondHalfFontSize)), FontStyle.Bold)
             lblSecondHalf.ForeColor = gclsColors.SecondHalfForeColor
             lblSecondHalf.BackColor = gclsColors.SecondHalfBackColor
             pnlSecondHalf.Visible = True
@@ -321,7 +316,6 @@ Partial Public Class frmMain
         End Select
         If gstrBackUpMode = "true" Then gstrPrevFunction &= " (Backup)"
         lblJudge.Text = gstrPrevFunction
-        pbolInitFlag = True
         pbolJudgeTimerPriority = False
         lblTime.Text = ""
         lblTimer.Text = ""
@@ -345,10 +339,6 @@ Partial Public Class frmMain
         Dim S As Integer = CInt(strPC(2))
         pnlPcBase(S).Visible = (CInt(strPC(3)) = 1)
         btnPcTitle(S).Text = Trim(strPC(5))
-        pintPcMax = 0
-        For i As Integer = 1 To 5
-            If pnlPcBase(i).Visible Then pintPcMax = i
-        Next
         AllInputDone()
     End Sub
 
@@ -488,12 +478,17 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub ClearElements(ByVal intPos As Integer)
-        If intPos < 1 Or intPos > MAX_ELEMENT Then Return
+    ''' <summary>Row intPos empty: no element, marks, GOE or additional mark.</summary>
+    Private Sub ClearRow(ByVal intPos As Integer)
         gintInfo(intPos) = 0
         SetElementRow(intPos, "")
         ResetGOE(intPos)
         lblAddInfo(intPos).Visible = False
+    End Sub
+
+    Private Sub ClearElements(ByVal intPos As Integer)
+        If intPos < 1 Or intPos > MAX_ELEMENT Then Return
+        ClearRow(intPos)
         WriteElementTitle(intPos)
         WriteGOETitle(intPos)
         AllInputDone()
@@ -505,13 +500,9 @@ Partial Public Class frmMain
         For i As Integer = MAX_ELEMENT - 1 To intPos Step -1
             CopyRow(i, i + 1)
         Next
-        gintInfo(intPos) = 0
-        SetElementRow(intPos, "")
+        ClearRow(intPos)
         ShowRow(intPos, True)
-        ResetGOE(intPos)
-        lblAddInfo(intPos).Visible = False
         SaveAllRows()
-        DispStatusLine(ST_INSERT_ELEMENTS)
     End Sub
 
     ''' <summary>Rows after intPos move up one place; the last row is cleared.</summary>
@@ -520,12 +511,8 @@ Partial Public Class frmMain
         For i As Integer = intPos + 1 To MAX_ELEMENT
             CopyRow(i, i - 1)
         Next
-        gintInfo(MAX_ELEMENT) = 0
-        SetElementRow(MAX_ELEMENT, "")
-        ResetGOE(MAX_ELEMENT)
-        lblAddInfo(MAX_ELEMENT).Visible = False
+        ClearRow(MAX_ELEMENT)
         SaveAllRows()
-        DispStatusLine(ST_DELETE_ELEMENTS)
     End Sub
 
     Private Sub CopyRow(ByVal intFrom As Integer, ByVal intTo As Integer)
@@ -559,10 +546,7 @@ Partial Public Class frmMain
 
     Private Sub ResetElementsGoePcsDeduction()
         For i As Integer = 1 To MAX_ELEMENT
-            gintInfo(i) = 0
-            SetElementRow(i, "")
-            ResetGOE(i)
-            lblAddInfo(i).Visible = False
+            ClearRow(i)
         Next
         For i As Integer = 1 To 5
             lblPcPoints(i).Text = "0.00"
@@ -599,7 +583,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SetBackupLiftTimeOver(ByVal strcmd() As String)
-        ' danceliftovertime:<no>:<time>; a ">" in the time marks the lift as over time.
+        ' danceliftovertime:<no>:<element>; a ">" in the element marks the lift as over time.
         Dim intNo As Integer = CInt(strcmd(1))
         SetInfoStatus(intNo, INFO_LIFT_TIMEOVER, InStr(1, strcmd(2), ">") > 0)
         SetInfo(intNo)
@@ -610,9 +594,12 @@ Partial Public Class frmMain
         Dim bolOver As Boolean = (gintInfo(gintCurrentElePos) And INFO_LIFT_TIMEOVER) = 0
         SetInfoStatus(gintCurrentElePos, INFO_LIFT_TIMEOVER, bolOver)
         SetInfo(gintCurrentElePos)
-        Dim strLine As String = "DanceLiftOverTime:" & gintCurrentElePos & ":" & If(bolOver, ">", "")
-        SockOutBufferWrite(gclsInitRS.AddCmdIdentificationCode(strLine))
-        SockOutBufferWrite2(gclsInitRS.AddCmdIdentificationCode(strLine))
+        ' The element goes with it, marked ">" when over time, as the CIS shows it in the
+        ' performed-element column (SetLiftTimeOver) and a backup reads the mark.
+        Dim strElement As String = Replace(pstrOrgElements(gintCurrentElePos), ">", "") & If(bolOver, ">", "")
+        Dim strLine As String = gclsInitRS.AddCmdIdentificationCode("DanceLiftOverTime:" & gintCurrentElePos & ":" & strElement)
+        SockOutBufferWrite(strLine)
+        SockOutBufferWrite2(strLine)
     End Sub
 
     Private Sub ElementRow_Click(sender As Object, e As EventArgs)
@@ -739,7 +726,7 @@ Partial Public Class frmMain
 
     Private Sub SetBackUpGOEAndPCS(ByVal strcmd() As String)
         ' A backup terminal mirrors the marks its primary sends (frjsallmarks, same layout).
-        If gstrBackUpMode <> "true" OrElse strcmd.Length < 24 OrElse Not CheckJudgeNumberBackUp(strcmd(1), pstrJudgeID) Then Return
+        If gstrBackUpMode <> "true" OrElse Not CheckJudgeNumberBackUp(strcmd(1), pstrJudgeID) Then Return
         For i As Integer = 1 To 16
             If Trim(strcmd(i + 2)) <> "" Then SetGOEOnly(i, strcmd(i + 2)) Else ResetGOE(i)
         Next
@@ -796,12 +783,10 @@ Partial Public Class frmMain
                 btnHelp.Enabled = True
                 lblMessage.Text = gclsMessage.Message
                 EnableAuthorizedMessage(True)
-                DispStatusLine(ST_DECIDE_ELEMENTS)
             Case STS_CANCEL_AUTHORIZED
                 gclsMessage.Authorized = False
                 btnHelp.Enabled = False
                 EnableAuthorizedMessage(False)
-                DispStatusLine(ST_CANCEL_AUTHORIZED)
             Case STS_HURRY_UP
                 SetHurryUp(True)
             Case STS_CANCEL_HURRY_UP
@@ -812,10 +797,6 @@ Partial Public Class frmMain
         Else
             plngStatus = plngStatus And Not (2 ^ (intStatus - 3))
         End If
-    End Sub
-
-    Private Sub DispStatusLine(ByVal intStatus As Integer)
-        gLogger.WriteAppLog("Status " & intStatus & ".", gclsInitRS.IdentificationCode)
     End Sub
 
     Private Sub SetHurryUp(ByVal bolOn As Boolean)
@@ -883,12 +864,12 @@ Partial Public Class frmMain
 
     Private Sub ChangeCover(ByVal strcmd() As String)
         ' FrRsToAllCover:<to>:<1 on / 0 off>
-        If strcmd.Length >= 3 AndAlso YesOrNoCommand(strcmd(1), pstrJudgeID) Then Saver(CInt(Val(strcmd(2))))
+        If YesOrNoCommand(strcmd(1), pstrJudgeID) Then Saver(CInt(Val(strcmd(2))))
     End Sub
 
     Private Sub ChangeVideoIP(ByVal strcmd() As String)
         ' changevideoipfor:<to>:<camera address>; the stream path keeps its scheme and path.
-        If strcmd.Length < 3 OrElse Not YesOrNoCommand(strcmd(1), pstrJudgeID) Then Return
+        If Not YesOrNoCommand(strcmd(1), pstrJudgeID) Then Return
         Dim builder As New UriBuilder(gstrVideoStreamPath)
         builder.Host = Trim(strcmd(2))
         gstrVideoStreamPath = builder.Uri.ToString
@@ -923,10 +904,7 @@ Partial Public Class frmMain
     ''' <summary>Empties the screen: rows, GOEs, PCs, deductions, messages and the SEND state.</summary>
     Private Sub ClearSheet()
         For i As Integer = 1 To MAX_ELEMENT
-            gintInfo(i) = 0
-            SetElementRow(i, "")
-            ResetGOE(i)
-            lblAddInfo(i).Visible = False
+            ClearRow(i)
         Next
         For i As Integer = 1 To 5
             lblPcPoints(i).Text = "0.00"
@@ -957,24 +935,24 @@ Partial Public Class frmMain
 
 #Region "Sockets"
     Private Sub timTcpConnect_Tick(sender As Object, e As EventArgs) Handles timTcpConnect.Tick
-        timTcpConnect.Enabled = False
-        Connect(ComnetSocket, gstrIP, CInt(gstrPort), "Socket1")
+        Connect(ComnetSocket, timTcpConnect, gstrIP, "Socket1")
     End Sub
 
     Private Sub timTcpConnect2_Tick(sender As Object, e As EventArgs) Handles timTcpConnect2.Tick
-        timTcpConnect2.Enabled = False
-        Connect(ComnetSocket2, gstrIP2, CInt(gstrPort), "Socket2")
+        Connect(ComnetSocket2, timTcpConnect2, gstrIP2, "Socket2")
     End Sub
 
-    Private Sub Connect(ByVal sock As ComnetSocket.ComnetSocket, ByVal host As String, ByVal port As Integer, ByVal strName As String)
+    ''' <summary>One connect attempt on the RS port; the link's timer tries again if it throws.</summary>
+    Private Sub Connect(ByVal sock As ComnetSocket.ComnetSocket, ByVal timConnect As System.Windows.Forms.Timer, ByVal host As String, ByVal strName As String)
+        timConnect.Enabled = False
         gLogger.WriteAppLog(strName & " is going to be connected.", gclsInitRS.IdentificationCode)
         Try
-            sock.RemotePort = port
+            sock.RemotePort = CInt(gstrPort)
             sock.RemoteIP = host
             sock.Connect()
         Catch ex As Exception
             gLogger.WriteWarnLog(strName & " connection Error." & ex.Message, gclsInitRS.IdentificationCode)
-            If sock Is ComnetSocket Then timTcpConnect.Enabled = True Else timTcpConnect2.Enabled = True
+            timConnect.Enabled = True
         End Try
     End Sub
 
@@ -999,29 +977,17 @@ Partial Public Class frmMain
         timTcpConnect.Enabled = False
         DispNetworkStatus("Primary", Color.Blue, "P-Network: Connected.")
         pbolConnect = True
-        pbolNetworkExist = True
         pintAliveCount = 0
         timAliveCheck.Enabled = True
         gLogger.WriteSocketLog("Socket1, EVENT, Connected", gclsInitRS.IdentificationCode)
     End Sub
 
     Private Sub ComnetSocket_Closed(ByVal sender As Object, ByVal disc_state As Integer) Handles ComnetSocket.Closed
-        pbolConnect = False
-        If pbolQuit Then Exit Sub
-        DispNetworkStatus("Primary", Color.Black, "P-Network: Closed.")
-        timTcpConnect.Enabled = True
-        timAliveCheck.Enabled = False
-        gLogger.WriteSocketLog("Socket1, EVENT, Closed", gclsInitRS.IdentificationCode)
+        LinkDown(ComnetSocket, pbolConnect, timTcpConnect, timAliveCheck, False, "Primary", Color.Black, "P-Network: Closed.", "Socket1, EVENT, Closed")
     End Sub
 
     Private Sub ComnetSocket_Error(ByVal sender As Object, ByVal err_msg As String) Handles ComnetSocket.Error
-        If pbolQuit Then Exit Sub
-        DispNetworkStatus("Primary", Color.Red, "P-Network: Error.")
-        pbolConnect = False
-        ComnetSocket.Close()
-        timTcpConnect.Enabled = True
-        timAliveCheck.Enabled = False
-        gLogger.WriteSocketLog("Socket1, EVENT, Error, " & err_msg, gclsInitRS.IdentificationCode)
+        LinkDown(ComnetSocket, pbolConnect, timTcpConnect, timAliveCheck, True, "Primary", Color.Red, "P-Network: Error.", "Socket1, EVENT, Error, " & err_msg)
     End Sub
 
     Private Sub ComnetSocket_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As Integer) Handles ComnetSocket.DataArrival
@@ -1046,21 +1012,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ComnetSocket2_Closed(ByVal sender As Object, ByVal disc_state As Integer) Handles ComnetSocket2.Closed
-        pbolConnect2 = False
-        If pbolQuit Then Exit Sub
-        DispNetworkStatus("Backup", Color.Black, "B-Network: Closed.")
-        timTcpConnect2.Enabled = True
-        timAliveCheck2.Enabled = False
+        LinkDown(ComnetSocket2, pbolConnect2, timTcpConnect2, timAliveCheck2, False, "Backup", Color.Black, "B-Network: Closed.", "Socket2, EVENT, Closed")
     End Sub
 
     Private Sub ComnetSocket2_Error(ByVal sender As Object, ByVal err_msg As String) Handles ComnetSocket2.Error
-        If pbolQuit Then Exit Sub
-        DispNetworkStatus("Backup", Color.Red, "B-Network: Error.")
-        pbolConnect2 = False
-        ComnetSocket2.Close()
-        timTcpConnect2.Enabled = True
-        timAliveCheck2.Enabled = False
-        gLogger.WriteSocketLog("Socket2, EVENT, Error, " & err_msg, gclsInitRS.IdentificationCode)
+        LinkDown(ComnetSocket2, pbolConnect2, timTcpConnect2, timAliveCheck2, True, "Backup", Color.Red, "B-Network: Error.", "Socket2, EVENT, Error, " & err_msg)
     End Sub
 
     Private Sub ComnetSocket2_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As Integer) Handles ComnetSocket2.DataArrival
@@ -1069,6 +1025,22 @@ Partial Public Class frmMain
 
     Private Sub ComnetSocket2_SendComplete(ByVal sender As Object, ByVal send_bytes As Integer) Handles ComnetSocket2.SendComplete
         pbolSockSendComplete2 = True
+    End Sub
+
+    ''' <summary>
+    ''' A link that closed or failed (bolClose: the socket is closed too) is marked down and shown,
+    ''' and its connect timer tries again.
+    ''' </summary>
+    Private Sub LinkDown(ByVal sock As ComnetSocket.ComnetSocket, ByRef bolConnect As Boolean, ByVal timConnect As System.Windows.Forms.Timer,
+                         ByVal timAlive As System.Windows.Forms.Timer, ByVal bolClose As Boolean, ByVal strWhich As String,
+                         ByVal col As Color, ByVal strStatus As String, ByVal strLog As String)
+        bolConnect = False
+        If pbolQuit Then Exit Sub
+        DispNetworkStatus(strWhich, col, strStatus)
+        If bolClose Then sock.Close()
+        timConnect.Enabled = True
+        timAlive.Enabled = False
+        gLogger.WriteSocketLog(strLog, gclsInitRS.IdentificationCode)
     End Sub
 
     ''' <summary>
@@ -1100,68 +1072,58 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub timSockIn_Tick(sender As Object, e As EventArgs) Handles timSockIn.Tick
-        Dim strSockRecv As String = ""
-        Do While gintSockInReadCt <> gintSockInDoneCt
-            gintSockInDoneCt += 1
-            If gintSockInDoneCt > SOCK_MAX_BUF Then gintSockInDoneCt = 1
-            Try
-                strSockRecv = gstrSockIn(gintSockInDoneCt)
-                If Not pbolChangeBackupToMain Then AnalizeData(strSockRecv)
-            Catch ex As Exception
-                gLogger.WriteWarnLog("An exception occurring when Socket1 Data (" & strSockRecv & ") is analized. " & vbCrLf &
-                                     Replace(ex.Message, vbCr, "") & vbCrLf & ex.StackTrace, gclsInitRS.IdentificationCode)
-            End Try
-            If pbolQuit Then Return
-        Loop
-        Do While gintSockInReadCt2 <> gintSockInDoneCt2
-            gintSockInDoneCt2 += 1
-            If gintSockInDoneCt2 > SOCK_MAX_BUF Then gintSockInDoneCt2 = 1
-            Try
-                strSockRecv = gstrSockIn2(gintSockInDoneCt2)
-                If pbolChangeBackupToMain Then AnalizeData(strSockRecv) Else AnalizeData2(strSockRecv)
-            Catch ex As Exception
-                gLogger.WriteWarnLog("An exception occurring when Socket2 Data (" & strSockRecv & ") is analized. " & vbCrLf &
-                                     Replace(ex.Message, vbCr, "") & vbCrLf & ex.StackTrace, gclsInitRS.IdentificationCode)
-            End Try
-            If pbolQuit Then Return
-        Loop
+        ' Once the backup RS has become the main route, its lines are the ones analysed.
+        Drain(gintSockInDoneCt, gintSockInReadCt, gstrSockIn, "Socket1",
+              Sub(s) If Not pbolChangeBackupToMain Then AnalizeData(s))
+        Drain(gintSockInDoneCt2, gintSockInReadCt2, gstrSockIn2, "Socket2",
+              Sub(s) If pbolChangeBackupToMain Then AnalizeData(s) Else AnalizeData2(s))
     End Sub
 
     Private Sub timSockOut_Tick(sender As Object, e As EventArgs) Handles timSockOut.Tick
-        Do While gintSockOutWriteCt <> gintSockOutDoneCt
-            gintSockOutDoneCt += 1
-            If gintSockOutDoneCt > SOCK_MAX_BUF Then gintSockOutDoneCt = 1
-            SendSockData(ComnetSocket, pbolConnect, gstrSockOut(gintSockOutDoneCt), "Socket1")
-        Loop
-        Do While gintSockOutWriteCt2 <> gintSockOutDoneCt2
-            gintSockOutDoneCt2 += 1
-            If gintSockOutDoneCt2 > SOCK_MAX_BUF Then gintSockOutDoneCt2 = 1
-            SendSockData(ComnetSocket2, pbolConnect2, gstrSockOut2(gintSockOutDoneCt2), "Socket2")
+        Drain(gintSockOutDoneCt, gintSockOutWriteCt, gstrSockOut, "Socket1", Sub(s) SendSockData(ComnetSocket, pbolConnect, s, "Socket1"))
+        Drain(gintSockOutDoneCt2, gintSockOutWriteCt2, gstrSockOut2, "Socket2", Sub(s) SendSockData(ComnetSocket2, pbolConnect2, s, "Socket2"))
+    End Sub
+
+    ''' <summary>
+    ''' Hands each line of a ring (slots 1 to SOCK_MAX_BUF) after intDone, up to intLast, to
+    ''' handle; a line that throws is logged and skipped. Stops once the screen is quitting.
+    ''' </summary>
+    Private Sub Drain(ByRef intDone As Integer, ByRef intLast As Integer, ByVal strRing() As String, ByVal strName As String, ByVal handle As Action(Of String))
+        Do While intLast <> intDone
+            intDone += 1
+            If intDone > SOCK_MAX_BUF Then intDone = 1
+            Try
+                handle(strRing(intDone))
+            Catch ex As Exception
+                gLogger.WriteWarnLog("An exception occurring when " & strName & " Data (" & strRing(intDone) & ") is handled. " & vbCrLf &
+                                     Replace(ex.Message, vbCr, "") & vbCrLf & ex.StackTrace, gclsInitRS.IdentificationCode)
+            End Try
+            If pbolQuit Then Return
         Loop
     End Sub
 
     Private Sub timAliveCheck_Tick(sender As Object, e As EventArgs) Handles timAliveCheck.Tick
-        ' RS sends time every few seconds; eleven silent ticks close the link and reconnect.
-        pintAliveCount += 1
-        If pintAliveCount > 10 Then
-            gLogger.WriteWarnLog("No alive for 10s from PRS.", gclsInitRS.IdentificationCode)
-            pintAliveCount = 0
-            ComnetSocket.Close()
-            pbolConnect = False
-            timAliveCheck.Enabled = False
-            timTcpConnect.Enabled = True
-        End If
+        AliveTick(pintAliveCount, ComnetSocket, pbolConnect, timAliveCheck, timTcpConnect, "PRS")
     End Sub
 
     Private Sub timAliveCheck2_Tick(sender As Object, e As EventArgs) Handles timAliveCheck2.Tick
-        pintAliveCount2 += 1
-        If pintAliveCount2 > 10 Then
-            gLogger.WriteWarnLog("No alive for 10s from BRS.", gclsInitRS.IdentificationCode)
-            pintAliveCount2 = 0
-            ComnetSocket2.Close()
-            pbolConnect2 = False
-            timAliveCheck2.Enabled = False
-            timTcpConnect2.Enabled = True
+        AliveTick(pintAliveCount2, ComnetSocket2, pbolConnect2, timAliveCheck2, timTcpConnect2, "BRS")
+    End Sub
+
+    ''' <summary>
+    ''' RS sends time every few seconds; eleven silent ticks close the link, and its connect timer
+    ''' tries again.
+    ''' </summary>
+    Private Sub AliveTick(ByRef intCount As Integer, ByVal sock As ComnetSocket.ComnetSocket, ByRef bolConnect As Boolean,
+                          ByVal timAlive As System.Windows.Forms.Timer, ByVal timConnect As System.Windows.Forms.Timer, ByVal strRS As String)
+        intCount += 1
+        If intCount > 10 Then
+            gLogger.WriteWarnLog("No alive for 10s from " & strRS & ".", gclsInitRS.IdentificationCode)
+            intCount = 0
+            sock.Close()
+            bolConnect = False
+            timAlive.Enabled = False
+            timConnect.Enabled = True
         End If
     End Sub
 

@@ -19,8 +19,6 @@ Partial Public Class frmMainCis
         pintAliveCount = 0
 
         Select Case strCmd(0).ToLower
-            Case "alive"
-                pintAliveCount = 0
             Case "time"
                 lblTime.Text = Trim(Replace(strCmd(1), ".", ":"))
             Case "timer", "totaltime"
@@ -68,13 +66,6 @@ Partial Public Class frmMainCis
                 SetResults(strCmd)
             Case "teamrank"
                 setTeamRank(strCmd)
-            Case "score"
-                ' score:<TES>:<PCS>:<deductions>:<PC1>..<PC5>:<segment>:<SB>:<rank>:<total>:<SB>:<rank>
-                Dim lbls() As Label = {lblTesPoint, lblPcsPoint, lblDedPoint, lblPc1Point, lblPc2Point, lblPc3Point, lblPc4Point, lblPc5Point,
-                                       lblSegmentPoint, lblSegmentSB, lblSegmentRank, lblCombinedPoint, lblCombinedSB, lblCombinedRank}
-                For i As Integer = 0 To Math.Min(lbls.Length, strCmd.Length - 1) - 1
-                    lbls(i).Text = Trim(strCmd(i + 1))
-                Next
             Case "tojspc"
                 If YesOrNoCommand(strCmd(1), pstrCisID) Then SetPc(strCmd)
             Case "elements", "elements-s", "revise"

@@ -519,7 +519,7 @@ Partial Public Class frmMain
             End If
         End If
         j = pintPointedElementPos
-        If j < 1 Or j >= MAX_ELEMENT Then
+        If j >= MAX_ELEMENT Then
             Exit Sub
         End If
         strCurTime = ConvTimeLong2Str(VideoPlayer.PlayerTimePosition / 10000, 1)

@@ -11,8 +11,6 @@ Public Class frmStart
     End Function
     ''' <summary>Win32 EWX flags, combined with Or (Reboot Or Force = 6).</summary>
     Public Enum ExitWindows
-        LogOff = 0
-        ShutDown = 1
         Reboot = 2
         Force = 4
         PowerOff = 8

@@ -14,7 +14,6 @@ Namespace ComnetSocket.cSocket
         EventClosed
         EventDataArrival
         EventError
-        EventSendComplete
         EventStateChanged
     End Enum
 End Namespace
@@ -32,6 +31,7 @@ Namespace ComnetSocket
         Public Event SendComplete(ByVal sender As Object, ByVal send_bytes As Integer)
         Public Event StateChanged(ByVal sender As Object)
 
+        ' Set by the callers' designers (Nothing and 0: any local address and port).
         Public Property BindIP As String
         Public Property LocalPort As Integer
         Public Property RemoteIP As String
@@ -54,12 +54,8 @@ Namespace ComnetSocket
             ' Events are marshalled through this control's own handle to the thread that connects.
             If Not IsHandleCreated Then CreateHandle()
             Dim client As New TcpClient()
-            client.ReceiveBufferSize = If(RecvBuffSize > 0, RecvBuffSize, 8192)
-            client.SendBufferSize = If(SendBuffSize > 0, SendBuffSize, 8192)
-            If Not String.IsNullOrEmpty(BindIP) OrElse LocalPort <> 0 Then
-                Dim ip As Net.IPAddress = If(String.IsNullOrEmpty(BindIP), Net.IPAddress.Any, Net.IPAddress.Parse(BindIP))
-                client.Client.Bind(New Net.IPEndPoint(ip, LocalPort))
-            End If
+            client.ReceiveBufferSize = RecvBuffSize
+            client.SendBufferSize = SendBuffSize
             mClient = client
             SetState(1)
             Post(SocketEventConstants.EventConnecting)

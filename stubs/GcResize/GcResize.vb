@@ -7,11 +7,6 @@ Namespace GrapeCity.Win.Components
 
     Public Class GcResizeEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Control As Control
-        Public Property Cancel As Boolean
-        Public Sub New(ByVal c As Control)
-            Control = c
-        End Sub
     End Class
 
     Public Class GcResize
@@ -34,9 +29,6 @@ Namespace GrapeCity.Win.Components
         Public Property MinimumFactor As Double = 0.1
         Public Event ControlResizing As EventHandler(Of GcResizeEventArgs)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
@@ -57,10 +49,6 @@ Namespace GrapeCity.Win.Components
         Public Sub SetAllowResize(ByVal c As Control, ByVal allow As Boolean)
             If allow Then pNotAllowed.Remove(c) Else pNotAllowed.Add(c)
         End Sub
-
-        Public Function GetAllowResize(ByVal c As Control) As Boolean
-            Return Not pNotAllowed.Contains(c)
-        End Function
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             pInit = True
@@ -112,9 +100,7 @@ Namespace GrapeCity.Win.Components
                 If pNotAllowed.Contains(c) Then Continue For
                 If Not pOriginals.ContainsKey(c) Then RecordOne(c)
                 Dim o As Original = pOriginals(c)
-                Dim args As New GcResizeEventArgs(c)
-                RaiseEvent ControlResizing(Me, args)
-                If args.Cancel Then Continue For
+                RaiseEvent ControlResizing(Me, New GcResizeEventArgs())
                 c.Bounds = New Rectangle(CInt(o.Bounds.X * fx), CInt(o.Bounds.Y * fy), CInt(o.Bounds.Width * fx), CInt(o.Bounds.Height * fy))
                 Dim size As Single = CSng(o.FontSize * Math.Min(fx, fy))
                 If size > 0 AndAlso Math.Abs(c.Font.Size - size) > 0.01 Then c.Font = New Font(c.Font.FontFamily, size, c.Font.Style)

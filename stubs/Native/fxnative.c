@@ -1,5 +1,5 @@
 /* Stand-in for the Win32 calls that the programs make to shut down or restart Windows:
- * user32 ExitWindowsEx, advapi32 OpenProcessToken / LookupPrivilegeValue(A/W) /
+ * user32 ExitWindowsEx, advapi32 OpenProcessToken / LookupPrivilegeValue /
  * AdjustTokenPrivileges and kernel32 GetCurrentProcess / CloseHandle. Reached through <dllmap>
  * in a program's App.config. Each call appends one line to the file named by FX_NATIVE_LOG
  * (default native_calls.log in the working folder) and reports success. Nothing is powered off. */
@@ -46,26 +46,12 @@ int OpenProcessToken(void *process, uint32_t access, void **token)
     return 1;
 }
 
-/* The name arrives as UTF-8 (Mono's Ansi/Auto on Unix) or UTF-16 (W). */
-int LookupPrivilegeValueA(const char *system, const char *name, int64_t *luid)
+/* Mono looks the exact name up first (the declarations use CharSet Auto: UTF-8 on Unix). */
+int LookupPrivilegeValue(const char *system, const char *name, int64_t *luid)
 {
     record("LookupPrivilegeValue name=%s", name ? name : "");
     if (luid) *luid = 19; /* SE_SHUTDOWN_PRIVILEGE */
     return 1;
-}
-
-int LookupPrivilegeValue(const char *system, const char *name, int64_t *luid)
-{
-    return LookupPrivilegeValueA(system, name, luid);
-}
-
-int LookupPrivilegeValueW(const uint16_t *system, const uint16_t *name, int64_t *luid)
-{
-    char buf[128];
-    int i = 0;
-    for (; name && name[i] && i < 127; i++) buf[i] = (char)name[i];
-    buf[i] = 0;
-    return LookupPrivilegeValueA(NULL, buf, luid);
 }
 
 int AdjustTokenPrivileges(void *token, int disableAll, const void *newState, uint32_t length, void *previous, void *returnLength)

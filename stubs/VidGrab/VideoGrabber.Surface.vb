@@ -395,7 +395,6 @@ Public Enum TCurrentState
     cs_Preview
     cs_Recording
     cs_Playback
-    cs_Reencoding
 End Enum
 Public Enum TCursors
     VgDefault

@@ -47,7 +47,6 @@ Partial Public Class VideoGrabber
     Private plngPosition As Long
     Private plngStopPosition As Long = -1
     Private pintPlayerState As Integer = PS_CLOSED
-    Private plngFrameCount As Long
     Private ReadOnly pContext As SynchronizationContext
     Private WithEvents pTimer As New System.Windows.Forms.Timer With {.Interval = 40}
     Private ReadOnly pClock As New Stopwatch
@@ -55,7 +54,7 @@ Partial Public Class VideoGrabber
     Public Sub New()
         pContext = If(SynchronizationContext.Current, New WindowsFormsSynchronizationContext())
         BackColor = Color.Black
-        AddHandler MouseDown, Sub(s, e) RaiseEvent OnMouseDown(Me, New TOnVideoMouseUpDownEventArgs(e.X, e.Y))
+        AddHandler MouseDown, Sub(s, e) RaiseEvent OnMouseDown(Me, New TOnVideoMouseUpDownEventArgs())
     End Sub
 
     ' Events reach the program later on its own thread, as the SDK's notifications do.
@@ -102,10 +101,7 @@ Partial Public Class VideoGrabber
         If Not pbolSegmentOpen Then Return pbolPrepared
         CloseSegment()
         Post(Sub() RaiseEvent OnRecordingPaused(Me, EventArgs.Empty))
-        If RecordingPauseCreatesNewFile Then
-            Dim f As String = pstrRecordingFileName
-            Post(Sub() RaiseEvent OnRecordingCompleted(Me, New TOnRecordingCompletedEventArgs(f, True)))
-        End If
+        If RecordingPauseCreatesNewFile Then Post(Sub() RaiseEvent OnRecordingCompleted(Me, New TOnRecordingCompletedEventArgs()))
         Return True
     End Function
 
@@ -114,10 +110,7 @@ Partial Public Class VideoGrabber
         If pbolSegmentOpen Then CloseSegment()
         pbolPrepared = False
         If _CurrentState = TCurrentState.cs_Recording Then _CurrentState = TCurrentState.cs_Down
-        If wasOpen Then
-            Dim f As String = pstrRecordingFileName
-            Post(Sub() RaiseEvent OnRecordingCompleted(Me, New TOnRecordingCompletedEventArgs(f, True)))
-        End If
+        If wasOpen Then Post(Sub() RaiseEvent OnRecordingCompleted(Me, New TOnRecordingCompletedEventArgs()))
         Return True
     End Function
 
@@ -125,11 +118,6 @@ Partial Public Class VideoGrabber
         If pbolSegmentOpen Then CloseSegment()
         RecordingFileName = fileName
         If startNow Then OpenSegment(fileName)
-        Return True
-    End Function
-
-    Public Function StartPreview() As Boolean
-        _CurrentState = TCurrentState.cs_Preview
         Return True
     End Function
 
@@ -154,11 +142,10 @@ Partial Public Class VideoGrabber
         pstrRecordingFileName = fileName
         WriteSegment(0)
         pbolSegmentOpen = True
-        plngFrameCount = 0
         pSegment.Restart()
         pTimer.Start()
         Post(Sub()
-                 RaiseEvent OnRecordingStarted(Me, New TOnFileNotificationEventArgs(fileName))
+                 RaiseEvent OnRecordingStarted(Me, New TOnFileNotificationEventArgs())
                  RaiseEvent OnFirstFrameReceived(Me, EventArgs.Empty)
              End Sub)
     End Sub
@@ -294,15 +281,14 @@ Partial Public Class VideoGrabber
     End Sub
 
     Private Sub RaiseFrame()
-        RaiseEvent OnFrameProgress(Me, New TOnFrameProgressEventArgs(plngPosition \ FRAME_TICKS, plngPosition))
+        RaiseEvent OnFrameProgress(Me, New TOnFrameProgressEventArgs(plngPosition \ FRAME_TICKS))
     End Sub
 
     Private Sub pTimer_Tick(sender As Object, e As EventArgs) Handles pTimer.Tick
         Dim busy As Boolean = False
         If pbolSegmentOpen Then
             busy = True
-            plngFrameCount += 1
-            RaiseEvent OnFrameProgress2(Me, New TOnFrameProgress2EventArgs(plngFrameCount, pSegment.Elapsed.Ticks))
+            RaiseEvent OnFrameProgress2(Me, New TOnFrameProgress2EventArgs())
         End If
         If pintPlayerState = PS_PLAYING Then
             busy = True
@@ -327,36 +313,25 @@ Partial Public Class VideoGrabber
     End Sub
 End Class
 
+' The event data that the programs read (frameId, newPlayerState); the other events carry none.
 Public Class TOnFileNotificationEventArgs
     Inherits EventArgs
-    Public ReadOnly fileName As String
-    Public Sub New(ByVal f As String)
-        fileName = f
-    End Sub
 End Class
 
 Public Class TOnRecordingCompletedEventArgs
     Inherits EventArgs
-    Public ReadOnly fileName As String, success As Boolean
-    Public Sub New(ByVal f As String, ByVal ok As Boolean)
-        fileName = f : success = ok
-    End Sub
 End Class
 
 Public Class TOnFrameProgressEventArgs
     Inherits EventArgs
-    Public ReadOnly frameId As Long, frameTime As Long
-    Public Sub New(ByVal id As Long, ByVal time As Long)
-        frameId = id : frameTime = time
+    Public ReadOnly frameId As Long
+    Public Sub New(ByVal id As Long)
+        frameId = id
     End Sub
 End Class
 
 Public Class TOnFrameProgress2EventArgs
     Inherits EventArgs
-    Public ReadOnly frameNumber As Long, frameTime As Long
-    Public Sub New(ByVal n As Long, ByVal time As Long)
-        frameNumber = n : frameTime = time
-    End Sub
 End Class
 
 Public Class TOnPlayerStateChangedEventArgs
@@ -369,10 +344,6 @@ End Class
 
 Public Class TOnVideoMouseUpDownEventArgs
     Inherits EventArgs
-    Public ReadOnly x As Integer, y As Integer
-    Public Sub New(ByVal px As Integer, ByVal py As Integer)
-        x = px : y = py
-    End Sub
 End Class
 
 ' 007 imports VidGrab.VGObject.

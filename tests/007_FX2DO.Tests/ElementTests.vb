@@ -51,6 +51,10 @@ Public Class ElementTests
         Assert.Equal("3Fe<<+2T", Press("frmMain", "btnCtrlEdge"))
         Assert.Equal("3Fe<<", Press("frmMain", "btnCtrlClear"))
         H.WaitRs("<< DO Elements:3:3Fe<<:", m)
+        ' An ending closes the line: a mark goes on the jump before it, a jump takes its place.
+        Assert.Equal("3Fe<<+COMBO", Press("frmMainSingle", "btnJmpCombo"))
+        Assert.Equal("3Fe<+COMBO", Press("frmMain", "btnCtrlUnder"))
+        Assert.Equal("3Fe<+2T", Press("frmMainSingle", "btnJmpToe2"))
     End Sub
 
     <Fact>

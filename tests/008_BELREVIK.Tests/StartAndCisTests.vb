@@ -199,7 +199,7 @@ Public Class StartAndCisTests
     End Sub
 
     <Fact>
-    Public Sub LoggerWritesItsFilesAndErasesThem()
+    Public Sub LoggerWritesItsFilesAndTheMenuErasesThem()
         Dim dir As String = Path.Combine(Path.GetTempPath(), "belrevik-log-" & Guid.NewGuid().ToString("N"))
         Dim old As String = BELREVIK.Logging.LogDirectory
         Dim logger As New BELREVIK.Logger()
@@ -214,7 +214,26 @@ Public Class StartAndCisTests
         Dim ope As String = Path.Combine(dir, "OpeLog", day, "07S03")
         Assert.True(SpinWait.SpinUntil(Function() IO.File.Exists(app) AndAlso Directory.Exists(ope) AndAlso Directory.Exists(Path.Combine(dir, "SockLog", day)), 5000))
         Assert.EndsWith(", app line" & vbCrLf, IO.File.ReadAllText(app))
-        logger.DeleteAllLogs()
+        ' ログを消去 on the start screen erases them once its question is answered OK.
+        Run(Sub()
+                Dim start As Form = NewStart()
+                Dim kept As Object = G("modJudge", "gLogger")
+                SetG("modJudge", "gLogger", logger)
+                Dim tmr As New Windows.Forms.Timer With {.Interval = 100}
+                AddHandler tmr.Tick, Sub()
+                                         Dim box As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Text = "消去確認")
+                                         If box IsNot Nothing AndAlso Directory.EnumerateFiles(dir, "*", SearchOption.AllDirectories).Any(Function(f) IO.File.ReadAllText(f).Contains("ログを消去")) Then
+                                             tmr.Stop()
+                                             Dim ok As Button = box.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK")
+                                             box.BeginInvoke(New MethodInvoker(AddressOf ok.PerformClick))
+                                         End If
+                                     End Sub
+                tmr.Start()
+                Dim system As ToolStripMenuItem = DirectCast(Find(Of MenuStrip)(start, "MenuStrip").Items("システムSToolStripMenuItem"), ToolStripMenuItem)
+                DirectCast(system.DropDownItems("ログLToolStripMenuItem"), ToolStripMenuItem).DropDownItems("ログを消去DToolStripMenuItem").PerformClick()
+                SetG("modJudge", "gLogger", kept)
+                start.Hide()
+            End Sub)
         Assert.True(Directory.Exists(dir))
         Assert.Empty(Directory.EnumerateFileSystemEntries(dir))
         Directory.Delete(dir)

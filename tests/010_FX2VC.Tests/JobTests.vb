@@ -84,7 +84,7 @@ Public Class JobTests
         vc.SendRs("FrVcSplit-S:1")
         VcHost.Wait(Function() vc.Cut(4) = out1)
         Assert.Equal({in1, VcHost.TimeStr(mid), VcHost.TimeStr(mid)}, {vc.Cut(1), vc.Cut(2), vc.Cut(3)})
-        Dim rs As String = vc.WaitRs("VCTimeForVC:", mark)
+        vc.WaitRs("VCTimeForVC:", mark)
         Assert.Null(vc.FindRs("<< VC FrVcSplit", mark))
     End Sub
 
