@@ -438,13 +438,13 @@ Public Class frmStart
   End Function
 
   Private Sub プログラムToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles プログラムToolStripMenuItem.Click
-    System.Diagnostics.Process.Start("c:/FX2Spg/Exe/FX2Spg.ini")
+    System.Diagnostics.Process.Start("notepad.exe", "c:/FX2Spg/Exe/FX2Spg.ini")
   End Sub
 
   Private Sub レイアウト制御ファイルの起動ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles レイアウト制御ファイルの起動ToolStripMenuItem.Click
 
     ' The path was read at load, so later edits to LayoutFile take effect only after a restart.
-    System.Diagnostics.Process.Start(pstrLayoutFile)
+    System.Diagnostics.Process.Start("notepad.exe", pstrLayoutFile)
   End Sub
 
 

@@ -1,7 +1,8 @@
 ' Stand-in for the vendor's ComnetLib TCP client control (ComnetSocket.ComnetSocket), used by
 ' 007, 008, 009 and 010 to talk to the RS scoring server. A real TCP client: Connect opens the
 ' connection in the background, a reader thread delivers what arrives, and every event is raised
-' on the UI thread (through the control's BeginInvoke).
+' on the UI thread (through the control's BeginInvoke); a handler's exception goes to
+' Application.OnThreadException.
 Imports System.Net.Sockets
 Imports System.Threading
 Imports ComnetSocket.cSocket
@@ -152,14 +153,20 @@ Namespace ComnetSocket
 
         Private Sub Raise(kind As SocketEventConstants, args() As Object)
             If IsDisposed Then Return
-            Select Case kind
-                Case SocketEventConstants.EventConnecting : RaiseEvent Connecting(Me)
-                Case SocketEventConstants.EventConnected : RaiseEvent Connected(Me)
-                Case SocketEventConstants.EventClosed : RaiseEvent Closed(Me, CInt(args(0)))
-                Case SocketEventConstants.EventDataArrival : RaiseEvent DataArrival(Me, CType(args(0), Byte()), CInt(args(1)))
-                Case SocketEventConstants.EventError : RaiseEvent [Error](Me, CStr(args(0)))
-                Case SocketEventConstants.EventStateChanged : RaiseEvent StateChanged(Me)
-            End Select
+            Try
+                Select Case kind
+                    Case SocketEventConstants.EventConnecting : RaiseEvent Connecting(Me)
+                    Case SocketEventConstants.EventConnected : RaiseEvent Connected(Me)
+                    Case SocketEventConstants.EventClosed : RaiseEvent Closed(Me, CInt(args(0)))
+                    Case SocketEventConstants.EventDataArrival : RaiseEvent DataArrival(Me, CType(args(0), Byte()), CInt(args(1)))
+                    Case SocketEventConstants.EventError : RaiseEvent [Error](Me, CStr(args(0)))
+                    Case SocketEventConstants.EventStateChanged : RaiseEvent StateChanged(Me)
+                End Select
+            Catch ex As Exception
+                ' A handler's exception goes to the application's exception handling, as one
+                ' raised by the real control on the UI thread does.
+                System.Windows.Forms.Application.OnThreadException(ex)
+            End Try
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
