@@ -511,20 +511,20 @@ Partial Public Class frmMain
         Dim i, j As Integer
         Dim strCurTime As String
 
-        If pbolClientMode = False Then
-            If gstrVCName = "VC" Then
-                Call SendSockdata("FrVcSplit:" & pintPointedElementPos)
-            Else
-                Call SendSockdata("FrVcSplit-S:" & pintPointedElementPos)
-            End If
-        End If
         j = pintPointedElementPos
-        If j >= MAX_ELEMENT Then
+        If j < 1 Or j >= MAX_ELEMENT Then
             Exit Sub
         End If
         strCurTime = ConvTimeLong2Str(VideoPlayer.PlayerTimePosition / 10000, 1)
         If Not (pstrCutTime(j * 2 - 1) < strCurTime And strCurTime < pstrCutTime(j * 2)) Then
             Exit Sub
+        End If
+        If pbolClientMode = False Then
+            If gstrVCName = "VC" Then
+                Call SendSockdata("FrVcSplit:" & j)
+            Else
+                Call SendSockdata("FrVcSplit-S:" & j)
+            End If
         End If
 
         For i = MAX_ELEMENT - 1 To j + 1 Step -1

@@ -64,8 +64,8 @@ Public Class frmStart
         WriteAppLog("Click Run on Startup screen.")
         ' The start screen comes back when the main screen closes.
         Me.Hide()
-        frmMain.ShowDialog()
-        Me.Show()
+        AddHandler frmMain.FormClosed, Sub() Me.Show()
+        frmMain.Show()
     End Sub
 
     Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click

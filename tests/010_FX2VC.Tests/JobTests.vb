@@ -68,8 +68,13 @@ Public Class JobTests
         Dim now As String = VcHost.TimeStr(mid)
         vc.SetF("pintPointedElementPos", 1)
         Dim mark As Integer = vc.RsMark()
+        ' outside the pointed element: no split, nothing sent
+        vc.Ui(Sub() vc.Player().SetPlayerTimePosition(CLng(VcHost.Secs(in2) * 10000000)))
         vc.CallMain("btnSplit_Click", Nothing, EventArgs.Empty)
-        vc.WaitRs("<< VC FrVcSplit:1", mark)
+        vc.Ui(Sub() vc.Player().SetPlayerTimePosition(CLng(mid * 10000000)))
+        vc.CallMain("btnSplit_Click", Nothing, EventArgs.Empty)
+        vc.WaitRs("<< VC VCTimeForVC:", mark)
+        Assert.Equal(1, vc.RsCount("<< VC FrVcSplit:1", mark))
         Assert.Equal({in1, now, now, out1, in2}, {vc.Cut(1), vc.Cut(2), vc.Cut(3), vc.Cut(4), vc.Cut(5)})
         Assert.Equal(now & vbCrLf & out1, vc.Trim(2))
     End Sub

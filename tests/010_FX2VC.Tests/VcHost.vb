@@ -58,7 +58,7 @@ Public Class VcHost
             ui.SetApartmentState(ApartmentState.STA)
             ui.Start()
             Assert.True(ready.WaitOne(60000), "frmStart did not open " & If(UiError Is Nothing, "", UiError.ToString()))
-            ' RUN: the main screen opens as a dialog over the start screen.
+            ' RUN: the main screen opens and the start screen hides.
             Start.BeginInvoke(New Action(Sub() CType(Start.Controls.Find("btnRun", True)(0), Button).PerformClick()))
             Wait(Function() OnUi(Function() Application.OpenForms.OfType(Of Form).Any(Function(f) f.Name = "frmMain" AndAlso f.Visible)))
             Main = OnUi(Function() Application.OpenForms.OfType(Of Form).First(Function(f) f.Name = "frmMain"))
@@ -108,6 +108,12 @@ Public Class VcHost
     Public Function FindRs(ByVal text As String, ByVal from As Integer) As String
         SyncLock pRsLines
             Return pRsLines.Skip(from).FirstOrDefault(Function(l) l.Contains(text))
+        End SyncLock
+    End Function
+
+    Public Function RsCount(ByVal text As String, ByVal from As Integer) As Integer
+        SyncLock pRsLines
+            Return pRsLines.Skip(from).Count(Function(l) l.Contains(text))
         End SyncLock
     End Function
 
