@@ -23,16 +23,6 @@ Partial Class frmEnvironment
         Me.cmbLanguage = New System.Windows.Forms.ComboBox()
         Me.txtVideoStreamPath = New System.Windows.Forms.TextBox()
         Me.txtVideoFolder = New System.Windows.Forms.TextBox()
-        Me.txtLoggingDay = New System.Windows.Forms.TextBox()
-        Me.chkDebugLog = New System.Windows.Forms.CheckBox()
-        Me.chkSyncNTP = New System.Windows.Forms.CheckBox()
-        Me.chkSecondHalf = New System.Windows.Forms.CheckBox()
-        Me.txtSecondHalfText = New System.Windows.Forms.TextBox()
-        Me.txtSecondHalfFontSize = New System.Windows.Forms.TextBox()
-        Me.txtSecondHalfViewTime = New System.Windows.Forms.TextBox()
-        Me.txtSecondHalfInterval = New System.Windows.Forms.TextBox()
-        Me.txtSecondHalfForeColor = New System.Windows.Forms.TextBox()
-        Me.txtSecondHalfBackColor = New System.Windows.Forms.TextBox()
         Me.btnOK = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.tblSettings.SuspendLayout()
@@ -53,23 +43,10 @@ Partial Class frmEnvironment
         Me.cmbLanguage.Name = "cmbLanguage"
         Me.txtVideoStreamPath.Name = "txtVideoStreamPath"
         Me.txtVideoFolder.Name = "txtVideoFolder"
-        Me.txtLoggingDay.Name = "txtLoggingDay"
-        Me.chkDebugLog.Name = "chkDebugLog"
-        Me.chkSyncNTP.Name = "chkSyncNTP"
-        Me.chkSecondHalf.Name = "chkSecondHalf"
-        Me.txtSecondHalfText.Name = "txtSecondHalfText"
-        Me.txtSecondHalfFontSize.Name = "txtSecondHalfFontSize"
-        Me.txtSecondHalfViewTime.Name = "txtSecondHalfViewTime"
-        Me.txtSecondHalfInterval.Name = "txtSecondHalfInterval"
-        Me.txtSecondHalfForeColor.Name = "txtSecondHalfForeColor"
-        Me.txtSecondHalfBackColor.Name = "txtSecondHalfBackColor"
-        Me.chkDebugLog.Text = ""
-        Me.chkSyncNTP.Text = ""
-        Me.chkSecondHalf.Text = ""
         '
         'btnOK
         '
-        Me.btnOK.Location = New System.Drawing.Point(300, 470)
+        Me.btnOK.Location = New System.Drawing.Point(300, 170)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(90, 30)
         Me.btnOK.Text = "OK"
@@ -77,7 +54,7 @@ Partial Class frmEnvironment
         'btnCancel
         '
         Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnCancel.Location = New System.Drawing.Point(400, 470)
+        Me.btnCancel.Location = New System.Drawing.Point(400, 170)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(90, 30)
         Me.btnCancel.Text = "キャンセル"
@@ -86,7 +63,7 @@ Partial Class frmEnvironment
         '
         Me.AcceptButton = Me.btnOK
         Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(500, 510)
+        Me.ClientSize = New System.Drawing.Size(500, 210)
         Me.Controls.Add(Me.tblSettings)
         Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.btnCancel)
@@ -106,16 +83,6 @@ Partial Class frmEnvironment
     Friend WithEvents cmbLanguage As System.Windows.Forms.ComboBox
     Friend WithEvents txtVideoStreamPath As System.Windows.Forms.TextBox
     Friend WithEvents txtVideoFolder As System.Windows.Forms.TextBox
-    Friend WithEvents txtLoggingDay As System.Windows.Forms.TextBox
-    Friend WithEvents chkDebugLog As System.Windows.Forms.CheckBox
-    Friend WithEvents chkSyncNTP As System.Windows.Forms.CheckBox
-    Friend WithEvents chkSecondHalf As System.Windows.Forms.CheckBox
-    Friend WithEvents txtSecondHalfText As System.Windows.Forms.TextBox
-    Friend WithEvents txtSecondHalfFontSize As System.Windows.Forms.TextBox
-    Friend WithEvents txtSecondHalfViewTime As System.Windows.Forms.TextBox
-    Friend WithEvents txtSecondHalfInterval As System.Windows.Forms.TextBox
-    Friend WithEvents txtSecondHalfForeColor As System.Windows.Forms.TextBox
-    Friend WithEvents txtSecondHalfBackColor As System.Windows.Forms.TextBox
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
 End Class

@@ -64,6 +64,22 @@ Partial Public Class frmMainCis
                 ResetCompetitorPontAndRank()
             Case "results"
                 SetResults(strCmd)
+            Case "point1"
+                ' point1:<TES>:<PCS>:<deductions>:<bonus>/<…>/<segment score>:<segment rank>:<total score>:<total rank>/<segment SB>:<total SB>:<segment PB>:<total PB>
+                Dim strPart() As String = Split(Join(strCmd, ":"), "/")
+                Dim strScore() As String = Split(strPart(2), ":")
+                Dim strBest() As String = Split(strPart(3), ":")
+                strCmd = Split(strPart(0), ":")
+                lblTesPoint.Text = Trim(strCmd(1))
+                lblPcsPoint.Text = Trim(strCmd(2))
+                lblDedPoint.Text = Trim(strCmd(3))
+                lblbonusPoint.Text = Trim(strCmd(4))
+                lblSegmentPoint.Text = Trim(strScore(0))
+                lblSegmentRank.Text = Trim(strScore(1))
+                lblCombinedPoint.Text = Trim(strScore(2))
+                lblCombinedRank.Text = Trim(strScore(3))
+                lblSegmentSB.Text = Trim(strBest(0))
+                lblCombinedSB.Text = Trim(strBest(1))
             Case "teamrank"
                 setTeamRank(strCmd)
             Case "tojspc"

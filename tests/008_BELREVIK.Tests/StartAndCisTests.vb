@@ -38,7 +38,7 @@ Public Class StartAndCisTests
 
     <Fact>
     Public Sub EnvironmentSettingsSaveToTheRegistryAndReadBack()
-        KeepSettings(AddressOf EnvironmentRoundTrip, "IP", "Port", "SecondHalf")
+        KeepSettings(AddressOf EnvironmentRoundTrip, "IP", "Port")
     End Sub
 
     Private Sub EnvironmentRoundTrip()
@@ -48,11 +48,9 @@ Public Class StartAndCisTests
                 env.Show()
                 Find(Of TextBox)(env, "txtIP").Text = "127.0.0.2"
                 Find(Of TextBox)(env, "txtPort").Text = "24077"
-                Find(Of CheckBox)(env, "chkSecondHalf").Checked = False
                 Find(Of Button)(env, "btnOK").PerformClick()
                 Assert.Equal("127.0.0.2", Settings().GetValue("IP"))
                 Assert.Equal("24077", Settings().GetValue("Port"))
-                Assert.Equal("false", Settings().GetValue("SecondHalf"))
 
                 Dim env2 As New BELREVIK.frmEnvironment()
                 env2.Show()
@@ -116,12 +114,14 @@ Public Class StartAndCisTests
                                 rs.StandardInput.WriteLine("@CIS01 elements:1:3Lz+3T<:0")
                                 rs.StandardInput.WriteLine("@CIS01 tojspc:all:2:1:0:Composition")
                                 rs.StandardInput.WriteLine("@CIS01 results:1:1:Anna A::USA:x:99.50:2:2:Taro YAMADA::JPN:x:88.10:2")
+                                rs.StandardInput.WriteLine("@CIS01 point1:40.00:35.12:1.00:0.00/x/74.12:1:74.12:1/80.00:80.00:82.00:82.00")
                                 rs.StandardInput.Flush()
                                 phase = 1
                             ElseIf phase = 1 Then
                                 Dim texts = AllLabels(cis).Select(Function(l) l.Text).ToList()
-                                If texts.Contains("3Lz+3T<") AndAlso texts.Contains("Taro YAMADA" & vbCrLf & "JPN") AndAlso texts.Contains("Composition") Then
+                                If texts.Contains("3Lz+3T<") AndAlso texts.Contains("Taro YAMADA" & vbCrLf & "JPN") AndAlso texts.Contains("Composition") AndAlso Find(Of Label)(cis, "lblSegmentPoint").Text <> "" Then
                                     seen.Add(Find(Of Label)(cis, "lblName1").Text)
+                                    seen.Add(Find(Of Label)(cis, "lblSegmentPoint").Text)
                                     phase = 2
                                     closing = True
                                     cis.BeginInvoke(New MethodInvoker(AddressOf cis.Close))
@@ -132,7 +132,7 @@ Public Class StartAndCisTests
                     DirectCast(start.Controls.Find("btnRun", True)(0), Button).PerformClick()
                     tmr.Stop()
                     Assert.Equal(2, phase)
-                    Assert.Equal({"P-Network: Connected.", "C.I.S. No.01", "Taro YAMADA"}, seen.Take(3))
+                    Assert.Equal({"P-Network: Connected.", "C.I.S. No.01", "Taro YAMADA", "74.12"}, seen.Take(4))
                     Assert.True(start.Visible)
                     start.Hide()
                 End Sub)

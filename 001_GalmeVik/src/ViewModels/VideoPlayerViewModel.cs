@@ -1461,7 +1461,9 @@ namespace GalmeVik.ViewModels
             isCanPlay = false;
             OverlayVisivility = Visibility.Hidden;
             ThumbVisivility = Visibility.Hidden;
-            OnMediaFailed(this, new EventArgs());
+            if (this.OnMediaFailed != null) {
+                OnMediaFailed(this, new EventArgs());
+            }
         }
         private bool  CanMediaFailed(object param)
         {
