@@ -1613,7 +1613,7 @@ namespace GalmeVik.ViewModels
                 return;
 
             if (this.isPlaying) {
-                PlayCore();
+                Pause();
             } else {
                 // Outside the current segment, repeat is dropped and playback runs to the end.
                 // Inside it, playback resumes up to EndTime while repeating, or to the end
@@ -3856,7 +3856,7 @@ namespace GalmeVik.ViewModels
             this.isPlaying = true;
 
             if (imgPause != null) {
-                this.PlayBtnSource = this.imgPlay;
+                this.PlayBtnSource = this.imgPause;
             }
 
             /* VideoGrabberUWP・C#の挙動が異なることが発覚
