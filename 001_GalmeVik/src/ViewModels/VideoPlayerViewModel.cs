@@ -1316,7 +1316,7 @@ namespace GalmeVik.ViewModels
             if (VgPlayer.PlayerFileName == null) return;
             if (isPlaying)
             {
-                PlayCore();
+                Pause();
             }
             else
             {
@@ -2341,7 +2341,8 @@ namespace GalmeVik.ViewModels
         /// <param name="e"></param>
         private void VgPlayer_OnFirstFrameReceived(object sender, EventArgs e)
         {
-            double rate = VgPlayer.VideoWidth / VgPlayer.VideoHeight;
+            if (MyPlayerImage == null) return;
+            double rate = (double)VgPlayer.VideoHeight / VgPlayer.VideoWidth;
             MyPlayerImage.Height = MyPlayerImage.Width * rate;
         }
 
@@ -3389,7 +3390,7 @@ namespace GalmeVik.ViewModels
             isPlaying = true;
             if (imgPause != null)
             {
-                PlayBtnSource = (ImageSource)imgPlay;
+                PlayBtnSource = (ImageSource)imgPause;
             }
             VgPlayer.RunPlayer();
             // Started last, so ticks only see the player once it is running.
