@@ -15,8 +15,7 @@ Public Class frmMain
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim strName As String = "FxSelfUpdate"
-        pobjMutex = New Mutex(False, strName)
+        pobjMutex = New Mutex(False, "FxSelfUpdate")
 
         If (pobjMutex.WaitOne(0, False) = False) Then
             Me.Close()
@@ -24,17 +23,17 @@ Public Class frmMain
         End If
 
         Dim timeNow As Long
-        Dim sngErr As Integer
+        Dim intErr As Integer
         Dim i As Integer
         Dim strArg As String()
 
         timeNow = (DateTime.Now.Ticks - DateTime.Parse("1970/01/01 00:00:00").ToLocalTime.Ticks) \ 10000000  '1970/1/1からの秒数
 
-        sngErr = 0
+        intErr = 0
 
         If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
             End
-            sngErr = 100
+            intErr = 100
         End If
 
         strArg = System.Environment.GetCommandLineArgs()
@@ -73,7 +72,6 @@ Public Class frmMain
     Private Sub UpdateProc()
 
         Dim cnt As Integer
-        Dim ret As Integer
         cnt = 0
         Do
             Application.DoEvents()
@@ -81,8 +79,7 @@ Public Class frmMain
             cnt = cnt + 1
             If cnt = 20 Then Exit Do 'タイムアウト処理
         Loop
-        ret = MainProc()
-        If ret = 0 Then
+        If MainProc() = 0 Then
             WriteTextLog("frmMain", "UpdateProc()", "", "プログラムの更新処理は成功.")
             lblStatus.Text += ControlChars.CrLf + pstrExeTitle + " の更新処理は成功です."
         Else
@@ -156,13 +153,13 @@ Public Class frmMain
     ''' </returns>
     Private Function MainProc() As Integer
         Dim result As Integer = 0
-        Dim nsw As String
-        nsw = Format(Now, "yyyy-MM-dd_HH-mm-ss") & "_" & pstrExeName
+        Dim strBackFileName As String
+        strBackFileName = Format(Now, "yyyy-MM-dd_HH-mm-ss") & "_" & pstrExeName
 
         lblStatus.Text += ControlChars.CrLf + "現在のプログラムを保存します -- "
         Try
-            File.Copy(appPath & "/" & pstrExeName, appPath & "/" & nsw, True)
-            WriteTextLog("frmMain", "MainProc", "", "更新対象Exeのバックアップコピー成功:" & pstrExeName & "→" & nsw)
+            File.Copy(appPath & "/" & pstrExeName, appPath & "/" & strBackFileName, True)
+            WriteTextLog("frmMain", "MainProc", "", "更新対象Exeのバックアップコピー成功:" & pstrExeName & "→" & strBackFileName)
             lblStatus.Text += "成功"
         Catch ex As Exception
             WriteTextLog("frmMain", "MainProc", ex.Message, "更新対象Exeのバックアップコピー失敗:" & pstrExeName)

@@ -56,7 +56,7 @@ Public Class frmMain
 
         Call modLog.WriteTextLog("frmMain", "Load", "", "OSバージョン=" & Environment.OSVersion.ToString)
         Call modLog.WriteTextLog("frmMain", "Load", "", "PC名=" & System.Net.Dns.GetHostName)
-        Call modLog.WriteTextLog("frmMain", "Load", "", "ユーザ名=" & Environment.UserName.ToString)
+        Call modLog.WriteTextLog("frmMain", "Load", "", "ユーザ名=" & Environment.UserName)
 
     End Sub
 

@@ -22,14 +22,14 @@ Public Class frmMain
         Dim baseTime As Date = Date.Parse("1970/01/01 00:00:00").ToLocalTime
         Dim epoc As Long = (ts1 - baseTime.Ticks) \ 10000000
 
-        Dim estimates As Integer = 0
+        Dim intErr As Integer = 0
 
         ''---------------------------------------------------------------------------------
         '' 多重起動チェック
         ''---------------------------------------------------------------------------------
         If System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName).Length > 1 Then
             End
-            estimates = 100
+            intErr = 100
         End If
 
         '' 0:FxSelfUpdater  1:対象のプログラム名"FxExtremeEx2.exe" 2:データフォルダ 3:表示用プログラムタイトル
