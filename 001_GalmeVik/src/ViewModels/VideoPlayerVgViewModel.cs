@@ -1473,7 +1473,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (MouseEventArgs)objs[1];
             } catch {
                 return;
@@ -1779,7 +1779,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
                 return;
@@ -1830,7 +1830,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
                 return;
@@ -1869,7 +1869,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
                 return;
@@ -1914,7 +1914,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
                 return;
@@ -1953,7 +1953,7 @@ namespace GalmeVik.ViewModels
 
             try {
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
                 return;
@@ -1990,7 +1990,7 @@ namespace GalmeVik.ViewModels
                 SeekBarEventArgs eventArgs;
 
                 object[] objs = (object[])param;
-                sender = (object)objs[0];
+                sender = objs[0];
                 eventArgs = (SeekBarEventArgs)objs[1];
             } catch {
             }
@@ -2497,7 +2497,7 @@ namespace GalmeVik.ViewModels
             // Each press moves the loop start one span further back, so RewindShiftTime goes 0,
             // -2, -4, -6 with span 2. Playback jumps to the new start and repeats.
             RewindShiftTime += -1 * this.TimeShiftSpan;
-            SetMediaElementPosition(TimeSpan.FromSeconds((double)(startElementTime) + RewindShiftTime));
+            SetMediaElementPosition(TimeSpan.FromSeconds(startElementTime + RewindShiftTime));
             SetCurrentPosition();
             ChangedPositionProperty = CurrentPositionProperty;
             isRepeat = true;
@@ -2506,7 +2506,7 @@ namespace GalmeVik.ViewModels
             SetRewindShiftOpacity(0);
             // Once the shifted start reaches 0 or less, the button is greyed even if fewer than
             // three presses were made. CanRewindTimeShift reports the same limit.
-            if ((double)(startElementTime) + RewindShiftTime <= 0d) {
+            if (startElementTime + RewindShiftTime <= 0d) {
                 RewindTimeShiftOpacity = 0.4d;
                 RewindTimeShiftEnabled = false;
             }
@@ -2521,7 +2521,7 @@ namespace GalmeVik.ViewModels
             if (PlayerVG.PlayerFileName == null)
                 return false;
 
-            if ((double)(startElementTime) + RewindShiftTime <= 0d)
+            if (startElementTime + RewindShiftTime <= 0d)
                 return false;
 
             return true;
@@ -2542,7 +2542,7 @@ namespace GalmeVik.ViewModels
             // span 2, the first press seeks to 20 s and the loop now ends at 22 s.
             int back = ForwardShiftTime;
             this.ForwardShiftTime += this.TimeShiftSpan;
-            this.SetMediaElementPosition(TimeSpan.FromSeconds((double)(endElementTime) + back));
+            this.SetMediaElementPosition(TimeSpan.FromSeconds(endElementTime + back));
             this.SetCurrentPosition();
             this.ChangedPositionProperty = this.CurrentPositionProperty;
             this.isRepeat = true;
@@ -2551,7 +2551,7 @@ namespace GalmeVik.ViewModels
             SetForwardShiftOpacity(0);
             // The button is disabled once the shifted end reaches the clip length.
             // CanForwardTimeShift applies the same test.
-            if ((double)(endElementTime) + ForwardShiftTime >= PlayerVG.PlayerFrameCount / PlayerVG.PlayerFrameRate) {
+            if (endElementTime + ForwardShiftTime >= PlayerVG.PlayerFrameCount / PlayerVG.PlayerFrameRate) {
                 ForwardTimeShiftOpacity = 0.4d;
                 ForwardTimeShiftEnabled = false;
             }
@@ -2566,7 +2566,7 @@ namespace GalmeVik.ViewModels
             if (PlayerVG.PlayerFileName == null)
                 return false;
 
-            if ((double)(endElementTime) + ForwardShiftTime >= PlayerVG.PlayerFrameCount / PlayerVG.PlayerFrameRate)
+            if (endElementTime + ForwardShiftTime >= PlayerVG.PlayerFrameCount / PlayerVG.PlayerFrameRate)
                 return false;
 
             return true;
@@ -2605,7 +2605,7 @@ namespace GalmeVik.ViewModels
             System.Threading.Thread.Sleep(100);
             isRepeat = true;
             // Restarts the loop from its shifted start and turns repeat back on.
-            SetMediaElementPosition(TimeSpan.FromSeconds((double)(StartTime) + this.RewindShiftTime));
+            SetMediaElementPosition(TimeSpan.FromSeconds(StartTime + this.RewindShiftTime));
         }
 
         private bool CanRepeartTimeShift(object param)
@@ -2744,7 +2744,7 @@ namespace GalmeVik.ViewModels
             if (this.isRepeat) {
                 if (EndTime != 0) {
                     if (this.CurrentPositionProperty >= this.EndTime + this.ForwardShiftTime) {
-                        SetMediaElementPosition(TimeSpan.FromSeconds((double)(StartTime) + this.RewindShiftTime));
+                        SetMediaElementPosition(TimeSpan.FromSeconds(StartTime + this.RewindShiftTime));
                     }
                 }
             }
@@ -3775,7 +3775,7 @@ namespace GalmeVik.ViewModels
             this.SetRewindShiftEnabled();
             this.SetRewindShiftOpacity();
             this.SetTimeShiftOpacity(-1);
-            this.SetMediaElementPosition(TimeSpan.FromSeconds((double)(startElementTime) + this.RewindShiftTime));
+            this.SetMediaElementPosition(TimeSpan.FromSeconds(startElementTime + this.RewindShiftTime));
             this.SetCurrentPosition();
             this.ChangedPositionProperty = CurrentPositionProperty;
         }

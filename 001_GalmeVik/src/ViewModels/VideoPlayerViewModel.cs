@@ -1508,7 +1508,7 @@ namespace GalmeVik.ViewModels
             if (VgPlayer.PlayerFileName == null) return;
             object sender;
             SeekBarEventArgs e;
-            double thumbCenterPosX, x, diffPos;
+            double thumbCenterPosX, x;
 
             try
             {
@@ -1540,18 +1540,15 @@ namespace GalmeVik.ViewModels
             x = seekBarWidth - thumbWidth;
             if (thumbCenterPosX < 0)
             {
-                diffPos = 0;
-                ThumbX = diffPos;
+                ThumbX = 0;
             }
             else if (thumbCenterPosX > x)
             {
-                diffPos = x;
-                ThumbX = diffPos;
+                ThumbX = x;
             }
             else
             {
-                diffPos = thumbCenterPosX;
-                ThumbX = diffPos;
+                ThumbX = thumbCenterPosX;
             }
           
         }
@@ -1740,10 +1737,10 @@ namespace GalmeVik.ViewModels
         }
         public void SeekBarSizeChanged(object param)
         {
-            SeekBar mySlider = (SeekBar)param;
+            SeekBar seekBar = (SeekBar)param;
             // All pixel scaling in this class uses this width. Until the first size change it is
             // 0, and overlay scrubbing is skipped.
-            seekBarWidth = mySlider.ActualWidth;
+            seekBarWidth = seekBar.ActualWidth;
         }
         private bool  CanSeekBarSizeChanged(object param)
         {
@@ -1757,8 +1754,8 @@ namespace GalmeVik.ViewModels
         }
         public void ThumbSizeChanged(object param)
         {
-            Thumb mySlider = (Thumb)param;
-            thumbWidth = mySlider.ActualWidth;
+            Thumb thumb = (Thumb)param;
+            thumbWidth = thumb.ActualWidth;
         }
         private bool  CanThumbSizeChanged(object param)
         {
@@ -2573,7 +2570,7 @@ namespace GalmeVik.ViewModels
             isPlaying = false;
             if (imgPlay != null)
             {
-                PlayBtnSource = (ImageSource)imgPlay;
+                PlayBtnSource = imgPlay;
             }
             
             VgPlayer.PausePlayer();
@@ -2592,7 +2589,7 @@ namespace GalmeVik.ViewModels
             isPlaying = false;
             if (imgPlay != null)
             {
-                PlayBtnSource = (ImageSource)imgPlay;
+                PlayBtnSource = imgPlay;
             }
             VgPlayer.StopPlayer();
         }
@@ -3390,7 +3387,7 @@ namespace GalmeVik.ViewModels
             isPlaying = true;
             if (imgPause != null)
             {
-                PlayBtnSource = (ImageSource)imgPause;
+                PlayBtnSource = imgPause;
             }
             VgPlayer.RunPlayer();
             // Started last, so ticks only see the player once it is running.
