@@ -25,7 +25,7 @@ namespace hCipher
 
             // find connection point
             m_ConnectionPointContainer.FindConnectionPoint(ref uuidConnectionPoint, out poConnectionPoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)poConnectionPoint;
+            m_ConnectionPoint = poConnectionPoint;
 
             // init sink helper list
             m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -34,13 +34,13 @@ namespace hCipher
         // public constructor(s)
 
         //用户控件实现接口IConnectionPointContainer
-        public __CipherControl_EventProvider(object poConnectionPoint)
+        public __CipherControl_EventProvider(object connectionPointContainer)
             : base()
         {
             // Throws InvalidCastException unless the object implements IConnectionPointContainer.
             // The connection point is not looked up here; it and the sink list stay null until
             // Init runs.
-            m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)poConnectionPoint;
+            m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)connectionPointContainer;
         }
 
         // implicit dispose-destructor 对象销毁
