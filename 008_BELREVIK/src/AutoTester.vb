@@ -125,7 +125,7 @@ Public Class AutoTester
 
     ''' <summary>
     ''' In both lists the item at index i has Number i + 1, and every lookup relies on that through
-    ''' Item(Number - 1). An element with hp set and a GOE of -99, or a component with Value 0,
+    ''' Item(Number - 1). An element with Element set and a GOE of -99, or a component with Value 0,
     ''' counts as not yet valued. The five components are numbered 1 to 5.
     ''' </summary>
     Private _AutoTesterArgs As AutoTesterArgs = New AutoTesterArgs() With {.Status = TestStatus.Skating,
@@ -181,7 +181,7 @@ Public Class AutoTester
                             If _AutoTesterArgs.ProgramComponents.Where(Function(x) x.Value = 0).Count >= 1 Then
                                 AsyncUnvaluedPcsProc(_AutoTesterArgs, _CancelTokenAuthorizedProc.Token, 100, 1000)
                             End If
-                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp) And x.GOE = -99).Count >= 1 Then
+                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99).Count >= 1 Then
                                 AsyncUnvaluedGoesProc(_AutoTesterArgs, _CancelTokenAuthorizedProc.Token, 100, 1000)
                             End If
                         End If
@@ -239,7 +239,7 @@ Public Class AutoTester
                         ' a component job started just above is still running, this check fails
                         ' and GOEs wait for a later tick.
                         If _IsProcessing = False AndAlso GetRandomBoolean(ProbabilityTimerReview) Then
-                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp) And x.GOE = -99).Count >= 1 Then
+                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99).Count >= 1 Then
                                 '; GOEは独立処理
                                 AsyncUnvaluedGoesProc(_AutoTesterArgs, _CancelTokenReviewProc.Token, 500, 3000)
                             End If
@@ -289,7 +289,7 @@ Public Class AutoTester
                             End If
                         End If
                         If _IsProcessing = False Then
-                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp) And x.GOE = -99).Count >= 1 Then
+                            If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99).Count >= 1 Then
                                 '; GOEは独立処理
                                 If GetRandomBoolean(80) = True Then
                                     AsyncUnvaluedGoesProc(_AutoTesterArgs, _CancelTokenAuthorizedProc.Token, 100, 1500)
@@ -337,9 +337,9 @@ Public Class AutoTester
         _AutoTesterArgs.ChangedElemNum = intElemNum
         If _AutoTesterArgs.Elements.Count >= intElemNum Then
             ' The same text again is a no-op: IsConfirmed is not reset and no grading starts.
-            If strElem <> _AutoTesterArgs.Elements.Item(intElemNum - 1).hp Then
+            If strElem <> _AutoTesterArgs.Elements.Item(intElemNum - 1).Element Then
                 With _AutoTesterArgs.Elements.Item(intElemNum - 1)
-                    .hp = strElem
+                    .Element = strElem
                     .IsConfirmed = False
                 End With
             Else
@@ -351,7 +351,7 @@ Public Class AutoTester
             For nCnt As Integer = _AutoTesterArgs.Elements.Count + 1 To intElemNum
                 _AutoTesterArgs.Elements.Add(New Element() With {.Number = nCnt})
             Next
-            _AutoTesterArgs.Elements.Item(intElemNum - 1).hp = strElem
+            _AutoTesterArgs.Elements.Item(intElemNum - 1).Element = strElem
         End If
 
         If IsActived = False Then Return
@@ -404,7 +404,7 @@ Public Class AutoTester
         ' list order, which AsyncNextProc then grades.
         For Each SelectedElem As Element In _AutoTesterArgs.Elements
             With SelectedElem
-                If String.IsNullOrWhiteSpace(.hp) = False Then
+                If String.IsNullOrWhiteSpace(.Element) = False Then
                     _AutoTesterArgs.Elements.Item(.Number - 1).IsConfirmed = True
                     _AutoTesterArgs.CurrentElemNum = .Number
                 End If
@@ -603,7 +603,7 @@ Public Class AutoTester
         If IsActived = False Then Return
         ' Gives every element with text and a GOE of -99 a random GOE, and every component with
         ' Value 0 a random component. CheckUnvalued is then False when Send is called.
-        For Each SelectedElem As Element In _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp) And x.GOE = -99)
+        For Each SelectedElem As Element In _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99)
             _AutoTesterArgs.Elements.Item(SelectedElem.Number - 1).GOE = GetRandomGOE()
             RaiseEvent GoeValued(New AutoTesterGoeArgs() With {.Element = SelectedElem})
         Next
@@ -633,7 +633,7 @@ Public Class AutoTester
 
     Private Function CheckUnvalued()
         '; 未設定要素/PCSを調べる
-        If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp) And x.GOE = -99).Count >= 1 Then
+        If _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99).Count >= 1 Then
             Return True
         End If
         If _AutoTesterArgs.ProgramComponents.Where(Function(x) x.Value = 0).Count >= 1 Then
@@ -753,7 +753,7 @@ Public Class AutoTester
         If IsActived = False OrElse (_AutoTesterArgs.Status = TestStatus.Locked And _AutoTesterArgs.IsSent) Then Return
         Try
             If arg.Status = _AutoTesterArgs.Status Then
-                If arg.CurrentElemNum > 0 AndAlso arg.Elements.Count >= arg.CurrentElemNum AndAlso String.IsNullOrWhiteSpace(arg.Elements.Item(arg.CurrentElemNum - 1).hp) = False Then
+                If arg.CurrentElemNum > 0 AndAlso arg.Elements.Count >= arg.CurrentElemNum AndAlso String.IsNullOrWhiteSpace(arg.Elements.Item(arg.CurrentElemNum - 1).Element) = False Then
                     ' An ungraded element is always graded; an element that already has a GOE is
                     ' regraded with a one-in-five chance.
                     If arg.Elements.Item(arg.CurrentElemNum - 1).GOE = -99 OrElse GetRandomBoolean(20) Then
@@ -795,7 +795,7 @@ Public Class AutoTester
         If IsActived = False OrElse (_AutoTesterArgs.Status = TestStatus.Locked And _AutoTesterArgs.IsSent) Then Return
         Try
             If arg.Status = _AutoTesterArgs.Status Then
-                If arg.ChangedElemNum > 0 AndAlso arg.Elements.Count >= arg.ChangedElemNum AndAlso String.IsNullOrWhiteSpace(arg.Elements.Item(arg.ChangedElemNum - 1).hp) = False Then
+                If arg.ChangedElemNum > 0 AndAlso arg.Elements.Count >= arg.ChangedElemNum AndAlso String.IsNullOrWhiteSpace(arg.Elements.Item(arg.ChangedElemNum - 1).Element) = False Then
                     Dim TaskProc As Task = Task.Run(Async Function()
                                                         ct.ThrowIfCancellationRequested()
                                                         '; 非同期処理を行うメソッド
@@ -825,7 +825,7 @@ Public Class AutoTester
         If IsActived = False OrElse (_AutoTesterArgs.Status = TestStatus.Locked And _AutoTesterArgs.IsSent) Then Return
         Try
             If arg.Status = _AutoTesterArgs.Status Then
-                Dim ListElements As List(Of Element) = arg.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.hp)).ToList
+                Dim ListElements As List(Of Element) = arg.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element)).ToList
                 If ListElements Is Nothing OrElse ListElements.Count <= 0 Then Return
                 '; 非同期処理を行うメソッド
                 Dim TaskProc As Task = Task.Run(Async Function()

@@ -35,17 +35,6 @@ Public Class Element
         End Set
     End Property
     ''' <summary>
-    ''' The element text under the name AutoTester uses; the same value as Element.
-    ''' </summary>
-    Public Property hp As String
-        Get
-            Return _Element
-        End Get
-        Set(value As String)
-            _Element = value
-        End Set
-    End Property
-    ''' <summary>
     ''' 実行された技に与えられたインフォメーション記号 (例:q, !, !!, &lt;, &lt;&lt;, etc.)
     ''' </summary>
     Public Property Info As String
