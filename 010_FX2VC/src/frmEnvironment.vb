@@ -228,7 +228,7 @@ Public Class frmEnvironment
 
 	End Sub
 
-	Private Sub cboNativeRec_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLanguage.SelectedIndexChanged
+	Private Sub cboLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLanguage.SelectedIndexChanged
 		' The language takes effect as soon as it is selected, without Apply.
 		gstrLang = cboLanguage.SelectedItem
 	End Sub

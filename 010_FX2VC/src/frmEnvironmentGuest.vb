@@ -1,10 +1,10 @@
 Public Class frmEnvironmentGuest
 
-    Private Sub frmEnvironment_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmEnvironmentGuest_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         SaveFormPosition(Me)
     End Sub
 
-    Private Sub frmEnvironment_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmEnvironmentGuest_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         RestoreFormPosition(Me)
 

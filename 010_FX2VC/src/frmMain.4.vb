@@ -85,7 +85,7 @@ Partial Public Class frmMain
 
     End Sub
 
-	Private Sub btnNos_Click(ByVal sender As Object, ByVale As System.EventArgs)
+	Private Sub btnNos_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim intIndex As Integer
         ' The button Tag holds the element index.
         intIndex = CInt(CType(sender, System.Windows.Forms.Button).Tag)
@@ -102,7 +102,7 @@ Partial Public Class frmMain
 			End If
 			pintSelectedElementPos = intIndex
 			TimeLineDraw()
-			SetectElementBoxProc(intIndex)
+			SelectElementBoxProc(intIndex)
 			timReverse.Enabled = False
 			pintStatus = VC_PLAYING
 			VideoPlayer.PlayerSpeedRatio = 1
@@ -117,7 +117,7 @@ Partial Public Class frmMain
     ''' Index 0 or an element with no trims selects the whole file. Otherwise it seeks to the
     ''' element start, but only when both cut times exist.
     ''' </summary>
-    Private Sub SetectElementBoxProc(ByVal intIndex As Integer)
+    Private Sub SelectElementBoxProc(ByVal intIndex As Integer)
         Try
             If intIndex = 0 OrElse lblTrims(intIndex).Text = "" Then
                 pdblElePosSt = 0
@@ -403,7 +403,7 @@ Partial Public Class frmMain
             pintPrevSelectedElementPos = 0
             pnlTime.Visible = True
             Call TimeLineDraw()
-            Call SetectElementBoxProc(pintSelectedElementPos)
+            Call SelectElementBoxProc(pintSelectedElementPos)
             Application.DoEvents()
             VideoPlayer.PausePlayer()
             ' Player is opened and paused, ready for element playback.

@@ -15,21 +15,20 @@ Partial Public Class frmMain
             And pintStatus <> 5 And pintStatus <> VC_REVERSE And pintStatus <> VC_SLOWREV Then Exit Sub
         Dim min As Long
         Dim sec As Long
-        Dim msec As Long
+        Dim lngHs As Long
         min = VideoPlayer.GetFrameInfo(e.frameId, TFrameInfoId.fi_SampleTime_Min)
         sec = VideoPlayer.GetFrameInfo(e.frameId, TFrameInfoId.fi_SampleTime_Sec)
-        msec = VideoPlayer.GetFrameInfo(e.frameId, TFrameInfoId.fi_SampleTime_Hs)
-        Dim ms As Long
-        ' Despite the name, ms counts hundredths of a second. For example, 1 min 2 s 50 hs gives
-        ' (60 + 2) * 100 + 50 = 6250, which is 62.5 s.
-        ms = (min * 60 + sec) * 100 + msec   ' msec = 1/100 sec.
+        lngHs = VideoPlayer.GetFrameInfo(e.frameId, TFrameInfoId.fi_SampleTime_Hs)
+        Dim lngHundredths As Long
+        ' For example, 1 min 2 s 50 hs gives (60 + 2) * 100 + 50 = 6250, which is 62.5 s.
+        lngHundredths = (min * 60 + sec) * 100 + lngHs   ' lngHs = 1/100 sec.
         Try
             ' DispPlayTime takes tenths of a second, so 6250 becomes 625. The trim handlers pass
             ' the same unit.
-            DispPlayTime(ms / 10)
+            DispPlayTime(lngHundredths / 10)
             ' pdblTimeLineScale is pixels per hundredth of a second. The line is then clamped to
             ' the right edge of the timeline.
-            picCurrentLine.Left = pdblTimeLineScale * ms
+            picCurrentLine.Left = pdblTimeLineScale * lngHundredths
             If picCurrentLine.Left > picTime.Width Then
                 picCurrentLine.Left = picTime.Width
             End If
@@ -49,8 +48,8 @@ Partial Public Class frmMain
                 End If
             Else
                 ' One hundredth of a second is 100,000 player units. The +5 pauses 50 ms before
-                ' the end; for example, ms 6245 becomes 6250 * 100000 = 62.5 s.
-                If (ms + 5) * 100000 >= VideoPlayer.GetPlayerDuration Then
+                ' the end; for example, lngHundredths 6245 becomes 6250 * 100000 = 62.5 s.
+                If (lngHundredths + 5) * 100000 >= VideoPlayer.GetPlayerDuration Then
                     VideoPlayer.SetPlayerTimePosition(VideoPlayer.GetPlayerDuration)
                     VideoPlayer.PausePlayer()
                 End If

@@ -2,7 +2,7 @@ Public Class frmSaver
     Private lblFuncs() As Label
     Private lblNames() As Label
 
-    Private Sub frmConfirm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSaver_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Indexes match the panel position numbers used in frmMain.pstrPanelNameData; entries
         ' without a label stay Nothing.
         ReDim lblFuncs(30)
