@@ -361,7 +361,7 @@ Partial Public Class frmMain
             timCheckAlive2.Interval = 1000
 
             ' The periodic send runs only when online.
-            timSockOut.Interval = VC_PLAYING
+            timSockOut.Interval = 10
             timSockOut.Enabled = True
         End If
 

@@ -601,10 +601,10 @@ Partial Public Class frmMain
 
         Me.ComnetSocket.SendData(byteSend)
 
-        ' This blocks the caller until SendComplete fires or 1001 sleeps of VC_PLAYING ms each
+        ' This blocks the caller until SendComplete fires or 1001 sleeps of 10 ms each
         ' have passed. The message is not resent on timeout.
         While (True)
-            Thread.Sleep(VC_PLAYING)
+            Thread.Sleep(10)
             If pbolSocketSendComplete = True Then
                 Exit While
             End If
@@ -633,7 +633,7 @@ Partial Public Class frmMain
         Me.ComnetSocket2.SendData(byteSend)
 
         While (True)
-            Thread.Sleep(VC_PLAYING)
+            Thread.Sleep(10)
             If pbolSocketSendComplete2 = True Then
                 Exit While
             End If
@@ -673,10 +673,10 @@ Partial Public Class frmMain
 
     ' 接続が確立されているか？を判断する処理
     Private Sub timCheckAlive_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timCheckAlive.Tick
-        ' Any received data resets this counter. Once it passes VC_PLAYING ticks without data, the
+        ' Any received data resets this counter. Once it passes 10 ticks without data, the
         ' link is closed and reconnection is handed back to timTcpConnect.
         pintAliveCount += 1
-        If pintAliveCount > VC_PLAYING Then
+        If pintAliveCount > 10 Then
             pintAliveCount = 0
 
             ComnetSocket.Close()
@@ -691,7 +691,7 @@ Partial Public Class frmMain
         ' The same check applies to the backup link. Both any received data and "time" messages
         ' reset this counter.
         pintAliveCount2 += 1
-        If pintAliveCount2 > VC_PLAYING Then
+        If pintAliveCount2 > 10 Then
             pintAliveCount2 = 0
 
             ComnetSocket2.Close()
