@@ -471,11 +471,10 @@ Module modJudge
         With frmMain
 
             markJudgeDone = True
-            ' INFO_ATTENTION is 16 and serves here as the element row count, the same as
-            ' MAX_ELEMENT's initial value. Rows are read until the first hidden one. A hidden
-            ' first row means no elements, so marks are not complete. Every visible row before
-            ' that needs a GOE.
-            For i = 1 To INFO_ATTENTION
+            ' Rows 1 to MAX_ELEMENT are read until the first hidden one. A hidden first row
+            ' means no elements, so marks are not complete. Every visible row before that needs
+            ' a GOE.
+            For i = 1 To MAX_ELEMENT
                 If Not .elmHost(i).Visible Then
                     If i = 1 Then
                         markJudgeDone = False
@@ -1095,7 +1094,7 @@ Module modJudge
                 Return False
         End Select
 
-        For i = 1 To INFO_ATTENTION
+        For i = 1 To MAX_ELEMENT
             If ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":0" Then
                 Return True
             End If
@@ -1255,7 +1254,7 @@ Module modJudge
         Dim i As Integer
         Dim strKey As String
 
-        For i = 1 To INFO_ATTENTION
+        For i = 1 To MAX_ELEMENT
 
             strKey = "No" & Format(i, "00")
             WriteRegistry("Elements", strKey, ":")
