@@ -642,8 +642,8 @@ Public Class ctrlVideo
         Dim strBeforeTempEnd As String
 
         Dim dblDuration As Double = Double.Parse(CStr(1))
-        Dim lngStartTime As Double      '要素の開始時刻
-        Dim lngEndTime As Double        '要素の終了時刻
+        Dim dblStartTime As Double      '要素の開始時刻
+        Dim dblEndTime As Double        '要素の終了時刻
 
         ' Element n keeps its start at index 2n-1 and its end at 2n of gstrCutTime.
         strTempStart = Trim(gstrCutTime((gintCurrentElePos * 2) - 1))
@@ -666,25 +666,25 @@ Public Class ctrlVideo
         End If
 
         ' 開始時刻と終了時刻のデータ設定
-        lngStartTime = ConvTimeStr2Double(strBeforeTempStart)
-        lngEndTime = ConvTimeStr2Double(strBeforeTempEnd)
+        dblStartTime = ConvTimeStr2Double(strBeforeTempStart)
+        dblEndTime = ConvTimeStr2Double(strBeforeTempEnd)
 
         ' 要素時間を計算する
         If bolLeftFlag Then
             '  起動取消
-            lngStartTime = lngStartTime - dblDuration
-            lngEndTime = lngEndTime - dblDuration
+            dblStartTime = dblStartTime - dblDuration
+            dblEndTime = dblEndTime - dblDuration
 
             ' A one-second shift that would make either bound negative is discarded whole, before
             ' gintCutTimeDuration changes.
-            If lngStartTime < 0 OrElse lngEndTime < 0 Then
+            If dblStartTime < 0 OrElse dblEndTime < 0 Then
                 Exit Sub
             End If
             gintCutTimeDuration(gintCurrentElePos) -= Integer.Parse(CStr(dblDuration))
         Else
             '  起動
-            lngStartTime = lngStartTime + dblDuration
-            lngEndTime = lngEndTime + dblDuration
+            dblStartTime = dblStartTime + dblDuration
+            dblEndTime = dblEndTime + dblDuration
             gintCutTimeDuration(gintCurrentElePos) += Integer.Parse(CStr(dblDuration))
         End If
 
@@ -692,8 +692,8 @@ Public Class ctrlVideo
         Dim lngEndtime2 As Long
 
         ' Seconds are scaled by 1000 for ConvTimeLong2Str, matching the scale CalcTimeShift uses.
-        lngStarttime2 = Long.Parse(CStr(lngStartTime * 1000))
-        lngEndtime2 = Long.Parse(CStr(lngEndTime * 1000))
+        lngStarttime2 = Long.Parse(CStr(dblStartTime * 1000))
+        lngEndtime2 = Long.Parse(CStr(dblEndTime * 1000))
 
         gstrCutTime((gintCurrentElePos * 2) - 1) = ConvTimeLong2Str(lngStarttime2, 1)
         gstrCutTime((gintCurrentElePos * 2)) = ConvTimeLong2Str(lngEndtime2, 1)
