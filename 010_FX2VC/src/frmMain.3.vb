@@ -213,7 +213,7 @@ Partial Public Class frmMain
         End If
 
         '画面タイトル表示　Ver.XX
-        Me.Text = "FX Video Cutter HD  Version " & Application.ProductVersion.ToString
+        Me.Text = "FX Video Cutter HD  Version " & Application.ProductVersion
 
         'ヘッダ非表示
         lblHeader.Text = ""

@@ -123,8 +123,7 @@ Partial Public Class frmMain
                     pbol2ndHalfBonus = False
                     lblHalf00.Visible = False
                 End If
-                Dim productVersion As String = Application.ProductVersion
-                SendSockdata("VcCompletedInitialized:" & strOpenFileName & ":" & gstrVCName & ":" & productVersion)
+                SendSockdata("VcCompletedInitialized:" & strOpenFileName & ":" & gstrVCName & ":" & Application.ProductVersion)
 
             Case "competitor"
                 If gstrLang = "English" Then

@@ -422,16 +422,13 @@ Partial Public Class frmMain
 
     ' データ受信したとき
     Private Sub ComnetSocket_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As System.Int32) Handles ComnetSocket.DataArrival
-        Dim byteRecv As Byte()
         Dim strRecv, strData As String
         Dim strData2() As String
         Dim intLp As Integer
 
         pintAliveCount = 0  ' 応答がきた＝生きているので0に
 
-        byteRecv = recv_data
-
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(byteRecv)  '文字コードの変換(UTF-8)
+        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)  '文字コードの変換(UTF-8)
 
         strData = pstrRecvRemain + strRecv 'つなげる
 
@@ -514,15 +511,13 @@ Partial Public Class frmMain
 
     ' データ受信したとき
     Private Sub ComnetSocket2_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As System.Int32) Handles ComnetSocket2.DataArrival
-        Dim byteRecv As Byte()
         Dim strRecv, strData As String
         Dim strData2() As String
         Dim intLp As Integer
 
         pintAliveCount2 = 0  ' 応答がきた＝生きているので0に
 
-        byteRecv = recv_data
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(byteRecv)  '文字コードの変換(UTF-8)
+        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)  '文字コードの変換(UTF-8)
 
         strData = pstrRecvRemain2 + strRecv 'つなげる
 
@@ -805,7 +800,6 @@ Partial Public Class frmMain
 
     Private Function Elapse2Sec(ByVal strTime As String) As String
         Dim lngH, lngM, lngS, lngF As Long
-        Dim strOut As String
 
         ' Fixed positions are expected as "HH:MM:SS.F". For example, "01:02:03.4" gives 3723.4.
         ' Only one fractional digit is used. A string shorter than 10 characters throws, and
@@ -815,8 +809,7 @@ Partial Public Class frmMain
         lngS = CLng(Val(strTime.Substring(6, 2)))
         lngF = CLng(Val(strTime.Substring(9, 1)))
 
-        strOut = (lngH * 3600 + lngM * 60 + lngS).ToString + "." + lngF.ToString
-        Return strOut
+        Return (lngH * 3600 + lngM * 60 + lngS).ToString + "." + lngF.ToString
     End Function
 
     Private Sub timSockOut_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timSockOut.Tick

@@ -36,7 +36,7 @@ Module modAutoUpdaterProc
 
         Try
             ' If Start throws, the error is dropped and the old build keeps running.
-            Dim b As Boolean = processBat.Start
+            processBat.Start()
 
             End    'End Appにしないと、ファイルロックが解除されない。Closeだと解錠されない
         Catch ex As Exception
@@ -62,14 +62,14 @@ Module modAutoUpdaterProc
     End Function
 
     Function GetMyExeName(obj As Object) As String
-        Dim strExeName As Object
+        Dim strExeName As String
 
         ' This is the assembly that defines obj's type, so pass an object from the executable
         ' itself.
-        Dim FilePath As Object = obj.GetType().Assembly.Location
+        Dim FilePath As String = obj.GetType().Assembly.Location
 
-        strExeName = System.IO.Path.GetFileName(CStr(FilePath))
+        strExeName = System.IO.Path.GetFileName(FilePath)
 
-        Return CStr(strExeName)
+        Return strExeName
     End Function
 End Module

@@ -183,8 +183,7 @@ Module modCutter
                 If Not lstMarks.Contains(c.Value) Then lstMarks.Add(c.Value)
             Next
         Next
-        Dim strOut As String = String.Join("", lstMarks)
-        Return strOut
+        Return String.Join("", lstMarks)
     End Function
 
     ''' <summary>Cuts the text at its last "review": "3Lz review" gives "3Lz ".</summary>
