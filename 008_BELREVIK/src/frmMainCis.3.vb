@@ -545,12 +545,12 @@ Partial Public Class frmMainCis
 
 
     Private Sub SetRsElements(ByVal strcmd() As String)
-        Dim dblBase As Integer
+        Dim intFieldsPerElement As Integer
         Dim i As Integer
         Dim strEle() As String = {"", "", "", ""}
 
         If strcmd.Length >= 2 Then
-            dblBase = 3
+            intFieldsPerElement = 3
 
             For i = 0 To strcmd.Length - 2 / 3
 
@@ -561,9 +561,9 @@ Partial Public Class frmMainCis
 
                 ' Each triple starting at index 2 is copied into slots 1–3 so SetElement reads it
                 ' like a single element command.
-                strEle(1) = strcmd(2 + i * dblBase + 0)
-                strEle(2) = strcmd(2 + i * dblBase + 1)
-                strEle(3) = strcmd(2 + i * dblBase + 2)
+                strEle(1) = strcmd(2 + i * intFieldsPerElement + 0)
+                strEle(2) = strcmd(2 + i * intFieldsPerElement + 1)
+                strEle(3) = strcmd(2 + i * intFieldsPerElement + 2)
                 SetElement(strEle)
             Next
         End If
