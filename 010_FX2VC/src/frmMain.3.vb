@@ -41,31 +41,32 @@ Partial Public Class frmMain
 
     Private Sub DispStatus()
 
-        ' Only -2, -1 and 2 set a colour. Every other status keeps the colour left by the last of
-        ' those. Codes with an empty case, and codes not listed, leave the text unchanged.
+        ' Only VC_RESET, VC_INITIALIZING and VC_STANDBY_RECORDING set a colour. Every other status
+        ' keeps the colour left by the last of those. Codes with an empty case, and codes not
+        ' listed, leave the text unchanged.
         Select Case pintStatus
-            Case -2
+            Case VC_RESET
                 lblStatus.Text = "RESET...."
                 lblStatus.ForeColor = System.Drawing.Color.White
-            Case -1
+            Case VC_INITIALIZING
                 lblStatus.Text = "INITIALIZING...."
                 lblStatus.ForeColor = System.Drawing.Color.White
-            Case 2
+            Case VC_STANDBY_RECORDING
                 lblStatus.Text = "LIVE"
                 lblStatus.ForeColor = System.Drawing.Color.Blue
-            Case 1
+            Case VC_RECORDING
                 lblStatus.Text = "RECORDING"
-            Case 10
+            Case VC_PLAYING
                 lblStatus.Text = "PLAY"
-            Case 20
+            Case VC_REVERSE
                 lblStatus.Text = "PLAY REVERSE"
-            Case 11
+            Case VC_SLOW
                 lblStatus.Text = "PLAY SLOW"
-            Case 12
+            Case VC_SSLOW
                 lblStatus.Text = "PLAY SUPER SLOW"
-            Case 21
+            Case VC_SLOWREV
                 lblStatus.Text = "PLAY SLOW REV."
-            Case 5
+            Case VC_PAUSE
                 lblStatus.Text = "PAUSE"
             Case 0
             Case 3
@@ -151,8 +152,8 @@ Partial Public Class frmMain
     Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
 
-        ' Shortcut keys work only while the status is 1 (RECORDING).
-        If pintStatus <> 1 Then
+        ' Shortcut keys work only while the status is VC_RECORDING.
+        If pintStatus <> VC_RECORDING Then
             Exit Sub
         End If
 
@@ -351,7 +352,7 @@ Partial Public Class frmMain
         Call ResetProc()
 
         ' LIVE is set only after ResetProc has run.
-        pintStatus = 2
+        pintStatus = VC_STANDBY_RECORDING
         VideoGrabber.Visible = True
 
 

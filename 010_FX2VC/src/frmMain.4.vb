@@ -15,9 +15,9 @@ Partial Public Class frmMain
 		btnSplit.Enabled = False
 		btnDelete.Enabled = False
 		btnStartSkating.Enabled = False
-        ' Statuses 1 and 2 are treated as recording, so PlayTerminateProc only runs when neither
-        ' those nor -1 are set.
-        If pintStatus <> -1 And pintStatus <> 2 And pintStatus <> 1 Then
+        ' VC_RECORDING and VC_STANDBY_RECORDING are treated as recording, so PlayTerminateProc
+        ' only runs when neither those nor VC_INITIALIZING are set.
+        If pintStatus <> VC_INITIALIZING And pintStatus <> VC_STANDBY_RECORDING And pintStatus <> VC_RECORDING Then
             Call PlayTerminateProc()
         End If
         TimeLineClear()
@@ -25,7 +25,7 @@ Partial Public Class frmMain
 		picCurrentLine.Left = 0
         ' Pauses rather than stops, so the next START can call ResumeRecording on the same
         ' grabber.
-        If pintStatus = 1 Or pintStatus = 2 Then
+        If pintStatus = VC_RECORDING Or pintStatus = VC_STANDBY_RECORDING Then
             VideoGrabber.PauseRecording()
         End If
         VideoPlayer.Visible = False
@@ -93,10 +93,11 @@ Partial Public Class frmMain
     End Sub
 
 	''' <summary>
-	''' Playback is refused while recording (status 1 or 2) and for elements with no trims.
+	''' Playback is refused while recording (VC_RECORDING or VC_STANDBY_RECORDING) and for
+	''' elements with no trims.
 	''' </summary>
 	Private Sub PlayBackProc(ByVal intIndex As Integer)
-		If pintStatus <> 2 And pintStatus <> 1 Then
+		If pintStatus <> VC_STANDBY_RECORDING And pintStatus <> VC_RECORDING Then
 			If lblTrims(intIndex).Text = "" Then
 				Exit Sub
 			End If
@@ -179,9 +180,10 @@ Partial Public Class frmMain
             Application.DoEvents()
             Try
                 With VideoGrabber
-                    ' Status 1 must be set before ResumeRecording so the first-frame and
-                    ' frame-progress handlers, which act only in status 1, start updating at once.
-                    pintStatus = 1
+                    ' VC_RECORDING must be set before ResumeRecording so the first-frame and
+                    ' frame-progress handlers, which act only in VC_RECORDING, start updating at
+                    ' once.
+                    pintStatus = VC_RECORDING
                     Debug.Print("Before    ResumeRecording" & Now.ToString("HH:mm:ss.fff"))
 					Debug.Print("ResumeReording=" & CStr(VideoGrabber.ResumeRecording))
 
@@ -232,7 +234,7 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 			End If
-            ' Leaving status 1 here stops OnFrameProgress2 from moving pstrRecordingPos, so the
+            ' Leaving VC_RECORDING here stops OnFrameProgress2 from moving pstrRecordingPos, so the
             ' closing cut time below is the position at stop.
             pintStatus = VC_PLAYING
             If pbolClientMode = False Then
@@ -407,7 +409,7 @@ Partial Public Class frmMain
             Application.DoEvents()
             VideoPlayer.PausePlayer()
             ' Player is opened and paused, ready for element playback.
-            pintStatus = 5
+            pintStatus = VC_PAUSE
             DispStatus()
         Catch ex As Exception
             WriteAppLog(ex.Message)
@@ -417,7 +419,7 @@ Partial Public Class frmMain
     Private Sub VideoGrabber_OnFirstFrameReceived(ByVal sender As Object, ByVal e As System.EventArgs) Handles VideoGrabber.OnFirstFrameReceived
         ' Reports the first frame time to the partner only for a recording started by
         ' RecordStartStopProc.
-        If pintStatus = 1 Then
+        If pintStatus = VC_RECORDING Then
             Debug.Print("on First Frame Received  " & Now.ToString("HH:mm:ss.fff"))
             lblRecStartTime.Text = Now.ToString("HH:mm:ss") & "." & Now.Millisecond.ToString("000")
             SockOutBufferWrite("FrVcFirstFrameReceived:" & Now.ToString("HH:mm:ss") & "." & Now.Millisecond.ToString("000"))
@@ -426,7 +428,7 @@ Partial Public Class frmMain
     Private Sub VideoGrabber_OnFrameProgress2(ByVal sender As Object, ByVal e As VidGrab.TOnFrameProgress2EventArgs) Handles VideoGrabber.OnFrameProgress2
         Dim pdtTempStart As DateTime = Now
         Dim pdtTimeSpan As TimeSpan
-        If pintStatus = 1 Then
+        If pintStatus = VC_RECORDING Then
             pdtTimeSpan = pdtTempStart - pdtRecordStartTime
             ' TimeSpan text such as "00:01:23.4567890" becomes "01:23.4" (mm:ss plus tenths), so
             ' hours are dropped. The appended "00" keeps Substring(3, 7) from throwing when a

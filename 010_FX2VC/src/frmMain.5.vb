@@ -107,8 +107,8 @@ Partial Public Class frmMain
         imgX = ((1366 * pdblZoom) * (pdblXrat) - pintXpos) * -1
         imgY = ((768 * pdblZoom) * (pdblYrat) - pintYpos) * -1
 
-        ' Status 5 is the paused state set by btnResume and by clicking the timeline.
-        If pintStatus = 5 Then
+        ' VC_PAUSE is the paused state set by btnResume and by clicking the timeline.
+        If pintStatus = VC_PAUSE Then
             Debug.WriteLine(e.Delta)
             If e.Delta > 0 Then
                 ' 100000 units of 100 ns move the paused picture by 10 ms per wheel notch.
@@ -136,7 +136,7 @@ Partial Public Class frmMain
             MessageBox.Show("Error Player Stop & Close" & vbLf _
                             + ex.Message)
         End Try
-        pintStatus = 2
+        pintStatus = VC_STANDBY_RECORDING
         DispStatus()
     End Sub
 
@@ -154,7 +154,7 @@ Partial Public Class frmMain
     Private Sub btnResume_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResume.Click
         timReverse.Enabled = False        '¾å°¸
         VideoPlayer.PausePlayer()
-        pintStatus = 5
+        pintStatus = VC_PAUSE
         DispStatus()
     End Sub
 
@@ -195,7 +195,7 @@ Partial Public Class frmMain
         VideoPlayer.PausePlayer()
         Call DispPlayTime(lngPos / 1000000)
         pbolRepeat = False
-        pintStatus = 5
+        pintStatus = VC_PAUSE
         DispStatus()
 
         pintPointedElementPos = GetElementNoByTime(lngPos)
@@ -296,7 +296,7 @@ Partial Public Class frmMain
         Dim strCurTime As String
         ' Trimming only works while paused. The new in time must be earlier than the current out
         ' time.
-        If pintStatus = 5 Then
+        If pintStatus = VC_PAUSE Then
             ' The position divided by 10000 gives milliseconds for ConvTimeLong2Str.
             strCurTime = ConvTimeLong2Str(VideoPlayer.PlayerTimePosition / 10000, 1)
             If strCurTime < pstrCutTime(pintSelectedElementPos * 2) Then
@@ -326,7 +326,7 @@ Partial Public Class frmMain
     Private Sub TrimOutProc()
         Dim tmpCutTime() As String
         Dim strCurTime As String
-        If pintStatus = 5 Then
+        If pintStatus = VC_PAUSE Then
             If pintSelectedElementPos = 0 Then
                 Exit Sub
             End If

@@ -55,11 +55,11 @@ Partial Public Class frmMain
                     FXIniFileWrite("Settings", "IpStreamingURL", gstrIpURL)
                     If InitialVideo(VideoGrabber, False) = -1 Then
                     End If
-                    pintStatus = -2
+                    pintStatus = VC_RESET
                     DispStatus()
                     ResetVideo()
                     VideoGrabber.PauseRecording()
-                    pintStatus = 2
+                    pintStatus = VC_STANDBY_RECORDING
                     DispStatus()
                 End If
             Case "changeipforprs"

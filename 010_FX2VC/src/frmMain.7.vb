@@ -66,7 +66,7 @@ Partial Public Class frmMain
             Me.Invoke(inv, New Object() {intLine, strElement})
         Else
             ' 前回のセットを戻す（白黒反転）
-            If (pintLineOld > 0) And (pintStatus = 1) Then
+            If (pintLineOld > 0) And (pintStatus = VC_RECORDING) Then
                 btnElements(pintLineOld).BackColor = Color.Blue
                 btnElements(pintLineOld).ForeColor = Color.White
             End If
@@ -76,7 +76,7 @@ Partial Public Class frmMain
             btnElements(intLine).Text = strElement
             WriteElementTitle(intLine)
             ' もし、再生中の場合、そのエレメントを反転（黒白反転）
-            If pintStatus = 1 Then
+            If pintStatus = VC_RECORDING Then
                 btnElements(intLine).BackColor = Color.White
                 btnElements(intLine).ForeColor = Color.Blue
             End If
@@ -128,7 +128,7 @@ Partial Public Class frmMain
         '------------------------------------------------
         ' 現在の状況からINIT状態にする
         '------------------------------------------------
-        pintStatus = -2
+        pintStatus = VC_RESET
         DispStatus()
         '------------------------------------------------
         ' VIDEO に終了を送る
@@ -835,9 +835,9 @@ Partial Public Class frmMain
         pintVideoRecRetryCt = 0
         lblVideoRecError.Visible = False
         timRecStart.Enabled = False
-        ' Status 2 enables the start/stop control. The retry count and the start timer are cleared
-        ' because the device is now ready.
-        pintStatus = 2
+        ' VC_STANDBY_RECORDING enables the start/stop control. The retry count and the start timer
+        ' are cleared because the device is now ready.
+        pintStatus = VC_STANDBY_RECORDING
         btnStartStop.Visible = True
         btnStartStop.Enabled = True
         btnInitialVideo.Visible = False

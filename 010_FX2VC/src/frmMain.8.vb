@@ -9,10 +9,10 @@ Partial Public Class frmMain
     Private Delegate Sub SetElementsInvoker(ByVal no As Integer, ByVal str As String)
 
     Private Sub VideoPlayer_OnFrameProgress(ByVal sender As Object, ByVal e As VidGrab.TOnFrameProgressEventArgs) Handles VideoPlayer.OnFrameProgress
-        ' Status 5 is the paused-at-marker state set by the trim handlers. It has no named
-        ' constant but must still update the display.
+        ' VC_PAUSE is also the paused-at-marker state set by the trim handlers, and it must still
+        ' update the display.
         If pintStatus <> VC_PLAYING And pintStatus <> VC_SLOW And pintStatus <> VC_SSLOW _
-            And pintStatus <> 5 And pintStatus <> VC_REVERSE And pintStatus <> VC_SLOWREV Then Exit Sub
+            And pintStatus <> VC_PAUSE And pintStatus <> VC_REVERSE And pintStatus <> VC_SLOWREV Then Exit Sub
         Dim min As Long
         Dim sec As Long
         Dim lngHs As Long
@@ -99,7 +99,7 @@ Partial Public Class frmMain
             pbolRepeat = False
             ' Looping is turned off and the marker state set, so frame progress keeps drawing
             ' without jumping back.
-            pintStatus = 5
+            pintStatus = VC_PAUSE
             DispStatus()
             pintPointedElementPos = GetElementNoByTime(lngIn)
             ' A positive element number enables split and delete. Otherwise only insert is
@@ -126,7 +126,7 @@ Partial Public Class frmMain
             VideoPlayer.PausePlayer()
             DispPlayTime(lngOut / 1000000)
             pbolRepeat = False
-            pintStatus = 5
+            pintStatus = VC_PAUSE
             DispStatus()
             pintPointedElementPos = GetElementNoByTime(lngOut)
             If pintPointedElementPos > 0 Then
