@@ -63,7 +63,7 @@ Public Class clsTransparentElmHost
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         If (0 < _BackAlpha) Then
             ' Replaces the BackColor alpha. Example: White with alpha 128 gives &H80FFFFFF.
-            Dim colorBack As Integer = CType(Me.BackColor.ToArgb() And &HFFFFFF, Integer) Or (CType(_BackAlpha, Integer) << 24)
+            Dim colorBack As Integer = (Me.BackColor.ToArgb() And &HFFFFFF) Or (_BackAlpha << 24)
             Using br As New Drawing.SolidBrush(Drawing.Color.FromArgb(colorBack))
                 Dim g As Graphics = e.Graphics
                 ' VisibleClipBounds limits the fill to the area being repainted.

@@ -552,9 +552,9 @@ Public Class ctrlVideo
         End If
 
         ' タイムシフト
-        lngHour = CStr(strTime).Substring(0, 2)
-        lngMinute = CStr(strTime).Substring(3, 2)
-        lngSecond = CStr(strTime).Substring(6, 1)
+        lngHour = strTime.Substring(0, 2)
+        lngMinute = strTime.Substring(3, 2)
+        lngSecond = strTime.Substring(6, 1)
 
         ' The three parts are weighted 600, 10 and 1, so the sum is in tenths of a second:
         ' "1:23.4" pads to "01:23.4" and gives 1*600 + 23*10 + 4 = 834.
@@ -641,7 +641,7 @@ Public Class ctrlVideo
         Dim strBeforeTempStart As String
         Dim strBeforeTempEnd As String
 
-        Dim dblDuration As Double = Double.Parse(CStr(1))
+        Dim dblDuration As Double = 1
         Dim dblStartTime As Double      '要素の開始時刻
         Dim dblEndTime As Double        '要素の終了時刻
 

@@ -99,6 +99,6 @@ Module modAutoUpdaterProc
     ''' </summary>
     Public Function GetMyExeName(obj As Object) As String
         Return Path.GetFileName(
-            CStr(obj.GetType().Assembly.Location))
+            obj.GetType().Assembly.Location)
     End Function
 End Module
