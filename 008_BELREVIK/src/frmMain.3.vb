@@ -147,8 +147,7 @@ Partial Public Class frmMain
         gLogger.WriteAppLog("Main screen is closing.", gclsInitRS.IdentificationCode)
         If pbolQuit = False Then
             Dim objForm As New frmMessageBox()
-            Dim intDialogResult As DialogResult = objForm.ShowDialog()
-            If intDialogResult = DialogResult.No Then
+            If objForm.ShowDialog() = DialogResult.No Then
                 e.Cancel = True
                 gLogger.WriteAppLog("Cancel to close Main screan.", gclsInitRS.IdentificationCode)
                 Return

@@ -122,16 +122,11 @@ Partial Public Class frmMainCis
         Me.Controls.AddRange(lblRnkPoint)
 
         '  Elements
-        Dim tmp1(20) As System.Windows.Forms.Label
-        Dim tmp2(20) As System.Windows.Forms.Label
-        Dim tmp3(20) As System.Windows.Forms.Label
-        Dim tmp4(20) As System.Windows.Forms.Label
-        Dim tmp5(20) As System.Windows.Forms.Label
-        lblElmPlan = tmp1
-        lblElmNo = tmp2
-        lblElmExec = tmp3
-        lblElmInfo = tmp4
-        lblAddInfo = tmp5
+        ReDim lblElmPlan(20)
+        ReDim lblElmNo(20)
+        ReDim lblElmExec(20)
+        ReDim lblElmInfo(20)
+        ReDim lblAddInfo(20)
         For i = 1 To 15
             lblElmPlan(i) = New System.Windows.Forms.Label
             lblElmPlan(i).BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
