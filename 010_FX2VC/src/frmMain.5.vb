@@ -452,7 +452,7 @@ Partial Public Class frmMain
         End If
 
         '--------------------ÁÞÆþ°ÌÃÖ¤è¤êÁ°¤Î¡¢IN,OUT³Æ£±¹Ô¤ºÄè²¼¤±¤¹¤ë¡£
-        For i = 17 To j Step -1
+        For i = MAX_ELEMENT - 1 To j Step -1
             lblTrims(i + 1).Text = lblTrims(i).Text
             pstrCutTime(((i + 1) * 2) - 1) = pstrCutTime(i * 2 - 1)
             pstrCutTime((i + 1) * 2) = pstrCutTime(i * 2)

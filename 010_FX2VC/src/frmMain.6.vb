@@ -256,7 +256,7 @@ Partial Public Class frmMain
                         lblHalfs(intI).Text = ""
                     End If
                 Next
-                For intI = 17 To MAX_ELEMENT
+                For intI = MAX_ELEMENT - 1 To MAX_ELEMENT
                     lblHalfs(intI).Visible = False
                     lblHalfs(intI).Text = ""
                 Next

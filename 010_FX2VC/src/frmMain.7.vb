@@ -317,7 +317,7 @@ Partial Public Class frmMain
             lblHalfs(intLine).Visible = False
 
             ' gintInfo is set before DispInfo so the marker colours are drawn from the new value.
-            gintInfo(intLine) = 0
+            gintInfo(intLine) = INFO_NONE
             DispInfo(intLine)   ' 最後に表示
 
             WriteElementTitle(0)
@@ -351,7 +351,7 @@ Partial Public Class frmMain
 
             btnNos(MAX_ELEMENT).BackColor = Color.Blue
             btnElements(MAX_ELEMENT).Text = ""
-            gintInfo(MAX_ELEMENT) = 0
+            gintInfo(MAX_ELEMENT) = INFO_NONE
 
             lblHalfs(MAX_ELEMENT).Visible = False
             DispInfo(MAX_ELEMENT)   ' 最後に表示
