@@ -53,7 +53,7 @@ Partial Public Class frmMain
                     gstrIpURL = "rtsp://" & strToken(2) & "/stream1"
                     ' Stop Before Change Video-IP
                     FXIniFileWrite("Settings", "IpStreamingURL", gstrIpURL)
-                    If InitialVideo(VideoGrabber, False) = -1 Then
+                    If InitialVideo(VideoGrabber, "RECORDER") = -1 Then
                     End If
                     pintStatus = VC_RESET
                     DispStatus()

@@ -850,7 +850,7 @@ Partial Public Class frmMain
         btnLive.Visible = False
 
         ResetProc()
-        InitialVideo(VideoGrabber, False)
+        InitialVideo(VideoGrabber, "RECORDER")
         ' HoldRecording is set before StartRecording so recording is prepared but held. Readiness
         ' arrives through OnRecordingReadyToStart.
         VideoGrabber.HoldRecording = True
