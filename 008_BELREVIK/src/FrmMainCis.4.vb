@@ -82,12 +82,12 @@ Partial Public Class frmMainCis
         intNo = CInt(strcmd(1))
         lblElmExec(intNo).Text = strTime
 
-        ' InStr returns the position of ">", so any occurrence sets flag 1024 for that entry and
-        ' its absence clears it.
+        ' InStr returns the position of ">", so any occurrence sets INFO_LIFT_TIMEOVER for that
+        ' entry and its absence clears it.
         If InStr(1, strTime, ">", vbBinaryCompare) Then
-            Call SetInfoStatus(intNo, 1024, True)
+            Call SetInfoStatus(intNo, INFO_LIFT_TIMEOVER, True)
         Else
-            Call SetInfoStatus(intNo, 1024, False)
+            Call SetInfoStatus(intNo, INFO_LIFT_TIMEOVER, False)
         End If
 
         Call SetInfo(intNo)

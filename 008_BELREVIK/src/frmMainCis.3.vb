@@ -443,13 +443,14 @@ Partial Public Class frmMainCis
 
     Private Sub ExtractInfoFromElement(element As String, number As Integer)
         ' Each marker sets or clears its own bit in gintInfo(number), and SetInfo redraws from
-        ' those bits. &H800 is "*", &H20 "e", &H10 "!", &H40 "S", &H8 "<<", &H4 "<", &H2 "q" and
-        ' &H400 ">".
+        ' those bits. INFO_KICKOUT is "*", INFO_EDGE "e", INFO_ATTENTION "!", INFO_ESU "S",
+        ' INFO_DOWNGRADE "<<", INFO_UNDERROTATION "<", INFO_LANDED_QUARTER "q" and
+        ' INFO_LIFT_TIMEOVER ">".
         If InStr(1, element, "*") <> 0 Then
-            SetInfoStatus(number, &H800, True)
+            SetInfoStatus(number, INFO_KICKOUT, True)
 
         Else
-            SetInfoStatus(number, &H800, False)
+            SetInfoStatus(number, INFO_KICKOUT, False)
 
         End If
         SetInfo(number)
@@ -457,15 +458,15 @@ Partial Public Class frmMainCis
         If gstrCategoryChar <> "S" Then
             If InStr(1, element, "e") <> 0 Then
                 If gstrCategoryChar <> "D" Then
-                    SetInfoStatus(number, &H20, True)
-                    SetInfoStatus(number, &H10, False)
+                    SetInfoStatus(number, INFO_EDGE, True)
+                    SetInfoStatus(number, INFO_ATTENTION, False)
                 End If
             ElseIf InStr(1, element, "!") <> 0 Then
-                SetInfoStatus(number, &H10, True)
-                SetInfoStatus(number, &H20, False)
+                SetInfoStatus(number, INFO_ATTENTION, True)
+                SetInfoStatus(number, INFO_EDGE, False)
             Else
-                SetInfoStatus(number, &H20, False)
-                SetInfoStatus(number, &H10, False)
+                SetInfoStatus(number, INFO_EDGE, False)
+                SetInfoStatus(number, INFO_ATTENTION, False)
             End If
 
             If element <> "" Then
@@ -474,39 +475,39 @@ Partial Public Class frmMainCis
                 If gstrCategoryChar = "D" And element.Length >= 3 Then
                     If element.Contains("PSt") Or element.Contains("SyTw") Or element.Contains("SqTw") Or element.Contains("OFSt") Or element.Contains("TTF") Then
                         If element.Substring(element.Length - 1, 1) = "S" Then
-                            SetInfoStatus(number, &H40, True)
+                            SetInfoStatus(number, INFO_ESU, True)
                         Else
-                            SetInfoStatus(number, &H40, False)
+                            SetInfoStatus(number, INFO_ESU, False)
                         End If
                     Else
-                        SetInfoStatus(number, &H40, False)
+                        SetInfoStatus(number, INFO_ESU, False)
                     End If
                 End If
             Else
-                SetInfoStatus(number, &H40, False)
+                SetInfoStatus(number, INFO_ESU, False)
             End If
 
             ' "<<" has to be tested before "<" because any element holding "<<" also holds "<".
             If InStr(1, element, "<<") <> 0 Then
-                SetInfoStatus(number, &H8, True)
-                SetInfoStatus(number, &H4, False)
-                SetInfoStatus(number, &H2, False)
+                SetInfoStatus(number, INFO_DOWNGRADE, True)
+                SetInfoStatus(number, INFO_UNDERROTATION, False)
+                SetInfoStatus(number, INFO_LANDED_QUARTER, False)
             ElseIf InStr(1, element, "<") <> 0 Then
-                SetInfoStatus(number, &H8, False)
-                SetInfoStatus(number, &H4, True)
-                SetInfoStatus(number, &H2, False)
+                SetInfoStatus(number, INFO_DOWNGRADE, False)
+                SetInfoStatus(number, INFO_UNDERROTATION, True)
+                SetInfoStatus(number, INFO_LANDED_QUARTER, False)
 
             ElseIf InStr(1, element, "q") <> 0 Then
                 If CheckJumpElements(element) Then
-                    SetInfoStatus(number, &H8, False)
-                    SetInfoStatus(number, &H4, False)
-                    SetInfoStatus(number, &H2, True)
+                    SetInfoStatus(number, INFO_DOWNGRADE, False)
+                    SetInfoStatus(number, INFO_UNDERROTATION, False)
+                    SetInfoStatus(number, INFO_LANDED_QUARTER, True)
                 End If
 
             Else
-                SetInfoStatus(number, &H8, False)
-                SetInfoStatus(number, &H4, False)
-                SetInfoStatus(number, &H2, False)
+                SetInfoStatus(number, INFO_DOWNGRADE, False)
+                SetInfoStatus(number, INFO_UNDERROTATION, False)
+                SetInfoStatus(number, INFO_LANDED_QUARTER, False)
 
             End If
 
@@ -519,24 +520,24 @@ Partial Public Class frmMainCis
         If gstrCategoryChar = "D" Then
 
             If InStr(1, element, ">") <> 0 Then
-                SetInfoStatus(number, &H400, True)
+                SetInfoStatus(number, INFO_LIFT_TIMEOVER, True)
             Else
-                SetInfoStatus(number, &H400, False)
+                SetInfoStatus(number, INFO_LIFT_TIMEOVER, False)
             End If
 
             If InStr(1, element, "<<") <> 0 Then
-                SetInfoStatus(number, &H8, True)
+                SetInfoStatus(number, INFO_DOWNGRADE, True)
             ElseIf InStr(1, element, "<") <> 0 Then
-                SetInfoStatus(number, &H4, True)
+                SetInfoStatus(number, INFO_UNDERROTATION, True)
             Else
-                SetInfoStatus(number, &H8, False)
-                SetInfoStatus(number, &H4, False)
+                SetInfoStatus(number, INFO_DOWNGRADE, False)
+                SetInfoStatus(number, INFO_UNDERROTATION, False)
             End If
 
             If InStr(1, element, "!") <> 0 Then
-                SetInfoStatus(number, &H10, True)
+                SetInfoStatus(number, INFO_ATTENTION, True)
             Else
-                SetInfoStatus(number, &H10, False)
+                SetInfoStatus(number, INFO_ATTENTION, False)
             End If
             SetInfo(number)
 
@@ -605,61 +606,61 @@ Partial Public Class frmMainCis
                 lblElmInfo(intLine).BackColor = Color.Black
                 strInfo = ""
 
-            Case Is >= 2 ^ 13    'NO VALUE
+            Case Is >= INFO_NOVALUE    'NO VALUE
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "NV"
-            ' Values from 4096 up to 8191 show "F", extended to "F*" when the &H800 bit is also
-            ' set, e.g. &H1800 shows "F*".
-            Case Is >= 4096
+            ' Values from INFO_SYS_FALL (4096) up to 8191 show "F", extended to "F*" when the
+            ' INFO_KICKOUT bit is also set, e.g. &H1800 shows "F*".
+            Case Is >= INFO_SYS_FALL
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "F"
-                If (gintInfo(intLine) And &H800) = &H800 Then
+                If (gintInfo(intLine) And INFO_KICKOUT) = INFO_KICKOUT Then
                     strInfo = "F*"
                 End If
-            Case Is >= 2 ^ 11    '*
+            Case Is >= INFO_KICKOUT    '*
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "*"
-            Case Is >= 2 ^ 10   '>
+            Case Is >= INFO_LIFT_TIMEOVER   '>
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = ">"
-            Case Is >= 2 ^ 8    'r
+            Case Is >= INFO_REPEATED    'r
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "r"
-            Case Is >= 2 ^ 6    'S
+            Case Is >= INFO_ESU    'S
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "S"
-            Case Is >= 2 ^ 5   'e
+            Case Is >= INFO_EDGE   'e
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "e"
-            Case Is >= 2 ^ 4   '!
+            Case Is >= INFO_ATTENTION   '!
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "!"
-            Case Is >= 2 ^ 3   '<<
+            Case Is >= INFO_DOWNGRADE   '<<
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "<<"
-            Case Is >= 2 ^ 2   '<
+            Case Is >= INFO_UNDERROTATION   '<
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "<"
-            Case Is >= 2 ^ 1    'q
+            Case Is >= INFO_LANDED_QUARTER    'q
                 lblElmInfo(intLine).BackColor = Color.Black
                 lblElmInfo(intLine).ForeColor = Color.White
                 strInfo = "q"
             ' Bit 0 alone never writes a marker text; it turns the element number red instead.
-            Case Is >= 2 ^ 0
+            Case Is >= INFO_REVIEW
                 lblElmNo(intLine).BackColor = Color.Red
                 lblElmNo(intLine).ForeColor = Color.White
 
-                If gintInfo(intLine) < (2 ^ 1) Then
+                If gintInfo(intLine) < INFO_LANDED_QUARTER Then
                     lblElmInfo(intLine).BackColor = Color.Black
                     strInfo = ""    'No Jump
                 End If
