@@ -94,7 +94,7 @@ Partial Public Class frmScreen
         Dim iColor As Color
 
         Dim i As Integer
-        Dim iPointLegnth As Integer
+        Dim iRowCount As Integer
         Dim strRank As String
         Dim strTeamCd As String
         Dim strTeam As String
@@ -119,10 +119,10 @@ Partial Public Class frmScreen
         ' Field 0 is skipped and each ranking row takes four fields: rank, team, team code, point.
         ' For 9 fields, (9 - 1) / 4 = 2 rows. The division gives a Double, which is rounded to the
         ' nearest even integer when assigned to Integer.
-        iPointLegnth = (vntDataArray.Length - 1) / 4
+        iRowCount = (vntDataArray.Length - 1) / 4
 
 
-        For i = 1 To iPointLegnth
+        For i = 1 To iRowCount
             strRank = vntDataArray((i - 1) * 4 + 1)
             strTeam = vntDataArray((i - 1) * 4 + 2)
 
@@ -228,7 +228,6 @@ Partial Public Class frmScreen
         vntDataArray = Split(pstrWttTeamData, ":")
 
         Dim strRank As String
-        Dim strTeamCd As String
         Dim strTeam As String
         Dim strPoint As String
         Dim strPointType As String
@@ -246,11 +245,11 @@ Partial Public Class frmScreen
         For i = 0 To iMax
             ' Grid columns get fields 1, 2 and 4 of each record, and field 3 is not shown.
             ' DispTeamResults reads the same fields as rank, team, team code and point.
-            strTeamCd = vntDataArray(i * 4 + 1)
+            strRank = vntDataArray(i * 4 + 1)
             strTeam = vntDataArray(i * 4 + 2)
             strPoint = vntDataArray(i * 4 + 4)
             With frmTeamRanking
-                .dgv.Rows(i).Cells(0).Value = strTeamCd
+                .dgv.Rows(i).Cells(0).Value = strRank
                 .dgv.Rows(i).Cells(1).Value = strTeam
                 .dgv.Rows(i).Cells(2).Value = strPoint
             End With
@@ -283,7 +282,7 @@ Partial Public Class frmScreen
         Dim strFontName As String
         Dim iFontSize As Integer
         Dim strColor As String
-        Dim txtFrom As Font
+        Dim fntText As Font
         Dim iYPosOffset As Integer
 
         Dim bmpTimer As Bitmap
@@ -320,10 +319,10 @@ Partial Public Class frmScreen
         strColor = IniReadStr("Timer", "ForeColor")
         PicTimer.BackColor = Color.FromName(IniReadStr("Timer", "backColor"))
 
-        txtFrom = New Font(FontAlfa, iFontSize)
+        fntText = New Font(FontAlfa, iFontSize)
         ' The x is half the box width, the horizontal centre of the timer box. YPosOffset is not
         ' scaled by gdblScreenForceFactor.
-        PrintTextCenter(g, strTime, txtFrom, Color.FromName(strColor), iXSize / 2, iYPosOffset, iXSize)
+        PrintTextCenter(g, strTime, fntText, Color.FromName(strColor), iXSize / 2, iYPosOffset, iXSize)
 
         PicTimer.Visible = True
         PicTimer.Refresh()
@@ -332,7 +331,7 @@ Partial Public Class frmScreen
         ' at this point.
         Application.DoEvents()
 
-        txtFrom.Dispose()
+        fntText.Dispose()
 
         ' A blank time hides the timer box, which is how the timer is cleared.
         If Trim(strTime) = "" Then
@@ -662,7 +661,7 @@ Partial Public Class frmScreen
         Dim iYSize As Integer
         Dim iFontSize As Integer
 
-        Dim txtFrom As Font
+        Dim fntText As Font
         Dim iColor As Color
 
         '_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/
@@ -713,14 +712,14 @@ Partial Public Class frmScreen
         iFontSize = Val(IniReadStr("Title", "Category_FontSize")) * gdblScreenForceFactor
         iColor = Color.FromName(IniReadStr("Title", "Category_ForeColor"))
         If gstrLang = "E" Then
-            txtFrom = New Font(FontAlfa, iFontSize)
+            fntText = New Font(FontAlfa, iFontSize)
         Else
-            txtFrom = New Font(FontKanji, iFontSize)
+            fntText = New Font(FontKanji, iFontSize)
         End If
 
         ' Field 1 is the category and field 2 the segment.
-        PrintTextCho(g, vntDataArray(1), txtFrom, iColor, ixPos, iyPos, iXSize)
-        txtFrom.Dispose()
+        PrintTextCho(g, vntDataArray(1), fntText, iColor, ixPos, iyPos, iXSize)
+        fntText.Dispose()
 
         '_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/
         ' Set Segment
@@ -752,12 +751,12 @@ Partial Public Class frmScreen
         iFontSize = Val(IniReadStr("Title", "Segment_FontSize")) * gdblScreenForceFactor
         iColor = Color.FromName(IniReadStr("Title", "Segment_ForeColor"))
         If gstrLang = "E" Then
-            txtFrom = New Font(FontAlfa, iFontSize)
+            fntText = New Font(FontAlfa, iFontSize)
         Else
-            txtFrom = New Font(FontKanji, iFontSize)
+            fntText = New Font(FontKanji, iFontSize)
         End If
-        PrintTextCho(g, vntDataArray(2), txtFrom, iColor, ixPos, iyPos, iXSize)
-        txtFrom.Dispose()
+        PrintTextCho(g, vntDataArray(2), fntText, iColor, ixPos, iyPos, iXSize)
+        fntText.Dispose()
 
     End Sub
 
