@@ -228,12 +228,12 @@ Partial Public Class frmScreen
         ' bitmap.
         g.DrawRectangle(pen, 2, 2, PicScreen.Width - 4, PicScreen.Height - 4)
         Dim dwMargin As Integer = 30
-        Dim dwCenterY As Integer = dwMargin
+        Dim dwTop As Integer = dwMargin
         ' With a 1920x1080 box, the diameter is 1080-60=1020 and the left edge is
         ' (1920-1020)/2=450.
         Dim dwDiameter As Integer = PicScreen.Height - (dwMargin * 2)
-        Dim dwCenterX As Integer = CInt((PicScreen.Width - dwDiameter) / 2)
-        g.DrawEllipse(pen, dwCenterX, dwCenterY, dwDiameter, dwDiameter)
+        Dim dwLeft As Integer = CInt((PicScreen.Width - dwDiameter) / 2)
+        g.DrawEllipse(pen, dwLeft, dwTop, dwDiameter, dwDiameter)
 
         '線.
         pen = New Pen(Color.White, 2)
