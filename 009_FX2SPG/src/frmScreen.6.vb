@@ -25,7 +25,7 @@ Partial Public Class frmScreen
         Dim mintClearance As Integer
 
         Dim mintCurrentPositionY As Integer
-        Dim mintHand As Integer
+        Dim mintFlagMove As Integer
 
         Dim mintFlag_Top_Gap As Integer
         Dim mintFlag_Right_Gap As Integer
@@ -151,22 +151,22 @@ Partial Public Class frmScreen
                     CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)),
                     CInt(mimgBackGround.Height * (mintFlag_Zoom / 100.0F)))
 
-                    mintHand = CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)) + mintFlag_Right_Gap
+                    mintFlagMove = CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)) + mintFlag_Right_Gap
                     mimgBackGround.Dispose()
                 Catch ex As Exception
 
                 End Try
             Else
-                mintHand = 0
+                mintFlagMove = 0
             End If
 
             ' Japanese names are converted to full width. Every other language prints the trimmed
             ' name unchanged.
             If gstrLang = "J" Then
-                PrintTextCho(g, Conv2Wide(mstrName.Trim), mfntList, mcolColor, mintNoX + mintHand,
+                PrintTextCho(g, Conv2Wide(mstrName.Trim), mfntList, mcolColor, mintNoX + mintFlagMove,
                 mintCurrentPositionY, mintWidtnNo)
             Else
-                PrintTextCho(g, mstrName.Trim, mfntList, mcolColor, mintNoX + mintHand,
+                PrintTextCho(g, mstrName.Trim, mfntList, mcolColor, mintNoX + mintFlagMove,
                 mintCurrentPositionY, mintWidtnNo)
             End If
 
@@ -219,7 +219,7 @@ Partial Public Class frmScreen
         Dim mintClearance As Integer
 
         Dim mintCurrentPositionY As Integer
-        Dim mintHand As Integer
+        Dim mintFlagMove As Integer
         Dim mintQ As Integer
 
         Dim mintFlag_Top_Gap As Integer
@@ -235,7 +235,7 @@ Partial Public Class frmScreen
         Dim strResults(100, 7) As String
 
         Dim mintEven As Integer
-        Dim mintInteger As Integer
+        Dim mintRow As Integer
         Dim mintFrom As Integer
         Dim mintTo As Integer
         Dim mstrCurrentColor As String
@@ -265,19 +265,19 @@ Partial Public Class frmScreen
         ' copied straight from rank 1. Only the first seven of those rows are drawn.
         If gintCurrentMax <= 7 Or gintCurrentPos <= 6 Then
             mintFrom = 1
-            For mintInteger = 1 To gintCurrentMax
-                strResults(mintInteger, 0) = CStr(mintInteger)
+            For mintRow = 1 To gintCurrentMax
+                strResults(mintRow, 0) = CStr(mintRow)
                 For mintEven = 1 To 6 Step 1
-                    strResults(mintInteger, mintEven) = gstrResults(mintInteger, mintEven)
+                    strResults(mintRow, mintEven) = gstrResults(mintRow, mintEven)
                 Next
             Next
         Else
             ' Otherwise the layout is the top three, a separator in slot 4, and three ranks around
             ' the current one in slots 5 to 7.
-            For mintInteger = 1 To 3
-                strResults(mintInteger, 0) = CStr(mintInteger)
+            For mintRow = 1 To 3
+                strResults(mintRow, 0) = CStr(mintRow)
                 For mintEven = 1 To 6 Step 1
-                    strResults(mintInteger, mintEven) = gstrResults(mintInteger, mintEven)
+                    strResults(mintRow, mintEven) = gstrResults(mintRow, mintEven)
                 Next
             Next
             ' The separator row has an empty column 0 and column 1. Val gives 0, so this row is
@@ -291,13 +291,13 @@ Partial Public Class frmScreen
             If mintFrom + 2 > gintCurrentMax Then
                 mintFrom = gintCurrentMax - 2
             End If
-            mintInteger = 5
+            mintRow = 5
             For mintEven = mintFrom To mintFrom + 2
-                strResults(mintInteger, 0) = CStr(mintEven)
+                strResults(mintRow, 0) = CStr(mintEven)
                 For mintTo = 1 To 6
-                    strResults(mintInteger, mintTo) = gstrResults(mintEven, mintTo)
+                    strResults(mintRow, mintTo) = gstrResults(mintEven, mintTo)
                 Next
-                mintInteger += 1
+                mintRow += 1
             Next
         End If
 
@@ -443,13 +443,13 @@ Partial Public Class frmScreen
                      CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)),
                      CInt(mimgBackGround.Height * (mintFlag_Zoom / 100.0F)))
 
-                    mintHand = CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)) + mintFlag_Right_Gap
+                    mintFlagMove = CInt(mimgBackGround.Width * (mintFlag_Zoom / 100.0F)) + mintFlag_Right_Gap
                     mimgBackGround.Dispose()
                 Catch ex As Exception
 
                 End Try
             Else
-                mintHand = 0
+                mintFlagMove = 0
             End If
 
             ' Categories M, W, L and S show column 2. P and D add " / " and column 3 when a
@@ -457,28 +457,28 @@ Partial Public Class frmScreen
             If gstrLang = "J" Then
                 Select Case gstrCategory
                     Case "M", "W", "L", "S"
-                        PrintTextCho(g, Conv2Wide(strResults(mintNo, 2)), mfntList, mcolColor, mintNoX + mintHand,
+                        PrintTextCho(g, Conv2Wide(strResults(mintNo, 2)), mfntList, mcolColor, mintNoX + mintFlagMove,
                             mintCurrentPositionY, mintWidtnNo)
                     Case "P", "D"
                         If strResults(mintNo, 3) = "" Then
-                            PrintTextCho(g, Conv2Wide(strResults(mintNo, 2)), mfntList, mcolColor, mintNoX + mintHand,
+                            PrintTextCho(g, Conv2Wide(strResults(mintNo, 2)), mfntList, mcolColor, mintNoX + mintFlagMove,
                             mintCurrentPositionY, mintWidtnNo)
                         Else
                             PrintTextCho(g, Conv2Wide(strResults(mintNo, 2)) & " / " & Conv2Wide(strResults(mintNo, 3)), mfntList, mcolColor,
-                                mintNoX + mintHand,
+                                mintNoX + mintFlagMove,
                             mintCurrentPositionY, mintWidtnNo)
                         End If
                 End Select
             Else
                 Select Case gstrCategory
                     Case "M", "W", "L", "S"
-                        PrintTextCho(g, strResults(mintNo, 2), mfntList, mcolColor, mintNoX + mintHand, mintCurrentPositionY, mintWidtnNo)
+                        PrintTextCho(g, strResults(mintNo, 2), mfntList, mcolColor, mintNoX + mintFlagMove, mintCurrentPositionY, mintWidtnNo)
                     Case "P", "D"
                         If strResults(mintNo, 3) = "" Then
-                            PrintTextCho(g, strResults(mintNo, 2), mfntList, mcolColor, mintNoX + mintHand, mintCurrentPositionY, mintWidtnNo)
+                            PrintTextCho(g, strResults(mintNo, 2), mfntList, mcolColor, mintNoX + mintFlagMove, mintCurrentPositionY, mintWidtnNo)
                         Else
                             PrintTextCho(g, strResults(mintNo, 2) & " / " & strResults(mintNo, 3), mfntList, mcolColor,
-                                mintNoX + mintHand,
+                                mintNoX + mintFlagMove,
                             mintCurrentPositionY, mintWidtnNo)
                         End If
                 End Select

@@ -21,10 +21,10 @@ Partial Public Class frmScreen
         Dim varTemp() As String
         Dim fontSmall As Font
         Dim intFontSize As Integer
-        Dim intCol As Color
-        Dim intPos, intVGap, intIntermediateHGap As Integer
+        Dim colText As Color
+        Dim intPos, intVGap, intRowY As Integer
         Dim intCPos As Integer
-        Dim strDispName As String = LCase(IniReadStr("List", "DispClub"))
+        Dim strDispClub As String = LCase(IniReadStr("List", "DispClub"))
 
         'top and bottom margin
         intVGap = CInt(Val(IniReadStr("List", "Line_Gap")) * gdblScreenForceFactor)
@@ -75,17 +75,17 @@ Partial Public Class frmScreen
         GetPosition(IniReadStr("List", "Title_Position"), intX, intY)
         GetSize(IniReadStr("List", "Title_Size"), intW, intH)
         intFontSize = CInt(Val(IniReadStr("List", "Title_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("List", "Title_ForeColor"))
+        colText = Color.FromName(IniReadStr("List", "Title_ForeColor"))
         fontSmall = New Font(FontKanji, intFontSize)
         PrintTextCho(g, "Intermediate Ranking",
-                     fontSmall, intCol, intX, intY, intW)
+                     fontSmall, colText, intX, intY, intW)
 
 
         ' Clearance is the row pitch in pixels. Unlike Line_Gap, it is not multiplied by
         ' gdblScreenForceFactor.
         intPos = CInt(Val(IniReadStr("List", "Clearance")))
         GetPosition(IniReadStr("List", "No_Position"), intX, intY)
-        intIntermediateHGap = intY
+        intRowY = intY
         For i = intCPos To intCPos + 6
             ' An empty rank number ends the whole method, so no row or separator is drawn after
             ' the first blank entry.
@@ -93,18 +93,18 @@ Partial Public Class frmScreen
             GetPosition(IniReadStr("List", "No_Position"), intX, intY)
             GetSize(IniReadStr("List", "No_Size"), intW, intH)
             intFontSize = CInt(Val(IniReadStr("List", "No_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("List", "No_ForeColor"))
+            colText = Color.FromName(IniReadStr("List", "No_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
             ' The rank number is right-aligned to X + W and drawn 5 px lower than the name on the
             ' same row.
             PrintTextRight(g, gstrResults(i, 1),
-                           fontSmall, intCol, intX + intW, intIntermediateHGap + 5, intW)
+                           fontSmall, colText, intX + intW, intRowY + 5, intW)
 
 
             GetPosition(IniReadStr("List", "List_Position"), intX, intY)
             GetSize(IniReadStr("List", "List_Size"), intW, intH)
             Dim intWPrev = intW
-            intCol = Color.FromName(IniReadStr("List", "List_ForeColor"))
+            colText = Color.FromName(IniReadStr("List", "List_ForeColor"))
             ' intFontSize still holds No_FontSize, so the name, mark and PB text all use the rank
             ' number's size.
             fontSmall = New Font(FontKanji, intFontSize)
@@ -116,43 +116,43 @@ Partial Public Class frmScreen
             Else
                 ' DispClub was lowercased when read, so "Yes" and "YES" also turn the club on.
                 ' PB_Debug below is compared case-sensitively.
-                If strDispName = "yes" Then
+                If strDispClub = "yes" Then
                     strMergeName = gstrResults(i, 2) & " - " & gstrResults(i, 3)
                 Else
                     strMergeName = gstrResults(i, 2)
                 End If
             End If
             PrintTextCho(g, strMergeName,
-                         fontSmall, intCol, intX, intIntermediateHGap, intW)
+                         fontSmall, colText, intX, intRowY, intW)
             GetSize(IniReadStr("List", "Mark_Size"), intW, intH)
-            intCol = Color.FromName(IniReadStr("List", "Mark_ForeColor"))
+            colText = Color.FromName(IniReadStr("List", "Mark_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
 
             PrintTextRight(g, gstrResults(i, 4),
-                               fontSmall, intCol, intX + intWPrev + intW, intIntermediateHGap, intW)
+                               fontSmall, colText, intX + intWPrev + intW, intRowY, intW)
             intWPrev = intWPrev + intW
 
             ' The PB text appears only on the current skater's row, and only when the second
             ' season-best entry is not "-".
             If i = gintCurrentPos And gstrSeasonBest(2) <> "-" Then
                 GetSize(IniReadStr("List", "PB_Size"), intW, intH)
-                intCol = Color.FromName(IniReadStr("List", "PB_ForeColor"))
+                colText = Color.FromName(IniReadStr("List", "PB_ForeColor"))
                 fontSmall = New Font(FontAlfa, intFontSize)
                 If "yes" = IniReadStr("CurrentResult", "PB_Debug") Then   'added on 2023/02/18
                     PrintTextCho(g, "PB",
-                                 fontSmall, intCol, intX + intWPrev, intIntermediateHGap, intW)
+                                 fontSmall, colText, intX + intWPrev, intRowY, intW)
                 Else
                     PrintTextCho(g, gstrSeasonBest(2),
-                                 fontSmall, intCol, intX + intWPrev, intIntermediateHGap, intW)
+                                 fontSmall, colText, intX + intWPrev, intRowY, intW)
                 End If
             End If
 
-            intIntermediateHGap = intIntermediateHGap + intPos
+            intRowY = intRowY + intPos
 
             ' Two one-pixel lines make a 2 px separator, intVGap above the next row's top. It
             ' spans a fixed 1024 px whatever the picture width.
-            g.DrawLine(Pens.Black, 0, intIntermediateHGap - intVGap, 1024, intIntermediateHGap - intVGap)
-            g.DrawLine(Pens.Black, 0, intIntermediateHGap - intVGap + 1, 1024, intIntermediateHGap - intVGap + 1)
+            g.DrawLine(Pens.Black, 0, intRowY - intVGap, 1024, intRowY - intVGap)
+            g.DrawLine(Pens.Black, 0, intRowY - intVGap + 1, 1024, intRowY - intVGap + 1)
 
         Next
 
@@ -171,12 +171,12 @@ Partial Public Class frmScreen
 
         Dim fontSmall As Font
         Dim intFontSize As Integer
-        Dim intCol As Color
+        Dim colText As Color
         Dim intPos As Integer
         Dim intCurrentPos As Integer
         Dim intPosSegmentTotal As Integer
 
-        Dim strDispName As String = LCase(IniReadStr("List", "DispClub"))
+        Dim strDispClub As String = LCase(IniReadStr("List", "DispClub"))
         Dim intVGapFlag As Integer = CInt(Val(IniReadStr("CurrentResult", "Flag_Top_Gap")) * gdblScreenForceFactor)
         Dim intHGapFlag As Integer = CInt(Val(IniReadStr("CurrentResult", "Flag_Right_Gap")) * gdblScreenForceFactor)
         ' Flag_Zoom is a percentage after scaling. A 60 px flag at zoom 50 is drawn 30 px wide,
@@ -229,7 +229,7 @@ Partial Public Class frmScreen
         GetPosition(IniReadStr("CurrentResult", "Name_Position"), intX, intY)
         GetSize(IniReadStr("CurrentResult", "Name_Size"), intW, intH)
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Name_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Name_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Name_ForeColor"))
 
         If gstrLang = "E" Then
             fontSmall = New Font(FontAlfa, intFontSize)
@@ -273,12 +273,12 @@ Partial Public Class frmScreen
             Case "M", "W", "L", "S"
 
                 PrintTextCho(g, gstrCompName1,
-                             fontSmall, intCol, intX + intNationalFlagWidth, intY, intW)
+                             fontSmall, colText, intX + intNationalFlagWidth, intY, intW)
 
             Case "P", "D"
 
                 PrintTextCho(g, gstrCompName1 & " / " & gstrCompName2,
-                             fontSmall, intCol, intX + intNationalFlagWidth, intY, intW)
+                             fontSmall, colText, intX + intNationalFlagWidth, intY, intW)
 
         End Select
 
@@ -296,7 +296,7 @@ Partial Public Class frmScreen
 
                 GetPosition(IniReadStr("CurrentResult", "Club_Position"), intX, intY)
                 GetSize(IniReadStr("CurrentResult", "Club_Size"), intW, intH)
-                intCol = Color.FromName(IniReadStr("CurrentResult", "Club_ForeColor"))
+                colText = Color.FromName(IniReadStr("CurrentResult", "Club_ForeColor"))
                 intFontSize = CInt(Val(IniReadStr("CurrentResult", "Club_FontSize")) * gdblScreenForceFactor)
 
                 If gstrLang = "E" Then
@@ -310,7 +310,7 @@ Partial Public Class frmScreen
                     Case "M", "W", "L", "S"
 
                         PrintTextCho(g, gstrClubName1,
-                                     fontSmall, intCol, intX, intY, intW)
+                                     fontSmall, colText, intX, intY, intW)
 
                     Case "P", "D"
 
@@ -318,7 +318,7 @@ Partial Public Class frmScreen
                         ' empty.
                         If gstrClubName1 <> "" Or gstrClubName2 <> "" Then
                             PrintTextCho(g, gstrClubName1 & " / " & gstrClubName2,
-                                         fontSmall, intCol, intX, intY, intW)
+                                         fontSmall, colText, intX, intY, intW)
                         End If
 
                 End Select
@@ -346,17 +346,17 @@ Partial Public Class frmScreen
 
         ' Print Text : "Technical Elements Score "
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
-        PrintTextCho(g, "Technical Elements Score", fontSmall, intCol, intX, intCurrentPos, intW)
+        PrintTextCho(g, "Technical Elements Score", fontSmall, colText, intX, intCurrentPos, intW)
         fontSmall.Dispose()
 
         ' Print Mark of "Technical Elements Score "
         GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
-        PrintTextRight(g, gstrPersonalScore(1), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+        PrintTextRight(g, gstrPersonalScore(1), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
         fontSmall.Dispose()
 
 
@@ -370,17 +370,17 @@ Partial Public Class frmScreen
 
         ' Print Text : "Program Component Score"
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
-        PrintTextCho(g, "Program Components Score", fontSmall, intCol, intX, intCurrentPos, intW)
+        PrintTextCho(g, "Program Components Score", fontSmall, colText, intX, intCurrentPos, intW)
         fontSmall.Dispose()
 
         ' Print Mark of "Program Components Score"
         GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
-        PrintTextRight(g, gstrPersonalScore(2), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+        PrintTextRight(g, gstrPersonalScore(2), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
         fontSmall.Dispose()
 
         '===============================
@@ -397,17 +397,17 @@ Partial Public Class frmScreen
 
             ' Print Text : "Deduction"
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextCho(g, "Deductions", fontSmall, intCol, intX, intCurrentPos, intW)
+            PrintTextCho(g, "Deductions", fontSmall, colText, intX, intCurrentPos, intW)
             fontSmall.Dispose()
 
             ' Print Mark of "Deduction"
             GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextRight(g, gstrPersonalScore(3), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+            PrintTextRight(g, gstrPersonalScore(3), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
             fontSmall.Dispose()
 
         End If
@@ -420,17 +420,17 @@ Partial Public Class frmScreen
 
             ' Print Text : "Bonus"
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextCho(g, "Bonus", fontSmall, intCol, intX, intCurrentPos, intW)
+            PrintTextCho(g, "Bonus", fontSmall, colText, intX, intCurrentPos, intW)
             fontSmall.Dispose()
 
             ' Print Mark of "Bonus"
             GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextRight(g, gstrPersonalScore(4), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+            PrintTextRight(g, gstrPersonalScore(4), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
             fontSmall.Dispose()
         End If
 
@@ -443,18 +443,18 @@ Partial Public Class frmScreen
 
         ' Print Text : "Total Segment Score"
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
-        PrintTextCho(g, "Total Segment Score", fontSmall, intCol, intX, intCurrentPos, intW)
+        PrintTextCho(g, "Total Segment Score", fontSmall, colText, intX, intCurrentPos, intW)
         fontSmall.Dispose()
 
         ' Print Mark of "Total Segment Score"
         GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
         intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
         fontSmall = New Font(FontAlfa, intFontSize)
 
-        PrintTextRight(g, gstrPersonalTotal(1), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+        PrintTextRight(g, gstrPersonalTotal(1), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
 
         'added on 2023/02/17
         intPosSegmentTotal = intPosSegmentTotal + intW
@@ -462,12 +462,12 @@ Partial Public Class frmScreen
 
         'Season Best
         GetSize(IniReadStr("CurrentResult", "PB_Size"), intW, intH)
-        intCol = Color.FromName(IniReadStr("CurrentResult", "PB_ForeColor"))
+        colText = Color.FromName(IniReadStr("CurrentResult", "PB_ForeColor"))
         ' The season-best text reuses Mark_FontSize, still held in intFontSize from the total's
         ' mark.
         fontSmall = New Font(FontAlfa, intFontSize)
         If "yes" = IniReadStr("CurrentResult", "PB_Debug") Then   'added on 2023/02/18
-            PrintTextCho(g, "PB", fontSmall, intCol, intPosSegmentTotal, intCurrentPos, intW)
+            PrintTextCho(g, "PB", fontSmall, colText, intPosSegmentTotal, intCurrentPos, intW)
         Else
             'Added on 2023/01/14
             'Even if there is no season's best then personal best is acceptable
@@ -475,14 +475,14 @@ Partial Public Class frmScreen
 
             ' A "-" is blanked in the global itself, so later draws of either screen see an empty
             ' season best here.
-            PrintTextCho(g, gstrSeasonBest(1), fontSmall, intCol, intPosSegmentTotal, intCurrentPos, intW)
+            PrintTextCho(g, gstrSeasonBest(1), fontSmall, colText, intPosSegmentTotal, intCurrentPos, intW)
 
             'added on 2023/06/05
             If gstrCompetitionType.ToLower = "japanopen" Then
                 ' Only for the "japanopen" competition type, the personal best is drawn in the
                 ' same place when there is no season best.
                 If gstrSeasonBest(1) = "" And gstrPersonalBest(1) <> "" Then
-                    PrintTextCho(g, gstrPersonalBest(1), fontSmall, intCol, intPosSegmentTotal, intCurrentPos, intW)
+                    PrintTextCho(g, gstrPersonalBest(1), fontSmall, colText, intPosSegmentTotal, intCurrentPos, intW)
                 End If
             End If
 
@@ -502,17 +502,17 @@ Partial Public Class frmScreen
 
             ' Print Text : "Current Segment Rank"
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Score_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Score_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextCho(g, "Current Segment Rank", fontSmall, intCol, intX, intCurrentPos, intW)
+            PrintTextCho(g, "Current Segment Rank", fontSmall, colText, intX, intCurrentPos, intW)
             fontSmall.Dispose()
 
             ' Print Mark of "Current Segment Rank"
             GetSize(IniReadStr("CurrentResult", "Mark_Size"), intW, intH)
             intFontSize = CInt(Val(IniReadStr("CurrentResult", "Mark_FontSize")) * gdblScreenForceFactor)
-            intCol = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
+            colText = Color.FromName(IniReadStr("CurrentResult", "Mark_ForeColor"))
             fontSmall = New Font(FontAlfa, intFontSize)
-            PrintTextRight(g, gstrPersonalRank(1), fontSmall, intCol, intPosSegmentTotal + intW, intCurrentPos, intW)
+            PrintTextRight(g, gstrPersonalRank(1), fontSmall, colText, intPosSegmentTotal + intW, intCurrentPos, intW)
 
             'added on 2023/02/17
             intPosSegmentTotal = intPosSegmentTotal + intW

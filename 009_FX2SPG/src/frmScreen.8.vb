@@ -8,7 +8,7 @@ Partial Public Class frmScreen
         Dim strItems() As String
         Dim strSubNo As String  '   Level No. iff is one or more
         Dim strSubItem() As String
-        Dim strFlagName As String
+        Dim strFlagPath As String
         Dim intX As Integer
         Dim intY As Integer
         Dim intW As Integer
@@ -16,11 +16,11 @@ Partial Public Class frmScreen
         Dim ii As Integer
         Dim intFlagWidth As Integer
         Dim f As Font
-        Dim pencBackColor As Color
+        Dim colFore As Color
         Dim intTmp As Integer
         Dim ee As Exception
-        Dim intRankNo As Integer
-        Dim strFrom As String
+        Dim intRowY As Integer
+        Dim strFlagFile As String
         Dim intClearance As Integer
         Dim intWidthJSize As Integer
 
@@ -87,10 +87,10 @@ Partial Public Class frmScreen
         GetSize(IniReadStr("List", "Title_Size"), intW, intH)
         '   Font
         intTmp = Val(IniReadStr("List", "Title_FontSize")) * gdblScreenForceFactor
-        pencBackColor = Color.FromName(IniReadStr("List", "Title_ForeColor"))
+        colFore = Color.FromName(IniReadStr("List", "Title_ForeColor"))
 
         f = New Font(FontAlfa, intTmp)
-        PrintTextCho(g, strTitle, f, pencBackColor, intX, intY, intW)
+        PrintTextCho(g, strTitle, f, colFore, intX, intY, intW)
         f.Dispose()
 
         ' Skip title 
@@ -99,7 +99,7 @@ Partial Public Class frmScreen
 
         ' Rows start at the Y of No_Position and step down by Clearance, which is used in raw
         ' pixels, not scaled by gdblScreenForceFactor.
-        intRankNo = intY
+        intRowY = intY
 
         '   Display loop
         For ii = 1 To UBound(strItems) - 1 Step 4
@@ -109,7 +109,7 @@ Partial Public Class frmScreen
             GetSize(IniReadStr("List", "No_Size"), intW, intH)
             '   Font
             intTmp = Val(IniReadStr("List", "No_FontSize")) * gdblScreenForceFactor
-            pencBackColor = Color.FromName(IniReadStr("List", "No_ForeColor"))
+            colFore = Color.FromName(IniReadStr("List", "No_ForeColor"))
             f = New Font(FontAlfa, intTmp)
             '   PrintText does not recognize a number but a comma
             Select Case strItems(ii + 1)
@@ -122,7 +122,7 @@ Partial Public Class frmScreen
                 Case Else
                     strSubNo = strItems(ii + 1)
             End Select
-            PrintTextRight(g, strSubNo, f, pencBackColor, intX + intW, intRankNo, intW)
+            PrintTextRight(g, strSubNo, f, colFore, intX + intW, intRowY, intW)
             f.Dispose()
 
             '   Split name, flag and club name
@@ -149,14 +149,14 @@ Partial Public Class frmScreen
                 ' extension, e.g. "Name;JPN" loads JPN with pstrFlagsExtension from
                 ' gstrFlagsFolder. This line is outside the Try, so that field must exist and have
                 ' at least three characters.
-                strFrom = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
-                strFlagName = gstrFlagsFolder & "/" & strFrom
+                strFlagFile = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
+                strFlagPath = gstrFlagsFolder & "/" & strFlagFile
                 Try
                     '   Show flag
-                    Dim bmpBack As New Bitmap(strFlagName)
+                    Dim bmpBack As New Bitmap(strFlagPath)
                     ' Flag_Zoom is a percentage already multiplied by the screen factor. Flag_Zoom
                     ' 50 with factor 1.5 gives 75, so a 40x24 flag is drawn 30x18.
-                    g.DrawImage(bmpBack, intX, intRankNo + intFlagTopGap, CInt(bmpBack.Width * (intFlagZoom / 100.0F)), CInt(bmpBack.Height * (intFlagZoom / 100.0F)))
+                    g.DrawImage(bmpBack, intX, intRowY + intFlagTopGap, CInt(bmpBack.Width * (intFlagZoom / 100.0F)), CInt(bmpBack.Height * (intFlagZoom / 100.0F)))
                     '   Shift position of No to right
                     intFlagWidth = CInt(bmpBack.Width * (intFlagZoom / 100.0F)) + intFlagRightGap
                     bmpBack.Dispose()
@@ -169,13 +169,13 @@ Partial Public Class frmScreen
             End If
 
             '   Print name of records
-            pencBackColor = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
+            colFore = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
             ' Only Japanese converts the name with Conv2Wide; any language other than E still uses
             ' the kanji font.
             If gstrLang = "J" Then
-                PrintTextCho(g, Conv2Wide(strSubItem(0)), f, pencBackColor, intX + intFlagWidth, intRankNo, intW)
+                PrintTextCho(g, Conv2Wide(strSubItem(0)), f, colFore, intX + intFlagWidth, intRowY, intW)
             Else
-                PrintTextCho(g, strSubItem(0), f, pencBackColor, intX + intFlagWidth, intRankNo, intW)
+                PrintTextCho(g, strSubItem(0), f, colFore, intX + intFlagWidth, intRowY, intW)
             End If
             f.Dispose()
 
@@ -187,7 +187,7 @@ Partial Public Class frmScreen
                     '   X position and width of club name for margin
                     GetPosition(IniReadStr("List", "ResultClub_Position"), intX, intY)
                     GetSize(IniReadStr("List", "ResultClub_Size"), intW, intH)
-                    pencBackColor = Color.FromName(IniReadStr("List", "ResultClub_ForeColor"))
+                    colFore = Color.FromName(IniReadStr("List", "ResultClub_ForeColor"))
                     '   Print name of clubs for margin
                     If gstrLang = "E" Then
                         f = New Font(FontAlfa, intTmp)
@@ -197,7 +197,7 @@ Partial Public Class frmScreen
                     ' The club name is converted with Conv2Wide whatever the language. It appears
                     ' only without flags, outside categories P and D, and when the name field has
                     ' a second part.
-                    PrintTextCho(g, Conv2Wide(strSubItem(1)), f, pencBackColor, intX, intRankNo, intW)
+                    PrintTextCho(g, Conv2Wide(strSubItem(1)), f, colFore, intX, intRowY, intW)
                     f.Dispose()
                 End If
             End If
@@ -206,17 +206,17 @@ Partial Public Class frmScreen
             GetPosition(IniReadStr("List", "Mark_Position"), intX, intY)
             GetSize(IniReadStr("List", "Mark_Size"), intW, intH)
             '   Print record
-            pencBackColor = Color.FromName(IniReadStr("List", "Mark_ForeColor"))
+            colFore = Color.FromName(IniReadStr("List", "Mark_ForeColor"))
             f = New Font(FontAlfa, intTmp)
-            PrintTextRight(g, strItems(ii + 3), f, pencBackColor, intX, intRankNo, intW)
+            PrintTextRight(g, strItems(ii + 3), f, colFore, intX, intRowY, intW)
             f.Dispose()
 
             '   Shift to next line
-            intRankNo = intRankNo + intClearance
+            intRowY = intRowY + intClearance
 
             '   Height of grid line is fixed 
-            g.DrawLine(Pens.Black, 0, intRankNo - intListGap, Me.Width, intRankNo - intListGap)
-            g.DrawLine(Pens.Black, 0, intRankNo - intListGap + 1, Me.Width, intRankNo - intListGap + 1)
+            g.DrawLine(Pens.Black, 0, intRowY - intListGap, Me.Width, intRowY - intListGap)
+            g.DrawLine(Pens.Black, 0, intRowY - intListGap + 1, Me.Width, intRowY - intListGap + 1)
 
         Next ii
 
@@ -237,10 +237,10 @@ Partial Public Class frmScreen
         Dim ii As Integer
         Dim intFlagWidth As Integer
         Dim f As Font
-        Dim pencBackColor As Color
+        Dim colFore As Color
         Dim intTmp As Integer
         Dim ee As Exception
-        Dim intRankNo As Integer
+        Dim intRowY As Integer
         Dim intClearance As Integer
         Dim intWidthJSize As Integer
         Dim intListGap As Integer
@@ -290,18 +290,18 @@ Partial Public Class frmScreen
         GetSize(IniReadStr("JO_TeamRanking", "Title_Size"), intW, intH)
         '   Font
         intTmp = Val(IniReadStr("JO_TeamRanking", "Title_FontSize")) * gdblScreenForceFactor
-        pencBackColor = Color.FromName(IniReadStr("JO_TeamRanking", "Title_ForeColor"))
+        colFore = Color.FromName(IniReadStr("JO_TeamRanking", "Title_ForeColor"))
 
         '   Print title
         f = New Font(FontAlfa, intTmp)
-        PrintTextCho(g, strTitle, f, pencBackColor, intX, intY, intW)
+        PrintTextCho(g, strTitle, f, colFore, intX, intY, intW)
         f.Dispose()
 
         ' Skip title 
         '   Y position
         GetPosition(IniReadStr("JO_TeamRanking", "No_Position"), intX, intY)
 
-        intRankNo = intY
+        intRowY = intY
 
         '   Display loop
         For ii = 1 To UBound(strItems) - 1 Step 4
@@ -311,11 +311,11 @@ Partial Public Class frmScreen
             GetSize(IniReadStr("JO_TeamRanking", "No_Size"), intW, intH)
             '   Font
             intTmp = Val(IniReadStr("JO_TeamRanking", "No_FontSize")) * gdblScreenForceFactor
-            pencBackColor = Color.FromName(IniReadStr("JO_TeamRanking", "No_ForeColor"))
+            colFore = Color.FromName(IniReadStr("JO_TeamRanking", "No_ForeColor"))
             '   Print No.
             f = New Font(FontAlfa, intTmp)
             '   PrintText does not recognize a number but a comma
-            PrintTextRight(g, strItems(ii + 1), f, pencBackColor, intX + intW, intRankNo, intW)
+            PrintTextRight(g, strItems(ii + 1), f, colFore, intX + intW, intRowY, intW)
             f.Dispose()
 
             '   Split name, flag and club name
@@ -340,25 +340,25 @@ Partial Public Class frmScreen
             intFlagWidth = 0
 
             '   Print name of records
-            pencBackColor = Color.FromName(IniReadStr("JO_TeamRanking", "ResultName_ForeColor"))
-            PrintTextCho(g, strSubItem(0), f, pencBackColor, intX + intFlagWidth, intRankNo, intW)
+            colFore = Color.FromName(IniReadStr("JO_TeamRanking", "ResultName_ForeColor"))
+            PrintTextCho(g, strSubItem(0), f, colFore, intX + intFlagWidth, intRowY, intW)
             f.Dispose()
 
             '   X position and width of mark
             GetPosition(IniReadStr("JO_TeamRanking", "Mark_Position"), intX, intY)
             GetSize(IniReadStr("JO_TeamRanking", "Mark_Size"), intW, intH)
             '   Print record
-            pencBackColor = Color.FromName(IniReadStr("JO_TeamRanking", "Mark_ForeColor"))
+            colFore = Color.FromName(IniReadStr("JO_TeamRanking", "Mark_ForeColor"))
             f = New Font(FontAlfa, intTmp)
-            PrintTextRight(g, strItems(ii + 3), f, pencBackColor, intX, intRankNo, intW)
+            PrintTextRight(g, strItems(ii + 3), f, colFore, intX, intRowY, intW)
             f.Dispose()
 
             '   Shift to next line
-            intRankNo = intRankNo + intClearance
+            intRowY = intRowY + intClearance
 
             '   Height of grid line is fixed 
-            g.DrawLine(Pens.Black, intLineStartX, intRankNo - intListGap, intLineEndX, intRankNo - intListGap)
-            g.DrawLine(Pens.Black, intLineStartX, intRankNo - intListGap + 1, intLineEndX, intRankNo - intListGap + 1)
+            g.DrawLine(Pens.Black, intLineStartX, intRowY - intListGap, intLineEndX, intRowY - intListGap)
+            g.DrawLine(Pens.Black, intLineStartX, intRowY - intListGap + 1, intLineEndX, intRowY - intListGap + 1)
 
         Next ii
 
@@ -379,19 +379,19 @@ Partial Public Class frmScreen
         Dim ii As Integer
         Dim intFlagWidth As Integer
         Dim f As Font
-        Dim pencBackColor As Color
-        Dim strFlagName As String
+        Dim colFore As Color
+        Dim strFlagPath As String
         Dim intTmp As Integer
         Dim ee As Exception
-        Dim intRankNo As Integer
-        Dim strFrom As String
+        Dim intRowY As Integer
+        Dim strFlagFile As String
         Dim intClearance As Integer
         Dim intWidthJSize As Integer
         Dim strTitle2Show As String = ""
         ' Only indices 1 to 3 are filled, matching ranks 1 to 3.
         Dim strTitleMedallist(4) As String
         Dim intMedalCode As Integer
-        Dim intMedallition, intMedalLast As Integer
+        Dim intMedalFirst, intMedalLast As Integer
 
         pstrPrevDisplay = "DispMedallist"
 
@@ -449,7 +449,7 @@ Partial Public Class frmScreen
         GetSize(IniReadStr("List", "Title_Size"), intW, intH)
         '   Font
         intTmp = Val(IniReadStr("List", "Title_FontSize")) * gdblScreenForceFactor
-        pencBackColor = Color.FromName(IniReadStr("List", "Title_ForeColor"))
+        colFore = Color.FromName(IniReadStr("List", "Title_ForeColor"))
 
         '   Print Record name in the title
         If gstrLang = "E" Then
@@ -457,7 +457,7 @@ Partial Public Class frmScreen
         Else
             f = New Font(FontKanji, intTmp)
         End If
-        PrintTextCho(g, strTitleRecord, f, pencBackColor, intX, intY, intW)
+        PrintTextCho(g, strTitleRecord, f, colFore, intX, intY, intW)
         f.Dispose()
 
         ' Skip title 
@@ -465,7 +465,7 @@ Partial Public Class frmScreen
         GetPosition(IniReadStr("List", "No_Position"), intX, intY)
 
         '   X position and height of title
-        intRankNo = intY
+        intRowY = intY
         GetPosition(IniReadStr("List", "ResultName_Position"), intX, intY)
         GetSize(IniReadStr("List", "ResultName_Size"), intW, intH)
         intWidthJSize = intW
@@ -474,42 +474,42 @@ Partial Public Class frmScreen
         ' The heading sits one Clearance below No_Position and the first medallist one more below
         ' it. With No_Position Y 100 and Clearance 40, the heading is at 140 and the first row at
         ' 180.
-        intRankNo = intRankNo + intClearance
+        intRowY = intRowY + intClearance
         ' The code picks the rank range to list: 311, 312 and 313 show rank 1, 2 or 3 only, and
         ' 314 shows ranks 1 to 3 under a fixed "Medallists" heading. Any other code leaves the
         ' heading empty and both bounds 0, so only rows whose rank reads as 0 pass.
         Select Case intMedalCode
             Case 311
                 strTitle2Show = strTitleMedallist(1)
-                intMedallition = 1
+                intMedalFirst = 1
                 intMedalLast = 1
             Case 312
                 strTitle2Show = strTitleMedallist(2)
-                intMedallition = 2
+                intMedalFirst = 2
                 intMedalLast = 2
             Case 313
                 strTitle2Show = strTitleMedallist(3)
-                intMedallition = 3
+                intMedalFirst = 3
                 intMedalLast = 3
             Case 314 '   Medallists
                 strTitle2Show = "Medallists"
-                intMedallition = 1
+                intMedalFirst = 1
                 intMedalLast = 3
         End Select
-        pencBackColor = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
+        colFore = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
         If gstrLang = "E" Then
             f = New Font(FontAlfa, intTmp)
         Else
             f = New Font(FontKanji, intTmp)
         End If
-        PrintTextCho(g, strTitle2Show, f, pencBackColor, intX, intRankNo, intW)
+        PrintTextCho(g, strTitle2Show, f, colFore, intX, intRowY, intW)
         '   Shift to next line
-        intRankNo = intRankNo + intClearance
+        intRowY = intRowY + intClearance
 
         '   Display loop
         For ii = 1 To UBound(strItems) - 1 Step 4
             '   Check Medalist
-            If intMedallition <= Val(strItems(ii + 1)) And Val(strItems(ii + 1)) <= intMedalLast Then
+            If intMedalFirst <= Val(strItems(ii + 1)) And Val(strItems(ii + 1)) <= intMedalLast Then
                 '   Split name, flag and club name
                 strSubItem = Split(strItems(ii + 2), ";")
                 '   X position and width of name
@@ -520,12 +520,12 @@ Partial Public Class frmScreen
                 intWidthJSize = intW
                 '   X position of flag
                 If gstrUsingNationalFlag = "yes" Then
-                    strFrom = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
-                    strFlagName = gstrFlagsFolder & "/" & strFrom
+                    strFlagFile = strSubItem(1).Substring(0, 3) & "." & pstrFlagsExtension
+                    strFlagPath = gstrFlagsFolder & "/" & strFlagFile
                     Try
                         '   Show flag
-                        Dim bmpBack As New Bitmap(strFlagName)
-                        g.DrawImage(bmpBack, intX, intRankNo + intFlagTopGap, CInt(bmpBack.Width * (intFlagZoom / 100.0F)), CInt(bmpBack.Height * (intFlagZoom / 100.0F)))
+                        Dim bmpBack As New Bitmap(strFlagPath)
+                        g.DrawImage(bmpBack, intX, intRowY + intFlagTopGap, CInt(bmpBack.Width * (intFlagZoom / 100.0F)), CInt(bmpBack.Height * (intFlagZoom / 100.0F)))
                         '   Shift position of No to right
                         intFlagWidth = CInt(bmpBack.Width * (intFlagZoom / 100.0F)) + intFlagRightGap
                         bmpBack.Dispose()
@@ -539,13 +539,13 @@ Partial Public Class frmScreen
 
 
                 '   Print name of records
-                pencBackColor = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
+                colFore = Color.FromName(IniReadStr("List", "ResultName_ForeColor"))
                 If gstrLang = "E" Then
                     f = New Font(FontAlfa, intTmp)
-                    PrintTextCho(g, strSubItem(0), f, pencBackColor, intX + intFlagWidth, intRankNo, intW)
+                    PrintTextCho(g, strSubItem(0), f, colFore, intX + intFlagWidth, intRowY, intW)
                 Else
                     f = New Font(FontKanji, intTmp)
-                    PrintTextCho(g, Conv2Wide(strSubItem(0)), f, pencBackColor, intX + intFlagWidth, intRankNo, intW)
+                    PrintTextCho(g, Conv2Wide(strSubItem(0)), f, colFore, intX + intFlagWidth, intRowY, intW)
                 End If
                 f.Dispose()
 
@@ -558,21 +558,21 @@ Partial Public Class frmScreen
                         '   X position and width of club name for margin
                         GetPosition(IniReadStr("List", "ResultClub_Position"), intX, intY)
                         GetSize(IniReadStr("List", "ResultClub_Size"), intW, intH)
-                        pencBackColor = Color.FromName(IniReadStr("List", "ResultClub_ForeColor"))
+                        colFore = Color.FromName(IniReadStr("List", "ResultClub_ForeColor"))
                         '   Print name of clubs for margin
                         If gstrLang = "E" Then
                             f = New Font(FontAlfa, intTmp)
                         Else
                             f = New Font(FontKanji, intTmp)
                         End If
-                        PrintTextCho(g, Conv2Wide(strSubItem(1)), f, pencBackColor, intX, intRankNo, intW)
+                        PrintTextCho(g, Conv2Wide(strSubItem(1)), f, colFore, intX, intRowY, intW)
                         f.Dispose()
                     End If
                 End If
 
 
                 '   Shift to next line
-                intRankNo = intRankNo + intClearance
+                intRowY = intRowY + intClearance
 
             End If
 
