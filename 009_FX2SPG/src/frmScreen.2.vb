@@ -3,7 +3,7 @@ Imports System.Drawing.Text
 Partial Public Class frmScreen
   Inherits System.Windows.Forms.Form
 
-  Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmScreen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     ' The fixed settings file only says which layout file to use. After the next two lines, every
     ' IniReadStr call reads from that layout file instead, so this switch must come before any
