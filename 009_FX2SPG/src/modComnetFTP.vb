@@ -147,7 +147,7 @@ Module modComnetFTP
     ' ***
     Public Function cFtpGetFile(strUri As String, strDownloadPath As String, bolUseBinary As Boolean, Optional intTimeout As Integer = 300) As Long
 
-        Dim FileInf As Long
+        Dim lngFileSize As Long
         Dim FtpResponse As Net.FtpWebResponse
         Dim Strm As Stream
         Dim outStrm As FileStream
@@ -159,7 +159,7 @@ Module modComnetFTP
 
         ' The size is fetched with a separate request and is used only for progress. It is 0 when
         ' that request fails.
-        FileInf = cFtpGetFileSize(strUri)
+        lngFileSize = cFtpGetFileSize(strUri)
 
         Dim Uri As New System.Uri(strUri)
         Dim FtpRequest As FtpWebRequest = FtpWebRequest.Create(Uri)
@@ -235,11 +235,11 @@ Module modComnetFTP
 
                 totalRead += readSize
 
-                ' Example: FileInf 100000 after three chunks gives 24579 / 100000, about 0.246.
+                ' Example: lngFileSize 100000 after three chunks gives 24579 / 100000, about 0.246.
                 ' When the size is 8192 bytes or less, or unknown (0), progress reports 1 after
                 ' the first chunk.
-                If FileInf > 8192 Then
-                    gsngGetRate = totalRead / FileInf
+                If lngFileSize > 8192 Then
+                    gsngGetRate = totalRead / lngFileSize
                 Else
                     gsngGetRate = 1
                 End If
@@ -596,10 +596,10 @@ Module modComnetFTP
             Exit Function
         End Try
 
-        Dim files As Int64 = 0
+        Dim lngSize As Int64 = 0
 
         Try
-            files = FtpResponse.ContentLength
+            lngSize = FtpResponse.ContentLength
         Catch ex As Exception
         End Try
 
@@ -608,7 +608,7 @@ Module modComnetFTP
         System.Console.WriteLine("{0}: {1}", FtpResponse.StatusCode, FtpResponse.StatusDescription)
         FtpResponse.Close()
 
-        cFtpGetFileSize = files
+        cFtpGetFileSize = lngSize
 
     End Function
 
