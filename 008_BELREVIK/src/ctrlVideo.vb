@@ -319,9 +319,9 @@ Public Class ctrlVideo
         ' 戻値：なし
         '----------------------------------------------------------------------
         gLogger.WriteAppLog("Reset Video Process Sub.", gclsInitRS.IdentificationCode)
-        ' The recording is restarted here only when the status is 0. Other states keep the current
-        ' recording state.
-        If gintVideoStatus = 0 Then
+        ' The recording is restarted here only when the status is VIDEO_NONE. Other states keep the
+        ' current recording state.
+        If gintVideoStatus = VIDEO_NONE Then
             '録画再開
             With VideoGrabber
                 .RecordingCanPause = True
@@ -389,9 +389,9 @@ Public Class ctrlVideo
         Try 'STATE_RECORD_PAUSEDへの遷移保証コード
             VideoGrabber.ResumeRecording()
             gbolRecording = True
-            ' gintVideoStatus: 1 is set on ready-to-start, 2 while recording, 3 once paused by
-            ' stopVideo.
-            gintVideoStatus = 2
+            ' gintVideoStatus: VIDEO_INIT is set on ready-to-start, VIDEO_RECORDING while recording,
+            ' VIDEO_PLAYING once paused by stopVideo.
+            gintVideoStatus = VIDEO_RECORDING
             lblVideoRec.Visible = True
         Catch ex As Exception
             Exit Sub
@@ -498,7 +498,7 @@ Public Class ctrlVideo
                 If gbolRecording Then
                     .PauseRecording()
                     gbolRecording = False
-                    gintVideoStatus = 3
+                    gintVideoStatus = VIDEO_PLAYING
                     lblVideoRec.Visible = False
                 End If
 
@@ -970,7 +970,7 @@ Public Class ctrlVideo
     Private Sub VideoGrabber_OnRecordingReadyToStart(ByVal sender As Object, ByVal e As EventArgs) Handles VideoGrabber.OnRecordingReadyToStart
         '録画準備イベント
         gLogger.WriteAppLog("Video recording is readying to start.", gclsInitRS.IdentificationCode)
-        gintVideoStatus = 1  'Loading状態
+        gintVideoStatus = VIDEO_INIT  'Loading状態
     End Sub
 
     Private Sub VideoGrabber_OnRecordingCompleted(ByVal sender As Object, ByVal e As VidGrab.TOnRecordingCompletedEventArgs) Handles VideoGrabber.OnRecordingCompleted

@@ -135,7 +135,7 @@ Partial Public Class frmMain
                     End If
                 End If
             Case "connected"
-                For pintWork = 1 To 13
+                For pintWork = 1 To STATUS_MAX
                     If lblStatus(pintWork).Text = pstrPart(1) Then
                         lblStatus(pintWork).ForeColor = Color.Black
                         lblStatus(pintWork).BackColor = Color.LightGreen
@@ -144,7 +144,7 @@ Partial Public Class frmMain
                 Next
 
             Case "disconnected"
-                For pintWork = 1 To 13
+                For pintWork = 1 To STATUS_MAX
                     If lblStatus(pintWork).Text = pstrPart(1) Then
                         lblStatus(pintWork).ForeColor = Color.Black
                         lblStatus(pintWork).BackColor = Color.White
@@ -158,7 +158,7 @@ Partial Public Class frmMain
                     For pintWork29 = 1 To pintWork
                         Dim pstrWork1() As String
                         pstrWork1 = Split(pstrPart(pintWork29), "/")
-                        For pintWork1 = 1 To 13
+                        For pintWork1 = 1 To STATUS_MAX
                             If pstrWork1(0) = lblStatus(pintWork1).Text Then
                                 lblStatus(pintWork1).BackColor = Color.FromName(pstrWork1(1))
                                 lblStatus(pintWork1).ForeColor = Color.FromName(pstrWork1(2))
@@ -190,7 +190,7 @@ Partial Public Class frmMain
 
                     '対象ジャッジの消し込み
                     If pnlStatusBase.Visible = True Then
-                        For pintLoop = 1 To 13
+                        For pintLoop = 1 To STATUS_MAX
                             If pintLoop <= pintMaxJudge + 1 Then
                                 lblStatus(pintLoop).Visible = True
                             Else
@@ -569,20 +569,20 @@ Partial Public Class frmMain
             Case "authorized", "authorized-s"
                 If gbolDecideElements And (btnSend.Enabled Or btnHelp.Enabled) Then
                 Else
-                    DispStatus(1)
+                    DispStatus(STS_AUTHORIZED)
                     gbolDecideElements = True
                     AllInputDone()
                     pAutoTester.SetAuthorized()
                 End If
             Case "authorizedcancel", "authorizedcancel-s"
-                DispStatus(4)
+                DispStatus(STS_CANCEL_AUTHORIZED)
                 gbolDecideElements = False
                 pAutoTester.CancelAuthorized()
             Case "frrstojshurryup"
                 'Hurry Up   02 18 2003
                 If YesOrNoCommand(pstrPart(1), pstrJudgeID) Then
                     If btnSend.Text <> "SENT" Then
-                        DispStatus(2)
+                        DispStatus(STS_HURRY_UP)
                     End If
                 End If
 
@@ -620,7 +620,7 @@ Partial Public Class frmMain
 
             Case "performancetimerstart"
                 'Performance Timer Started time
-                If gstrWithVideo = "yes" AndAlso gintVideoStatus = 2 Then
+                If gstrWithVideo = "yes" AndAlso gintVideoStatus = VIDEO_RECORDING Then
                     gdblProgramStartTime = 0
                     If pdtVideoStartTime <> DateTime.MinValue Then
                         Dim timeSpan = DateTime.Now - pdtVideoStartTime
@@ -635,7 +635,7 @@ Partial Public Class frmMain
             Case "performancetimerstop"
                 'Performance Timer Stopped time
                 If gstrWithVideo = "yes" Then
-                    If gintVideoStatus = 2 Then
+                    If gintVideoStatus = VIDEO_RECORDING Then
                         If pdtVideoStartTime <> DateTime.MinValue Then
                             Dim timeSpan = DateTime.Now - pdtVideoStartTime
                             Dim videoDiffTime As Integer = timeSpan.TotalSeconds
@@ -710,7 +710,7 @@ Partial Public Class frmMain
                     DeleteFile(gstrVideoFolder, "*.avi")
 
                     '前回データが残ったままならClear
-                    If gintVideoStatus = 3 Or gintVideoStatus = 2 Then
+                    If gintVideoStatus = VIDEO_PLAYING Or gintVideoStatus = VIDEO_RECORDING Then
                         lblVideoMessage.Visible = False
                         lblCurrentTime.Text = "--:--.--"
                         If Me.InvokeRequired Then
@@ -766,7 +766,7 @@ Partial Public Class frmMain
             Case "vctimeforjs", "vctimeforjs-s"
                 If gstrWithVideo = "yes" Then
                     'Calcurate
-                    For pintLoop = 1 To 16
+                    For pintLoop = 1 To MAX_ELEMENT
                         'Start Time
                         gstrCutTime(pintLoop * 2 - 1) = _
                         VideoCalcTimeShift(Replace(pstrPart(pintLoop * 2 - 1), ";", ":"))

@@ -81,7 +81,7 @@ Partial Public Class frmMainCis
         gintCurrentElePos = 0
         gintMaxElements = 0
 
-        DispStatus(Me, 1)
+        DispStatus(Me, ST_RESET)
 
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class frmMainCis
         If UBound(strDim) > pintResultDataMax * 7 Then
             pintCurrentNo = CInt(strDim(UBound(strDim)))
             DispResults()
-            DispStatus(Me, 21)
+            DispStatus(Me, ST_UPDATE_RESULTS)
             pintFlush = 0
             timTimer.Interval = 150
             timTimer.Enabled = True

@@ -47,7 +47,7 @@ Partial Public Class frmMainCis
                     gclsInitRS.SegmentName = gstrSegment
                     gclsInitRS.Category = Trim(strCmd(UBound(strCmd) - 1))
                     gclsInitRS.Segment = Trim(strCmd(UBound(strCmd)))
-                    For i As Integer = 1 To 13
+                    For i As Integer = 1 To STATUS_MAX
                         lblStatus(i).Visible = (i <= pintMaxJudge + 1)
                     Next
                     SetAdditionalControlByCategory()
@@ -137,7 +137,7 @@ Partial Public Class frmMainCis
             Case "next", "next-s"
                 DispStatus(Me, ST_START_CALC)
             Case "connected", "disconnected"
-                For i As Integer = 0 To 13
+                For i As Integer = 0 To STATUS_MAX
                     If lblStatus(i).Text = strCmd(1) Then
                         lblStatus(i).BackColor = If(strCmd(0).ToLower = "connected", Color.LightGreen, Color.White)
                         Exit For
