@@ -25,7 +25,6 @@ Partial Public Class frmScreen
     Private Sub ComnetSocket2_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As Integer) _
         Handles ComnetSocket2.DataArrival
         Dim strRecv As String
-        Dim strRecv2 As String
 
         '2016.07.05
         Debug.Write("RECV BYTES:")
@@ -37,11 +36,10 @@ Partial Public Class frmScreen
 
         '受信文字列の最後に\nがない場合は、処理しない
         '2016.07.08
-        strRecv2 = strRecv
         ' A chunk is handled only if it ends in LF; otherwise every line in it is dropped.
-        If strRecv2.Substring(strRecv2.Length - 1, 1) = ControlChars.Lf Then
+        If strRecv.Substring(strRecv.Length - 1, 1) = ControlChars.Lf Then
             ' A chunk ending in LF leaves an empty last element, which the check below skips.
-            Dim strSplit() As String = Split(strRecv2, ControlChars.Lf)
+            Dim strSplit() As String = Split(strRecv, ControlChars.Lf)
             For i As Integer = 0 To strSplit.Length - 1
                 If strSplit(i) <> "" Then
                     '行内最後の文字が\rでない場合は、処理しない

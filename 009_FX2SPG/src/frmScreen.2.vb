@@ -9,8 +9,7 @@ Partial Public Class frmScreen
     ' IniReadStr call reads from that layout file instead, so this switch must come before any
     ' layout value is read.
     gstrIniFile = "c:/FX2Spg/Exe/FX2Spg.ini"
-    Dim strIni As String = IniReadStr("Settings", "LayoutFile")
-    gstrIniFile = strIni
+    gstrIniFile = IniReadStr("Settings", "LayoutFile")
 
     ' A layout file that reads as none for this key is treated as older, and the 2011/12 defaults
     ' are written into it. Once the key exists, this step no longer runs.

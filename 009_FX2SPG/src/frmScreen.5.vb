@@ -340,8 +340,7 @@ Partial Public Class frmScreen
 
         'Ａ-Ｚａ-ｚ０-９：
         Dim regex As New System.Text.RegularExpressions.Regex("[０-９Ａ-Ｚａ-ｚ：，－　]+")
-        Dim result As String = regex.Replace(s, AddressOf myReplacer)
-        Return result
+        Return regex.Replace(s, AddressOf myReplacer)
     End Function
     '
     Private Function myReplacer(ByVal m As System.Text.RegularExpressions.Match) As String

@@ -6,10 +6,9 @@ Public Class frmStart
     gstrMyFunction = CType(cboMyFunction.SelectedItem, String)
     IniWriteStr("Settings", "MyFunction", gstrMyFunction)
     gstrLang = IniReadStr2("InitialSettings", "Language").ToLower
-    Dim tmp As String = IniReadStr2("InitialSettings", "Segment").ToLower
     ' Val reads only the leading number. For example, "2" or "2x" gives 2, and text with no
     ' leading digits gives 0.
-    gintSegmentCode = CInt(Val(tmp))
+    gintSegmentCode = CInt(Val(IniReadStr2("InitialSettings", "Segment").ToLower))
 
     '---------------------------------------------------------------------
     'Initial Screen Size for SPG2
