@@ -164,7 +164,7 @@ Module modComnetFTP
         Dim Uri As New System.Uri(strUri)
         Dim FtpRequest As FtpWebRequest = FtpWebRequest.Create(Uri)
 
-        status = 0
+        status = cFTP_NONE
         ' This timeout covers only getting the response. Reads are limited by ReadTimeout below.
         FtpRequest.Timeout = 5000
 
@@ -197,7 +197,7 @@ Module modComnetFTP
 
         Dim startDate As DateTime = Now()
 
-        If (status = 0) Then
+        If (status = cFTP_NONE) Then
 
             Dim totalRead As Int64 = 0
             Strm = FtpResponse.GetResponseStream()
@@ -254,7 +254,7 @@ Module modComnetFTP
             outStrm.Close()
             Strm.Close()
 
-            If status = 0 Then
+            If status = cFTP_NONE Then
                 ' StatusDescription holds the server's final reply text once the data stream is
                 ' closed.
                 If FtpResponse.StatusDescription.ToString().IndexOf("226") >= 0 Then
@@ -290,7 +290,7 @@ Module modComnetFTP
         Dim FtpRequest As FtpWebRequest = FtpWebRequest.Create(Uri)
 
         Dim status As Int64
-        status = 0
+        status = cFTP_NONE
 
         WebRequest.DefaultWebProxy = Nothing
         FtpRequest.Proxy = WebRequest.DefaultWebProxy
@@ -334,7 +334,7 @@ Module modComnetFTP
 
         FtpResponse = CType(FtpRequest.GetResponse(), System.Net.FtpWebResponse)
 
-        If (status = 0) Then
+        If (status = cFTP_NONE) Then
             If FtpResponse.StatusDescription.ToString().IndexOf("226") >= 0 Then
                 status = cFTP_SUCCESS
             ElseIf FtpResponse.StatusDescription.ToString().IndexOf("426") >= 0 Then
@@ -362,7 +362,7 @@ Module modComnetFTP
         Dim status As Int64
         Dim messageFTP As String = ""
 
-        status = 0
+        status = cFTP_NONE
 
         FtpRequest.Timeout = 30000
 
@@ -382,7 +382,7 @@ Module modComnetFTP
             If messageFTP.IndexOf("550") >= 0 Then status = cFTP_NO_FILE
         End Try
 
-        If status = 0 Then
+        If status = cFTP_NONE Then
             If FtpResponse IsNot Nothing AndAlso FtpResponse.StatusDescription.ToString().IndexOf("250") >= 0 Then
                 status = cFTP_DELETE_SUCCESS
             Else
@@ -410,7 +410,7 @@ Module modComnetFTP
         Dim status As Int64
         Dim messageFTP As String = ""
 
-        status = 0
+        status = cFTP_NONE
 
         FtpRequest.Timeout = 30000
 
@@ -434,7 +434,7 @@ Module modComnetFTP
             End If
         End Try
 
-        If status = 0 Then
+        If status = cFTP_NONE Then
             If FtpResponse.StatusDescription.ToString().IndexOf("257") >= 0 Then
                 status = cFTP_MKDIR_SUCCESS
             Else
@@ -509,7 +509,7 @@ Module modComnetFTP
         Dim lngStatus As Long
         Dim messageFTP As String = ""
 
-        lngStatus = 0
+        lngStatus = cFTP_NONE
 
         ' ex. strUri = ftp://aaa/AB/CDE/FG/
         If strUri.EndsWith("/") Then
