@@ -335,9 +335,9 @@ Partial Public Class frmMain
 
     Private Sub SetPc(ByVal strPC() As String)
         ' tojspc:<to>:<slot 1-5>:<1 shown / 0 hidden>:<code>:<title>
-        Dim S As Integer = CInt(strPC(2))
-        pnlPcBase(S).Visible = (CInt(strPC(3)) = 1)
-        btnPcTitle(S).Text = Trim(strPC(5))
+        Dim intSlot As Integer = CInt(strPC(2))
+        pnlPcBase(intSlot).Visible = (CInt(strPC(3)) = 1)
+        btnPcTitle(intSlot).Text = Trim(strPC(5))
         AllInputDone()
     End Sub
 

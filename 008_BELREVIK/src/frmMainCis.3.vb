@@ -195,21 +195,21 @@ Partial Public Class frmMainCis
     End Sub
 
     Private Sub SetPc(ByVal strPC() As String)
-        Dim S As Integer
+        Dim intSlot As Integer
 
         ' strPC(2) is the PC slot, 1 to 5, and strPC(3) = 1 shows that slot. The title comes from
         ' index 5.
-        S = strPC(2)
+        intSlot = strPC(2)
 
         If CInt(strPC(3)) = 1 Then
-            lblPcTitle.Item(S).Visible = True
-            lblPcPoint.Item(S).Visible = True
+            lblPcTitle.Item(intSlot).Visible = True
+            lblPcPoint.Item(intSlot).Visible = True
         Else
-            lblPcTitle.Item(S).Visible = False
-            lblPcPoint.Item(S).Visible = False
+            lblPcTitle.Item(intSlot).Visible = False
+            lblPcPoint.Item(intSlot).Visible = False
         End If
 
-        lblPcTitle.Item(S).Text = strPC(5)
+        lblPcTitle.Item(intSlot).Text = strPC(5)
 
     End Sub
 
