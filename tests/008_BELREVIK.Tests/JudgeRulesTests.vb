@@ -9,7 +9,7 @@ Public Class JudgeRulesTests
 
     <Fact>
     Public Sub MarksLineHasTheLayoutRecoverymarksReads()
-        Dim rs As BELREVIK.clsInitRS = DirectCast(G("modJudge", "gclsInitRS"), BELREVIK.clsInitRS)
+        Dim rs As BELREVIK.clsInitRS = DirectCast(ModuleField("modJudge", "gclsInitRS"), BELREVIK.clsInitRS)
         rs.Category = "7" : rs.Segment = "S" : rs.Order = "3"
         Dim goe(16) As String, pc(5) As String
         For i As Integer = 1 To 16
@@ -18,7 +18,7 @@ Public Class JudgeRulesTests
         For i As Integer = 1 To 5
             pc(i) = (i + 5).ToString & ".25"
         Next
-        Dim line As String = CStr(CallM("modJudge", "MakeAllMarksLine", "J03", "Judge No.3", goe, pc, True, False))
+        Dim line As String = CStr(CallModule("modJudge", "MakeAllMarksLine", "J03", "Judge No.3", goe, pc, True, False))
         Dim part() As String = line.Split(":"c)
         Assert.Equal({"FrJsAllMarks", "J03", "Judge No.3"}, part.Take(3))
         Assert.Equal(goe.Skip(1), part.Skip(3).Take(16))          ' recoverymarks: GOE n at n + 2
@@ -43,31 +43,31 @@ Public Class JudgeRulesTests
 
     <Fact>
     Public Sub MarksAreRecoveredFromTheRegistry()
-        CallM("modJudge", "resetTitleRegistry")
-        CallM("modRegistry", "WriteRegistry", "Elements", "No01", "3Lz+3T<:1")
-        CallM("modRegistry", "WriteRegistry", "GOE", "No01", "-2")
-        CallM("modRegistry", "WriteRegistry", "PCS", "No03", "7.75")
-        Assert.True(CBool(CallM("modJudge", "checkElmAndGoeAndPcs")))
-        Assert.Equal({"3Lz+3T<", "1"}, DirectCast(CallM("modJudge", "ReadElementTitle", 1), String()))
-        Assert.Equal({"", ""}, DirectCast(CallM("modJudge", "ReadElementTitle", 2), String()))
-        Assert.Equal("-2", CallM("modJudge", "ReadGOETitle", 1))
-        Assert.Equal("", CallM("modJudge", "ReadGOETitle", 2))
-        Assert.Equal("7.75", CallM("modJudge", "ReadPCSTitle", 3))
-        CallM("modRegistry", "DeleteRegistry", "GOE", "No01")
-        Assert.False(CBool(CallM("modJudge", "checkElmAndGoeAndPcs")))
-        CallM("modJudge", "resetTitleRegistry")
+        CallModule("modJudge", "resetTitleRegistry")
+        CallModule("modRegistry", "WriteRegistry", "Elements", "No01", "3Lz+3T<:1")
+        CallModule("modRegistry", "WriteRegistry", "GOE", "No01", "-2")
+        CallModule("modRegistry", "WriteRegistry", "PCS", "No03", "7.75")
+        Assert.True(CBool(CallModule("modJudge", "checkElmAndGoeAndPcs")))
+        Assert.Equal({"3Lz+3T<", "1"}, DirectCast(CallModule("modJudge", "ReadElementTitle", 1), String()))
+        Assert.Equal({"", ""}, DirectCast(CallModule("modJudge", "ReadElementTitle", 2), String()))
+        Assert.Equal("-2", CallModule("modJudge", "ReadGOETitle", 1))
+        Assert.Equal("", CallModule("modJudge", "ReadGOETitle", 2))
+        Assert.Equal("7.75", CallModule("modJudge", "ReadPCSTitle", 3))
+        CallModule("modRegistry", "DeleteRegistry", "GOE", "No01")
+        Assert.False(CBool(CallModule("modJudge", "checkElmAndGoeAndPcs")))
+        CallModule("modJudge", "resetTitleRegistry")
     End Sub
 
     <Fact>
     Public Sub SendAndLockRulesThatNeedNoScreen()
         ' Who a command is for: exact, "all", or either half of a referee+judge seat.
-        Assert.True(CBool(CallM("modJudge", "YesOrNoCommand", "all", "J05")))
-        Assert.True(CBool(CallM("modJudge", "YesOrNoCommand", "J05", "ER+J05")))
-        Assert.False(CBool(CallM("modJudge", "YesOrNoCommand", "J06", "ER+J05")))
-        Assert.False(CBool(CallM("modJudge", "YesOrNoCommand", "J5", "J05")))
+        Assert.True(CBool(CallModule("modJudge", "YesOrNoCommand", "all", "J05")))
+        Assert.True(CBool(CallModule("modJudge", "YesOrNoCommand", "J05", "ER+J05")))
+        Assert.False(CBool(CallModule("modJudge", "YesOrNoCommand", "J06", "ER+J05")))
+        Assert.False(CBool(CallModule("modJudge", "YesOrNoCommand", "J5", "J05")))
         ' A backup seat ("s") takes its primary's marks.
-        Assert.True(CBool(CallM("modJudge", "CheckJudgeNumberBackUp", "ERs+J02s", "ER+J02")))
-        Assert.False(CBool(CallM("modJudge", "CheckJudgeNumberBackUp", "J02", "J03s")))
+        Assert.True(CBool(CallModule("modJudge", "CheckJudgeNumberBackUp", "ERs+J02s", "ER+J02")))
+        Assert.False(CBool(CallModule("modJudge", "CheckJudgeNumberBackUp", "J02", "J03s")))
         ' A lock outranks the authorized message and its colour.
         Dim msg As New BELREVIK.clsMessage With {.Authorized = True}
         Assert.Equal(Color.Blue, msg.FlashColor)

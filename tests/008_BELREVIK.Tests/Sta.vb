@@ -27,7 +27,7 @@ Friend Module Sta
                 If Not IO.Directory.EnumerateFileSystemEntries(logger.LogDirectory).Any() Then IO.Directory.Delete(logger.LogDirectory)
                 logger.LogDirectory = IO.Path.Combine(IO.Path.GetTempPath(), "belrevik-tests-logs")
                 BELREVIK.Logging.LogDirectory = logger.LogDirectory
-                SetG("modJudge", "gLogger", logger)
+                SetModuleField("modJudge", "gLogger", logger)
             End If
         End SyncLock
         Dim err As Exception = Nothing
@@ -56,15 +56,15 @@ Friend Module Sta
         Return False
     End Function
 
-    Function G(ByVal modName As String, ByVal field As String) As Object
+    Function ModuleField(ByVal modName As String, ByVal field As String) As Object
         Return Asm.GetType("BELREVIK." & modName).GetField(field).GetValue(Nothing)
     End Function
 
-    Sub SetG(ByVal modName As String, ByVal field As String, ByVal value As Object)
+    Sub SetModuleField(ByVal modName As String, ByVal field As String, ByVal value As Object)
         Asm.GetType("BELREVIK." & modName).GetField(field).SetValue(Nothing, value)
     End Sub
 
-    Function CallM(ByVal modName As String, ByVal method As String, ParamArray args() As Object) As Object
+    Function CallModule(ByVal modName As String, ByVal method As String, ParamArray args() As Object) As Object
         Return Asm.GetType("BELREVIK." & modName).GetMethod(method).Invoke(Nothing, args)
     End Function
 
@@ -87,7 +87,7 @@ Friend Module Sta
             For Each kv In old
                 If kv.Value Is Nothing Then Settings().DeleteValue(kv.Key, False) Else Settings().SetValue(kv.Key, kv.Value)
             Next
-            Run(Sub() CallM("modJS", "ReadConfig"))
+            Run(Sub() CallModule("modJS", "ReadConfig"))
         End Try
     End Sub
 

@@ -84,7 +84,7 @@ Public Class StartAndCisTests
             Run(Sub()
                     Settings().SetValue("IP", "127.0.0.1")
                     Settings().SetValue("Port", "24001")
-                    CallM("modJS", "ReadConfig")
+                    CallModule("modJS", "ReadConfig")
                     Dim start As Form = NewStart()
                     start.Controls.OfType(Of Button)().Single(Function(b) b.Text = "CIS No.1").PerformClick()
                     Dim phase As Integer = 0
@@ -178,7 +178,7 @@ Public Class StartAndCisTests
     Public Sub VideoSettingsWriteVideoConfigXml()
         Run(Sub()
                 NewStart().Hide()
-                Dim file As String = Path.Combine(CStr(CallM("modCommon", "GetAppPath")), "VideoConfig.xml")
+                Dim file As String = Path.Combine(CStr(CallModule("modCommon", "GetAppPath")), "VideoConfig.xml")
                 IO.File.Delete(file)
                 Dim frm As Form = DefaultForm("frmVideoSettings")
                 frm.Show()
@@ -217,8 +217,8 @@ Public Class StartAndCisTests
         ' ログを消去 on the start screen erases them once its question is answered OK.
         Run(Sub()
                 Dim start As Form = NewStart()
-                Dim kept As Object = G("modJudge", "gLogger")
-                SetG("modJudge", "gLogger", logger)
+                Dim kept As Object = ModuleField("modJudge", "gLogger")
+                SetModuleField("modJudge", "gLogger", logger)
                 Dim tmr As New Windows.Forms.Timer With {.Interval = 100}
                 AddHandler tmr.Tick, Sub()
                                          Dim box As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Text = "消去確認")
@@ -231,7 +231,7 @@ Public Class StartAndCisTests
                 tmr.Start()
                 Dim system As ToolStripMenuItem = DirectCast(Find(Of MenuStrip)(start, "MenuStrip").Items("システムSToolStripMenuItem"), ToolStripMenuItem)
                 DirectCast(system.DropDownItems("ログLToolStripMenuItem"), ToolStripMenuItem).DropDownItems("ログを消去DToolStripMenuItem").PerformClick()
-                SetG("modJudge", "gLogger", kept)
+                SetModuleField("modJudge", "gLogger", kept)
                 start.Hide()
             End Sub)
         Assert.True(Directory.Exists(dir))
