@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The CIS screen's dispatch of RS lines (primary socket, and the backup socket once it has taken
-''' over) onto the display routines in frmMainCis.3.vb.
+''' over) onto the display routines in frmMainCis.SetupResultsAndElements.vb.
 ''' </summary>
 Partial Public Class frmMainCis
     Inherits System.Windows.Forms.Form
