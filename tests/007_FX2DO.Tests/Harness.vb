@@ -130,7 +130,7 @@ Public NotInheritable Class DoHarness
     End Function
 
     ''' <summary>A module's field (gstrCategory, gintDedMarks, ...).</summary>
-    Public Function Glob(name As String) As Object
+    Public Function ModuleField(name As String) As Object
         For Each t As Type In Asm.GetTypes()
             Dim f As FieldInfo = t.GetField(name, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
             If f IsNot Nothing Then Return f.GetValue(Nothing)
@@ -156,7 +156,7 @@ Public NotInheritable Class DoHarness
         Send("ToDoSetups3:71:Falls:100:0:0:11:Time violation:100:0:0")
         Send("ToDoSetups5:0:SP")
         WaitRs("<< DO DoCompletedInitialized:" & (100 + segment) & ":DO:", m)
-        WaitUi(Function() Glob("gstrCategory") = category AndAlso Form("frmMain").pstrUniqueStr <> "", "setup " & category)
+        WaitUi(Function() ModuleField("gstrCategory") = category AndAlso Form("frmMain").pstrUniqueStr <> "", "setup " & category)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
