@@ -13,9 +13,9 @@ Module modElementInput
         Dim strNow As String = frmMain.txtElement.Text
         If strTag.StartsWith("+") Then
             If strNow = "" Then Exit Sub
-            Dim strOld As String = LineEnding(strNow)
-            strNow = strNow.Substring(0, strNow.Length - strOld.Length)
-            frmMain.txtElement.Text = If(strOld = strTag, strNow, strNow & strTag)
+            Dim strEnding As String = LineEnding(strNow)
+            strNow = strNow.Substring(0, strNow.Length - strEnding.Length)
+            frmMain.txtElement.Text = If(strEnding = strTag, strNow, strNow & strTag)
         ElseIf strTag.Length > 2 AndAlso strTag.Substring(1, 1) = "_" Then
             Dim strType As String = strTag.Substring(2)
             If IsSpin(strNow) And Not IsPairSpin(strNow) Then
