@@ -34,9 +34,9 @@ Partial Public Class frmMainDance
         PatternDanceElement(pnlPDE2, btnPDE2, sender)
     End Sub
 
-    Private Sub PatternDanceElement(pnl As Panel, btnName As Button, sender As Object)
+    Private Sub PatternDanceElement(pnl As Panel, btnBase As Button, sender As Object)
         Dim strElement As String = pnl.Tag.ToString
-        If sender IsNot btnName Then strElement &= strRight(sender.Tag.ToString, 1)
+        If sender IsNot btnBase Then strElement &= strRight(sender.Tag.ToString, 1)
         CheckPushedNext(strElement)
         frmMain.txtElement.Text = strElement
         HighLightElement(StripDance(strElement))
