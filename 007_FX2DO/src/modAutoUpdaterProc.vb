@@ -22,7 +22,7 @@ Module modAutoUpdaterProc
             ' If the updater fails to start, the exception is ignored and the application keeps
             ' running.
             Try
-                Dim bln As Boolean = ps.Start()
+                ps.Start()
                 WriteAppLog("▲ Exeの更新処理に移行します。")
                 WriteAppLog("▲ DO [" & My.Application.Info.Version.ToString & "] を終了します。")
                 WriteAppLog("▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲▲")
@@ -45,8 +45,7 @@ Module modAutoUpdaterProc
         ' This returns the file of the assembly that defines obj's type, so obj must be a type
         ' declared in the executable.
         Dim myLocationPath = obj.GetType().Assembly.Location
-        Dim myExeName = Path.GetFileName(myLocationPath)
-        Return myExeName
+        Return Path.GetFileName(myLocationPath)
     End Function
 
 End Module
