@@ -182,7 +182,7 @@ Partial Public Class frmMain
         lblElm2nd(intPosition).Text = ""
         lblElm2nd(intPosition).BackColor = pnlExElem.BackColor
         lblElmNo(intPosition).BackColor = Color.Navy
-        gintInfo(intPosition) = 0
+        gintInfo(intPosition) = INFO_NONE
     End Sub
 #End Region
 

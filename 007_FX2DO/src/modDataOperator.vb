@@ -426,14 +426,14 @@ Module modDataOperator
     End Function
     ''' <summary>
     ''' gintInfo holds the INFO_ values as bit flags per line, so several can be set at once, e.g.
-    ''' INFO_UNDER Or INFO_EDGE = 10. An intKind of 0 clears every flag of the line. Otherwise,
+    ''' INFO_UNDER Or INFO_EDGE = 10. An intKind of INFO_NONE clears every flag of the line. Otherwise,
     ''' bolFlag True sets the bits of intKind and False clears only those bits. intLine must be from
     ''' 0 to 21.
     ''' </summary>
     Sub SetInfoStatus(ByVal intLine As Integer, ByVal intKind As Integer, ByVal bolFlag As Boolean)
 
-        If intKind = 0 Then
-            gintInfo(intLine) = 0
+        If intKind = INFO_NONE Then
+            gintInfo(intLine) = INFO_NONE
             Exit Sub
         End If
 
