@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>Issue 7: entering elements on each category's input form and frmMain's controls.</summary>
+''' <summary>Entering elements on each category's input form and frmMain's controls.</summary>
 <Collection("DO")>
 Public Class ElementTests
     Private ReadOnly H As DoHarness

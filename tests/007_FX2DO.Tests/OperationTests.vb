@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>Issue 8: falls, deductions, video, saver/cover, settings and quit.</summary>
+''' <summary>Falls, deductions, video, saver/cover, settings and quit.</summary>
 <Collection("DO")>
 Public Class OperationTests
     Private ReadOnly H As DoHarness

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>Issue 6: the start, the link to RS and the setup.</summary>
+''' <summary>The start, the link to RS and the setup.</summary>
 <Collection("DO")>
 Public Class StartTests
     Private ReadOnly H As DoHarness
