@@ -1,4 +1,0 @@
-Partial Class frmMainSingle
-    Inherits System.Windows.Forms.Form
-
-End Class
