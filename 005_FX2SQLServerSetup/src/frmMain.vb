@@ -6,6 +6,7 @@ Public Class frmMain
     Private pobjMutex As System.Threading.Mutex
     Private pstrConfigFile As String = "ConfigurationFile.ini"
     Private pbolSQLServerDone As Boolean = False
+    Private pintSQLServerExitCode As Integer = 0
     Private pintTimerCt As Integer = 0
 
     ''' <summary>
@@ -19,6 +20,21 @@ Public Class frmMain
         modLog.WriteTextLog("frmMain", "FormClosed", "", "終了しました.")
 
         pobjMutex.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' 終了前
+    ''' </summary>
+    ''' <param name="sender"></param>
+    ''' <param name="e"></param>
+    ''' <remarks></remarks>
+    Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+
+        ' btnQuit is disabled while MainProc runs; the window stays open until it finishes.
+        If (e.CloseReason = CloseReason.UserClosing AndAlso btnQuit.Enabled = False) Then
+            e.Cancel = True
+        End If
 
     End Sub
 
@@ -176,6 +192,15 @@ Public Class frmMain
                 System.Threading.Thread.Sleep(500)
 
                 If (pbolSQLServerDone) Then
+                    If (pintSQLServerExitCode <> 0) Then
+                        lblResult2.ForeColor = Color.White
+                        lblResult2.BackColor = Color.Red
+                        lblResult2.Text = "失敗"
+                        lblResult2.Refresh()
+                        bolError = True
+                        Call modLog.WriteTextLog("frmMain", "MainProc", "エラー", "SQLServer SETUP.EXE 異常終了[" & pintSQLServerExitCode & "].")
+                        Exit While
+                    End If
                     'セットアップ完了
                     lblResult2.ForeColor = Color.White
                     lblResult2.BackColor = Color.Blue
@@ -391,6 +416,7 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub p_Exited(sender As Object, e As EventArgs)
         ' Never reset. This holds only because MainProc runs once per process.
+        pintSQLServerExitCode = CType(sender, System.Diagnostics.Process).ExitCode
         pbolSQLServerDone = True
     End Sub
 
