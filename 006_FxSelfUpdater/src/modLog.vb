@@ -55,9 +55,9 @@ Module modLog
 
         With swLog
 
-            .WriteLine(Format(Now, "yyyy/MM/dd hh:mm:ss") & " " & strMessage)
+            .WriteLine(Format(Now, "yyyy/MM/dd HH:mm:ss") & " " & strMessage)
             If Not strFunction = "" Then
-                .WriteLine(Format(Now, "yyyy/MM/dd hh:mm:ss") & " " & strFunction)
+                .WriteLine(Format(Now, "yyyy/MM/dd HH:mm:ss") & " " & strFunction)
             End If
             .WriteLine("-------------------------------------------------------------------------------")
             .Close()
