@@ -29,6 +29,7 @@ Module modRegistry
         End If
 
         strData = rk.GetValue(strKey)
+        rk.Close()
         If strData Is Nothing Then
             'キーが無いので既定値を返す
             Return strDefault
