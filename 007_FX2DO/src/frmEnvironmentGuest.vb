@@ -127,11 +127,12 @@ Public Class frmEnvironmentGuest
     Private Sub KeepData()
 
         For Each ctl As Control In Me.Controls
-            ' Only exact TextBox and CheckBox types in Me.Controls are tracked, so switching the
-            ' compression radio buttons alone raises no unsaved-changes prompt.
+            ' Exact TextBox and CheckBox types in Me.Controls are tracked here; the compression
+            ' radio choice is tracked separately below.
             If ctl.GetType.Equals(GetType(TextBox)) Then ctl.Tag = ctl.Text
             If ctl.GetType.Equals(GetType(CheckBox)) Then ctl.Tag = DirectCast(ctl, CheckBox).Checked
         Next
+        rdoCompress.Tag = rdoCompress.Checked
 
     End Sub
 
@@ -146,6 +147,7 @@ Public Class frmEnvironmentGuest
                 If ctl.Tag <> DirectCast(ctl, CheckBox).Checked Then CheckUpdateData = True
             End If
         Next
+        If rdoCompress.Tag <> rdoCompress.Checked Then CheckUpdateData = True
 
     End Function
 
