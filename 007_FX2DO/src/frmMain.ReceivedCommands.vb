@@ -103,9 +103,9 @@ Partial Public Class frmMain
                     VideoGrabber.AutoFileNameDateTimeFormat = "yyyymmdd-hhmmsszzz"
 
                     If gintNoVideo = 0 Then
+                        pbolRecordingStarted = False                       '録画開始
                         VideoGrabber.StartRecording()
                         WriteAppLog("[AnalizeData-ChangeVideoIP]録画スタートしました。")
-                        pbolRecordingStarted = False                       '録画開始
                         wdtStartTime = Now
                         Do While True
                             Application.DoEvents()
@@ -225,7 +225,7 @@ Partial Public Class frmMain
                 Catch ex As Exception
 
                 End Try
-                If gstrCategory = "M" Or gstrCategory = "L" Or gstrOpeLogFileName = "S" Then
+                If gstrCategory = "M" Or gstrCategory = "L" Or gstrCategory = "S" Then
                     If gstrLang = "J" Then
                         gstrOpeLogFileName = pstrUniqueStr
                     Else
