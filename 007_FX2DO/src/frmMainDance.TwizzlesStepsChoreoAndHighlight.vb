@@ -183,6 +183,7 @@ Partial Public Class frmMainDance
         sf.LineAlignment = StringAlignment.Center
         e.Graphics.FillRectangle(backBrush, e.Bounds)
         e.Graphics.DrawString(itemText, e.Font, foreBrush, e.Bounds, sf)
+        sf.Dispose()
     End Sub
 
     Private Sub btnTwizL_Click(sender As System.Object, e As System.EventArgs) Handles btnTwizL.Click
@@ -256,12 +257,12 @@ Partial Public Class frmMainDance
         tmps = frmMain.txtElement.Text
         Dim ms(2) As String
         Dim ar() As String
-        ar = Split(tmps, "+")
         Dim se As String
         Dim bS As String = ""
         If CheckPushedNext(sender.Tag.ToString) Then
             tmps = ""
         End If
+        ar = Split(tmps, "+")
 
         HighLightElement(StripDance(sender.tag.ToString))
 
@@ -284,9 +285,8 @@ Partial Public Class frmMainDance
             ms(1) = se
         Else
             ms(1) = se
-            If ExistS(ms(1)) Then
+            If ExistS(ar(0)) Then
                 bS = "S"
-                ms(1) = ms(1).Substring(0, ms(1).Length - 1)
             End If
             ' A single existing TwL part is kept as the first half; any other single part is
             ' dropped.
