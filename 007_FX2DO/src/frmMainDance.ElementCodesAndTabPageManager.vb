@@ -20,6 +20,7 @@ Partial Public Class frmMainDance
             If strElement.IndexOf("FS") < 0 And strElement.IndexOf("TTF") < 0 Then
                 '前進あり
                 strElement = strElement.Replace("S", "")
+                ik = strElement.IndexOf("+kp")
             End If
             strElement = strElement.Substring(0, ik)
             strkp = strElement.Substring(ik)
