@@ -586,7 +586,7 @@ Public Class frmMainPatternDance
             frmMain.txtElement.Text = Join(strArray, "+kp")
         Else
             ' With no "+kp" group yet, the key point 1 mark starts one.
-            frmMain.txtElement.Text &= "+kp" & sender.Tag.ToString
+            frmMain.txtElement.Text = strElement & "+kp" & sender.Tag.ToString
         End If
         frmMain.txtElement.Text &= strStance & strDance & strStandard
 
@@ -639,8 +639,8 @@ Public Class frmMainPatternDance
                 strArray(1) &= sender.Tag.ToString
             End If
             frmMain.txtElement.Text = Join(strArray, "+kp")
+            frmMain.txtElement.Text &= strStance & strDance & strStandard
         End If
-        frmMain.txtElement.Text &= strStance & strDance & strStandard
 
         frmMain.btnNext1.Focus()
     End Sub
@@ -680,15 +680,15 @@ Public Class frmMainPatternDance
         If InStr(strElement, "+kp") <> 0 Then   'without suffix
             strArray = Split(strElement, "+kp")
             ' Overwrites the third mark when the group has at least three; otherwise the mark is
-            ' appended to the end of the group.
+            ' appended only when the group has exactly two marks, so it lands in the third slot.
             If strArray(1).Length >= 3 Then
                 Mid(strArray(1), 3, 1) = sender.Tag.ToString
-            Else
+            ElseIf strArray(1).Length = 2 Then
                 strArray(1) &= sender.Tag.ToString
             End If
             frmMain.txtElement.Text = Join(strArray, "+kp")
+            frmMain.txtElement.Text &= strStance & strDance & strStandard
         End If
-        frmMain.txtElement.Text &= strStance & strDance & strStandard
 
         frmMain.btnNext1.Focus()
 
@@ -729,15 +729,15 @@ Public Class frmMainPatternDance
         If InStr(strElement, "+kp") <> 0 Then   'without suffix
             strArray = Split(strElement, "+kp")
             ' Overwrites the fourth mark when the group has at least four; otherwise the mark is
-            ' appended to the end of the group.
+            ' appended only when the group has exactly three marks, so it lands in the fourth slot.
             If strArray(1).Length >= 4 Then
                 Mid(strArray(1), 4, 1) = sender.Tag.ToString
-            Else
+            ElseIf strArray(1).Length = 3 Then
                 strArray(1) &= sender.Tag.ToString
             End If
             frmMain.txtElement.Text = Join(strArray, "+kp")
+            frmMain.txtElement.Text &= strStance & strDance & strStandard
         End If
-        frmMain.txtElement.Text &= strStance & strDance & strStandard
 
         frmMain.btnNext1.Focus()
 
