@@ -14,11 +14,11 @@ Module modAutoUpdaterProc
             WriteAppLog("Exeの更新処理に移行します。")
             Dim ps As New Process
             If File.Exists(Application.StartupPath & "\FX2SelfUpdater.exe") = True Then
-                ps.StartInfo.FileName = "FX2SelfUpdater.exe"
+                ps.StartInfo.FileName = Application.StartupPath & "\FX2SelfUpdater.exe"
             Else
-                ps.StartInfo.FileName = "FxSelfUpdater.exe"
+                ps.StartInfo.FileName = Application.StartupPath & "\FxSelfUpdater.exe"
             End If
-            ps.StartInfo.Arguments = strExeName & " " & strNewExeFolder & " FigureExtremeEX2_DO"
+            ps.StartInfo.Arguments = """" & strExeName & """ """ & strNewExeFolder & """ FigureExtremeEX2_DO"
             ' If the updater fails to start, the exception is ignored and the application keeps
             ' running.
             Try
