@@ -66,7 +66,7 @@ Module modDataOperator
     Public INFO_DOWN = 4
     Public INFO_EDGE = 8
     Public INFO_ATTN = 16
-    Public INFO_KICKOUT = 8182
+    Public INFO_KICKOUT = 8192
 
     ''' <summary>
     ''' These arrays are sized once, when the module starts, from the value MAX_ELEMENT holds then.
@@ -1130,9 +1130,8 @@ Module modDataOperator
                             strElm = strElm.Substring(1)
                         End If
                         ' For P, B counts only as the last character, while digits count anywhere.
-                        ' A part must not be empty here: an empty part, such as the one after a
-                        ' trailing "+", makes Substring throw.
-                        If strElm.Substring(strElm.Length - 1, 1) = "B" Or
+                        ' An empty part, such as the one after a trailing "+", counts 0.
+                        If strElm.EndsWith("B") Or
                             InStr(strElm, "1") <> 0 Or
                             InStr(strElm, "2") <> 0 Or
                             InStr(strElm, "3") <> 0 Or
