@@ -11,7 +11,7 @@ Module modNetworkInformation
         ' end, where the function returns False by default.
         Try
             'Pingインスタンスの作成
-            Dim p As New System.Net.NetworkInformation.Ping()
+            Using p As New System.Net.NetworkInformation.Ping()
 
             'Pingの実行
             Dim reply As System.Net.NetworkInformation.PingReply = p.Send(strIP)
@@ -22,13 +22,14 @@ Module modNetworkInformation
                                     reply.Address, _
                                     reply.Buffer.Length, _
                                     reply.RoundtripTime, _
-                                    reply.Options.Ttl)
+                                    If(reply.Options IsNot Nothing, reply.Options.Ttl.ToString(), "-"))
                 Return True
             Else
                 'Pingの送受信に失敗
                 Console.WriteLine("Ping送信に失敗。({0})", reply.Status)
                 Return False
             End If
+            End Using
         Catch
         End Try
     End Function
