@@ -25,6 +25,7 @@ Module modRegistry
         Else
             ' A missing value gives Nothing and falls back to the default.
             retValue = key.GetValue(strKey)
+            key.Close()
 
             If retValue Is Nothing Then
                 Return strDefault
