@@ -46,7 +46,6 @@ Module modStrings
 	'           : intMaxLen -> 最大バイト数
 	'**********************************************************
 	Public Sub MaxByteControl(ByVal txtObject As System.Windows.Forms.TextBox, ByVal intMaxLen As Integer)
-		Dim bytBuff() As Byte
 		Dim intLen As Integer
 		
 		' コントロールの中のバイト単位の文字列長を取得
@@ -54,8 +53,11 @@ Module modStrings
 		
 		' 文字列長が最大文字数を超えている時の処理
 		If intMaxLen < intLen Then
-			bytBuff = System.Text.Encoding.GetEncoding(932).GetBytes(txtObject.Text)
-			txtObject.Text = New String(System.Text.Encoding.GetEncoding(932).GetChars(bytBuff, 0, intMaxLen))
+			Dim intChars As Integer = 0
+			Do While intChars < txtObject.Text.Length AndAlso System.Text.Encoding.GetEncoding(932).GetByteCount(txtObject.Text.Substring(0, intChars + 1)) <= intMaxLen
+				intChars = intChars + 1
+			Loop
+			txtObject.Text = txtObject.Text.Substring(0, intChars)
 			' Set after Text, since assigning Text moves the caret.
 			txtObject.SelectionStart = intMaxLen
 		End If
