@@ -15,6 +15,8 @@ Module setGcBand
 
         ofd.RestoreDirectory = True
 
+        ofd.Dispose()
+
         Return True
 
     End Function
