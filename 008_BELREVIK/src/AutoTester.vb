@@ -643,12 +643,12 @@ Public Class AutoTester
     End Function
 
     Private Function GetRandomGOE()
-        Return GetRandomNum(-5, 5)
+        Return GetRandomNum(-5, 6)
     End Function
 
     Private Function GetRandomPC() As ProgramComponent
 
-        Dim nNum As Integer = GetRandomNum(0, MAX_QUE)
+        Dim nNum As Integer = GetRandomNum(0, MAX_QUE + 1)
         Dim strDec As String = ""
         If nNum = MAX_QUE Then
             strDec = "00"
@@ -685,7 +685,7 @@ Public Class AutoTester
         End Select
         If args(0) <= args(1) Then
             ' Random.Next excludes the upper bound, so (500, 3000) gives 500 to 2999 ms and
-            ' GetRandomGOE gives -5 to 4. The two bounds may come in either order.
+            ' GetRandomGOE passes (-5, 6) to get -5 to 5. The two bounds may come in either order.
             nNum = rand.Next(args(0), args(1))
             Return nNum
         Else
@@ -719,7 +719,7 @@ Public Class AutoTester
     End Function
 
     Private Function PickupRandomList(Of T)(listObj As List(Of T)) As T
-        Return listObj(GetRandomNum(0, listObj.Count - 1))
+        Return listObj(GetRandomNum(0, listObj.Count))
     End Function
 
     Protected Overridable Sub Dispose(disposing As Boolean)
@@ -727,6 +727,15 @@ Public Class AutoTester
             If disposing AndAlso _TimOperation IsNot Nothing Then
                 _TimOperation.Stop()
                 RemoveHandler _TimOperation.Elapsed, AddressOf OnOperationTimer
+                _TimOperation.Dispose()
+            End If
+            If disposing Then
+                _CancelTokenSkatingProc.Cancel()
+                _CancelTokenSkatingProc.Dispose()
+                _CancelTokenReviewProc.Cancel()
+                _CancelTokenReviewProc.Dispose()
+                _CancelTokenAuthorizedProc.Cancel()
+                _CancelTokenAuthorizedProc.Dispose()
             End If
         End If
         disposedValue = True
@@ -823,10 +832,10 @@ Public Class AutoTester
     Private Async Sub AsyncRandomChangedGoeProc(arg As AutoTesterArgs, ByVal ct As CancellationToken, ParamArray delayTimespanArgs() As Integer)
         '; 非同期処理開始
         If IsActived = False OrElse (_AutoTesterArgs.Status = TestStatus.Locked And _AutoTesterArgs.IsSent) Then Return
+        Dim ListElements As List(Of Element) = arg.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element)).ToList
+        If ListElements Is Nothing OrElse ListElements.Count <= 0 Then Return
         Try
             If arg.Status = _AutoTesterArgs.Status Then
-                Dim ListElements As List(Of Element) = arg.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element)).ToList
-                If ListElements Is Nothing OrElse ListElements.Count <= 0 Then Return
                 '; 非同期処理を行うメソッド
                 Dim TaskProc As Task = Task.Run(Async Function()
                                                     ct.ThrowIfCancellationRequested()
@@ -903,11 +912,10 @@ Public Class AutoTester
             '; 非同期処理を行うメソッド
             Dim TaskProc As Task = Task.Run(Async Function()
                                                 ct.ThrowIfCancellationRequested()
-                                                ' Takes elements with GOE -99 whether or not they
-                                                ' have text, in random order, and reads the current
-                                                ' args rather than arg. GetRandomBoolean(80) always
+                                                ' Takes elements with text and GOE -99, in random order, and reads
+                                                ' the current args rather than arg. GetRandomBoolean(80) always
                                                 ' returns True, so each of them is graded.
-                                                Dim SelectedElem As List(Of Element) = _AutoTesterArgs.Elements.Where(Function(x) x.GOE = -99).OrderBy(Function(x) Guid.NewGuid()).ToList
+                                                Dim SelectedElem As List(Of Element) = _AutoTesterArgs.Elements.Where(Function(x) Not String.IsNullOrWhiteSpace(x.Element) And x.GOE = -99).OrderBy(Function(x) Guid.NewGuid()).ToList
                                                 If SelectedElem Is Nothing Then Exit Function
                                                 For Each Elem As Element In SelectedElem
                                                     If GetRandomBoolean(80) Then
@@ -936,11 +944,11 @@ Public Class AutoTester
 
         '; 非同期処理開始
         If IsActived = False OrElse (_AutoTesterArgs.Status = TestStatus.Locked And _AutoTesterArgs.IsSent) Then Return
+        ' The list of unvalued components is taken here, before the task starts, and is not
+        ' checked again inside the loop.
+        Dim SelectedPc As List(Of ProgramComponent) = arg.ProgramComponents.Where(Function(x) x.Value = 0).ToList
+        If SelectedPc Is Nothing OrElse SelectedPc.Count <= 0 Then Return
         Try
-            ' The list of unvalued components is taken here, before the task starts, and is not
-            ' checked again inside the loop.
-            Dim SelectedPc As List(Of ProgramComponent) = arg.ProgramComponents.Where(Function(x) x.Value = 0).ToList
-            If SelectedPc Is Nothing OrElse SelectedPc.Count <= 0 Then Return
             '; 非同期処理を行うメソッド
             Dim TaskProc As Task = Task.Run(Async Function()
                                                 ct.ThrowIfCancellationRequested()
