@@ -71,6 +71,9 @@ Partial Public Class frmMainCis
             lblpoint.Text &= vbCrLf
         Next
     End Sub
+    ' Each socket keeps its own decoder so a character split across reads is completed by the next read.
+    Private ReadOnly pdecRecv As System.Text.Decoder = System.Text.Encoding.GetEncoding("UTF-8").GetDecoder()
+    Private ReadOnly pdecRecv2 As System.Text.Decoder = System.Text.Encoding.GetEncoding("UTF-8").GetDecoder()
     Private Delegate Sub DispNetworkStatusInvoker(ByVal strWhich As String, ByVal col As Color, ByVal strStatus As String)
     Private Sub SetLiftTimeOver(ByVal strcmd() As String)
         Dim strTime As String
@@ -120,12 +123,14 @@ Partial Public Class frmMainCis
         Dim strRecv As String
         Dim strTmp As String
 
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)
+        Dim chrRecv(pdecRecv.GetCharCount(recv_data, 0, recv_data.Length) - 1) As Char
+        pdecRecv.GetChars(recv_data, 0, recv_data.Length, chrRecv, 0)
+        strRecv = New String(chrRecv)
 
         ' Nothing is handed on until a chunk ends exactly on LF; until then all text, including
         ' complete lines, waits in pstrRecvRemain.
         strTmp = pstrRecvRemain & strRecv
-        If strTmp.Substring(strTmp.Length - 1, 1) = vbLf Then
+        If strTmp.EndsWith(vbLf, StringComparison.Ordinal) Then
             ' The alive count is reset only when a chunk ends on a line boundary.
             pintAliveCount = 0
 
@@ -260,11 +265,13 @@ Partial Public Class frmMainCis
         Dim strRecv As String
         Dim strTmp As String
 
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)
+        Dim chrRecv(pdecRecv2.GetCharCount(recv_data, 0, recv_data.Length) - 1) As Char
+        pdecRecv2.GetChars(recv_data, 0, recv_data.Length, chrRecv, 0)
+        strRecv = New String(chrRecv)
 
         strTmp = pstrRecvRemain2 & strRecv
         ' Same framing as the primary socket: only a chunk ending on LF is split into lines.
-        If strTmp.Substring(strTmp.Length - 1, 1) = vbLf Then
+        If strTmp.EndsWith(vbLf, StringComparison.Ordinal) Then
             pintAliveCount2 = 0
 
             pstrRecvRemain2 = ""
