@@ -74,7 +74,7 @@ Public Class Logger
     Public Sub SweepLogs()
         Try
             Dim days As Integer = 30
-            Integer.TryParse(modJS.gstrLoggingDay, days)
+            If Not Integer.TryParse(modJS.gstrLoggingDay, days) Then days = 30
             Dim targetDate As Date = Date.Today.AddDays(-1 * days)
             Dim list As List(Of String) = (
                 From x In Directory.EnumerateFiles(LogDirectory, "*", SearchOption.AllDirectories)
