@@ -146,7 +146,7 @@ Public Class clsVideoConfig
                 Case "Pair"
                     ' ※旧バージョンとの互換性のための記述。Pairに対してはPairsをセットする（XMLファイルにはPairがある）
                     videoConfCategory.Pairs = AnalizeOperation(Category)
-                    videoConfCategory.Pairs.Title = NameOf(videoConfCategory.Pairs)
+                    videoConfCategory.Pairs.Title = CategoryName
             End Select
         Next
 
