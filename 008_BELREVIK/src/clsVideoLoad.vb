@@ -18,9 +18,9 @@ Public Class clsVideoLoad
                 Values = New VideoLoad
             Else
                 Dim serializer As New XmlSerializer(GetType(VideoLoad))
-                Dim sr As New StreamReader(pFileSrc, New UTF8Encoding(False))
-                Values = CType(serializer.Deserialize(sr), VideoLoad)
-                sr.Close()
+                Using sr As New StreamReader(pFileSrc, New UTF8Encoding(False))
+                    Values = CType(serializer.Deserialize(sr), VideoLoad)
+                End Using
             End If
         Catch ex As Exception
             Values = New VideoLoad
@@ -35,9 +35,9 @@ Public Class clsVideoLoad
         Try
             Dim serializer As New XmlSerializer(GetType(VideoLoad))
             ' Written as UTF-8 without a byte order mark, replacing any existing file.
-            Dim sw As New StreamWriter(pFileSrc, False, New UTF8Encoding(False))
-            serializer.Serialize(sw, Values)
-            sw.Close()
+            Using sw As New StreamWriter(pFileSrc, False, New UTF8Encoding(False))
+                serializer.Serialize(sw, Values)
+            End Using
         Catch ex As Exception
             Return False
         End Try
