@@ -387,6 +387,7 @@ Public Class ctrlVideo
         ' If ResumeRecording throws, gbolRecording stays False and the REC label stays hidden.
         ' stopVcRecording then skips its wait.
         Try 'STATE_RECORD_PAUSEDへの遷移保証コード
+            pSw.Restart()
             VideoGrabber.ResumeRecording()
             gbolRecording = True
             ' gintVideoStatus: VIDEO_INIT is set on ready-to-start, VIDEO_RECORDING while recording,
@@ -952,14 +953,16 @@ Public Class ctrlVideo
 #Region "Main Video Grabber"
 
     Private Sub VideoGrabber_OnDeviceLost(ByVal sender As Object, ByVal e As EventArgs) Handles VideoGrabber.OnDeviceLost
-        Debugger.Break()
+        If Debugger.IsAttached Then
+            Debugger.Break()
+        End If
     End Sub
 
     Private Sub VideoGrabber_OnRecordingStarted(ByVal sender As Object, ByVal e As VidGrab.TOnFileNotificationEventArgs) Handles VideoGrabber.OnRecordingStarted
         '録画開始イベント
         gLogger.WriteAppLog("Video recording is started.", gclsInitRS.IdentificationCode)
         pSw.Stop()
-        Dim strTimer As String = Elapse2Sec(pSw.Elapsed.ToString)
+        Dim strTimer As String = Elapse2Sec(pSw.Elapsed.ToString("hh\:mm\:ss\.fffffff"))
         ' This stores the seconds measured by pSw up to the recording-started event. CalcGap then
         ' uses it at once.
         psngDoRecordTimingGap = CSng(strTimer)
