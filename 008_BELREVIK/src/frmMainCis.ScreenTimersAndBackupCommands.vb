@@ -19,10 +19,13 @@ Partial Public Class frmMainCis
             Dim objForm As New frmMessageBox()
             Dim intDialogResult As DialogResult
             intDialogResult = objForm.ShowDialog()
+            objForm.Dispose()
             If intDialogResult = DialogResult.Yes Then
                 pbolQuit = True
                 Me.ComnetSocket.Close()
                 Me.ComnetSocket.Dispose()
+                Me.ComnetSocket2.Close()
+                Me.ComnetSocket2.Dispose()
                 frmStart.Show()
             ElseIf intDialogResult = DialogResult.No Then
                 ' Only an explicit No keeps the screen open.
