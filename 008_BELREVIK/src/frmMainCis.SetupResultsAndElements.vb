@@ -341,7 +341,7 @@ Partial Public Class frmMainCis
             intPst += 1
         Next
         ' The scroll buttons appear only when all 10 rows were filled.
-        If intPst < 10 Then
+        If intPst <= 10 Then
             For ii As Integer = intPst To 10
                 lblRnkPl.Item(ii).Text = ""
                 lblRnkName.Item(ii).Text = ""
@@ -409,7 +409,7 @@ Partial Public Class frmMainCis
             intPst += 1
         Next
 
-        If intPst < 10 Then
+        If intPst <= 10 Then
             For ii As Integer = intPst To 10
                 lblRnkPl.Item(ii).Text = ""
                 lblRnkName.Item(ii).Text = ""
@@ -553,7 +553,7 @@ Partial Public Class frmMainCis
         If strcmd.Length >= 2 Then
             intFieldsPerElement = 3
 
-            For i = 0 To strcmd.Length - 2 / 3
+            For i = 0 To (strcmd.Length - 2) \ 3 - 1
 
                 ' At most 16 triples are processed.
                 If i = 16 Then
