@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class frmMainDed
     Private pbolFormInitial As Boolean
+    ' Index in the global deduction tables for each of the judge's rows 1 to 10.
+    Private pintDedIndex(11) As Integer
 
     Public pnlDed() As Panel
     Public lblCriterias() As Label
@@ -240,22 +242,22 @@ Public Class frmMainDed
 
         ' Standard rows keep the points label as the running value: text "-0.30" times 100 gives
         ' -30, and one step of 10 gives -40. The stored value is the positive magnitude, 40.
-        If gintDedVote(sender.tag) = 0 Then
+        If gintDedVote(pintDedIndex(sender.tag)) = 0 Then
             intDed = lblDeductionPoints(sender.tag).Text * 100
-            intDed = intDed - gintDedStep(sender.tag)
+            intDed = intDed - gintDedStep(pintDedIndex(sender.tag))
             ' The step is undone when it would pass the maximum, so a row saturates instead of
             ' wrapping. With a max of 30, "-0.30" stays at -30 on every later press.
-            If gintDedMax(sender.tag) < intDed * -1 Then
-                intDed = intDed + gintDedStep(sender.tag)
+            If gintDedMax(pintDedIndex(sender.tag)) < intDed * -1 Then
+                intDed = intDed + gintDedStep(pintDedIndex(sender.tag))
             End If
             lblDeductionPoints(sender.tag).Text = Format(intDed / 100, "+0.00;-0.00;0.00")
-            gintDedValue(sender.tag) = intDed * -1
+            gintDedValue(pintDedIndex(sender.tag)) = intDed * -1
             strMessage = lblDeductionPoints(sender.tag).Text
         Else
             ' A vote only moves from 0 to 1. Pressing again leaves it voted and the message empty,
             ' but the deductions are still sent below.
-            If gintDedValue(sender.tag) = 0 Then
-                gintDedValue(sender.tag) = 1
+            If gintDedValue(pintDedIndex(sender.tag)) = 0 Then
+                gintDedValue(pintDedIndex(sender.tag)) = 1
                 txtBlkDedDecimal(sender.tag).CustomProperty.BackColor() = Color.Red
                 If gstrLang = "E" Then
                     txtBlkDedDecimal(sender.tag).CustomProperty.Text = "Voted"
@@ -290,11 +292,11 @@ Public Class frmMainDed
         gLogger.WriteOpeLog("Click Clear on Ded screan.", gclsInitRS.IdentificationCode)
 
         ' A standard row is reset to zero. A vote row goes back to the unvoted face and value 0.
-        If gintDedVote(sender.tag) = 0 Then
+        If gintDedVote(pintDedIndex(sender.tag)) = 0 Then
             lblDeductionPoints(sender.tag).Text = "0.00"
-            gintDedValue(sender.tag) = 0
+            gintDedValue(pintDedIndex(sender.tag)) = 0
         Else
-            gintDedValue(sender.tag) = 0
+            gintDedValue(pintDedIndex(sender.tag)) = 0
             txtBlkDedDecimal(sender.tag).CustomProperty.BackColor() = Color.Blue
             If gstrLang = "E" Then
                 txtBlkDedDecimal(sender.tag).CustomProperty.Text = "Vote"
@@ -377,10 +379,10 @@ Public Class frmMainDed
             If gintDedCode(i) > 0 Then
                 If gintDedCode(i) > 70 And gintDedCode(i) < 80 Then
                     intDedDispCounter = intDedDispCounter + 1
-                    ' Either column reaching an 11th entry ends the whole setup here, including
-                    ' the copy of the SEND and HELP state at the end.
+                    ' Either column reaching an 11th entry ends the layout loop here. The SEND
+                    ' and HELP state is still copied at the end.
                     If intDedDispCounter > 10 Then
-                        Exit Sub
+                        Exit For
                     End If
 
                     pnlDispDed(intDedDispCounter).Visible = True
@@ -396,10 +398,11 @@ Public Class frmMainDed
                 ElseIf gintDedCode(i) > 50 And gintDedCode(i) < 70 Then
                     intDedCounter = intDedCounter + 1
                     If intDedCounter > 10 Then
-                        Exit Sub
+                        Exit For
                     End If
 
                     pnlDed(intDedCounter).Visible = True
+                    pintDedIndex(intDedCounter) = i
                     pnlDed(intDedCounter).Tag = gintDedCode(i)
                     lblCriterias(intDedCounter).Text = gstrDedTitle(i)
                     lblDeductionPoints(intDedCounter).Text = (gintDedValue(i) / 100 * -1).ToString("0.00")
@@ -443,7 +446,7 @@ Public Class frmMainDed
                         If gstrLang = "E" Then
                             txtBlkDedDecimal(intDedCounter).FontSize = 20 * fontFactor
 
-                            If gintDedValue(intDedCounter) = 0 Then
+                            If gintDedValue(i) = 0 Then
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.BackColor() = Color.Blue
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.Text = "Vote"
                             Else
@@ -453,7 +456,7 @@ Public Class frmMainDed
                         Else
                             txtBlkDedDecimal(intDedCounter).FontSize = 14 * fontFactor
 
-                            If gintDedValue(intDedCounter) = 0 Then
+                            If gintDedValue(i) = 0 Then
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.BackColor() = Color.Blue
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.Text = "減点に賛成？"
                             Else
@@ -516,6 +519,7 @@ Public Class frmMainDed
                         Exit For
                     End If
 
+                    pintDedIndex(intDedCounter) = i
                     pnlDed(intDedCounter).Tag = gintDedCode(i)
                     lblCriterias(intDedCounter).Text = gstrDedTitle(i)
                     lblDeductionPoints(intDedCounter).Text = (gintDedValue(i) / 100 * -1).ToString("0.00")
@@ -535,7 +539,7 @@ Public Class frmMainDed
 
                         txtBlkDedDecimal(intDedCounter).CustomProperty.FontColor = Color.White
                         If gstrLang = "E" Then
-                            If gintDedValue(intDedCounter) = 0 Then
+                            If gintDedValue(i) = 0 Then
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.BackColor() = Color.Blue
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.Text = "Vote"
                             Else
@@ -543,7 +547,7 @@ Public Class frmMainDed
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.Text = "Voted"
                             End If
                         Else
-                            If gintDedValue(intDedCounter) = 0 Then
+                            If gintDedValue(i) = 0 Then
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.BackColor() = Color.Blue
                                 txtBlkDedDecimal(intDedCounter).CustomProperty.Text = "減点に賛成？"
                             Else
@@ -615,7 +619,7 @@ Public Class frmMainDed
             ' in FormInitial.
             If pnlDed(i).Tag <> 0 Then
                 AddCrLf = AddCrLf & ":" & pnlDed(i).Tag
-                AddCrLf = AddCrLf & ":" & gintDedValue(i)
+                AddCrLf = AddCrLf & ":" & gintDedValue(pintDedIndex(i))
             End If
         Next
 
