@@ -109,7 +109,14 @@ Public Class frmStart
                     '「OK」が選択された時の処理
                     For Each pobjBgProc In alistProcessesExistsOnlyInBG
                         pobjBgProc.Kill()
+                        pobjBgProc.WaitForExit()
                     Next
+                    ' Take over the mutex left behind by the ended process.
+                    Try
+                        pmtxMutex.WaitOne(0, False)
+                    Catch ex As AbandonedMutexException
+                        ' Ownership passes to this thread even when this is thrown.
+                    End Try
                 ElseIf pobjResult = DialogResult.Cancel Then
                     '「キャンセル」が選択された時の処理
                     End
