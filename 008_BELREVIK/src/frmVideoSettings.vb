@@ -61,9 +61,9 @@ Public Class frmVideoSettings
 
         'タイムシフトの間隔のテキストを表示
         Dim vintTimeShift As Integer
-        ' An unparsable interval falls back to 3, and anything above 10 is cut to 10. Both are
-        ' written back at once so the file holds the corrected value. The cut matters because
-        ' numTimeShift accepts 1 to 10, and setting Value above Maximum throws.
+        ' An unparsable interval falls back to 3, and anything outside 1 to 10 is cut to the
+        ' nearer end. All are written back at once so the file holds the corrected value. The cut
+        ' matters because numTimeShift accepts 1 to 10, and setting Value outside them throws.
         Dim vblnCheckTimeShift As Boolean = Integer.TryParse(gstrVideoShiftSpan, vintTimeShift)
         If vblnCheckTimeShift = False Then
             vintTimeShift = 3
@@ -71,6 +71,10 @@ Public Class frmVideoSettings
             WriteConfig()
         ElseIf vintTimeShift > 10 Then
             vintTimeShift = 10
+            gstrVideoShiftSpan = vintTimeShift
+            WriteConfig()
+        ElseIf vintTimeShift < 1 Then
+            vintTimeShift = 1
             gstrVideoShiftSpan = vintTimeShift
             WriteConfig()
         End If
