@@ -25,13 +25,11 @@ Module modAutoUpdaterProc
             ' FX2SelfUpdater.exe is used when it exists in the startup folder; otherwise
             ' FxSelfUpdater.exe.
             If File.Exists(Application.StartupPath + "\FX2SelfUpdater.exe") Then
-                pSelfUpdate.StartInfo.FileName = "FX2SelfUpdater.exe"
+                pSelfUpdate.StartInfo.FileName = Application.StartupPath + "\FX2SelfUpdater.exe"
             Else
-                pSelfUpdate.StartInfo.FileName = "FxSelfUpdater.exe"
+                pSelfUpdate.StartInfo.FileName = Application.StartupPath + "\FxSelfUpdater.exe"
             End If
-            ' The arguments are joined with spaces and not quoted, so the exe name and folder must
-            ' contain no spaces.
-            pSelfUpdate.StartInfo.Arguments = strExeName & " " & strNewExeFolder & " FigureExtremeEX2_JS"
+            pSelfUpdate.StartInfo.Arguments = """" & strExeName & """ """ & strNewExeFolder & """ FigureExtremeEX2_JS"
             Try
                 pSelfUpdate.Start()
 
@@ -61,7 +59,7 @@ Module modAutoUpdaterProc
                 End If
             End If
             Try
-                For Each entryPath In Directory.EnumerateFileSystemEntries(strComponentsDir, "*.*", System.IO.SearchOption.AllDirectories)
+                For Each entryPath In Directory.EnumerateFiles(strComponentsDir, "*.*", System.IO.SearchOption.AllDirectories)
                     Try
                         File.Copy(entryPath, Path.Combine(Application.StartupPath, Path.GetFileName(entryPath)), True)
                     Catch ex As Exception
