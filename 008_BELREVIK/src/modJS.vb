@@ -23,9 +23,9 @@ Module modJS
 
     ''' <summary>
     ''' Each key is read with "none" as the marker for a missing value. The default is then written
-    ''' back so the next start finds it. Values come back lowercased, so a stored "None" also counts
-    ''' as missing, and defaults such as "Black" or "2nd Half." read back as "black" and "2nd
-    ''' half.".
+    ''' back so the next start finds it. Values other than VideoStreamPath and SecondHalfText come
+    ''' back lowercased, so for them a stored "None" also counts as missing, and a default such as
+    ''' "Black" reads back as "black".
     ''' </summary>
     Public Sub ReadConfig()
         gstrUserMode = CStr(ReadRegistry("Settings", "User", "none").ToLower)
@@ -66,7 +66,7 @@ Module modJS
             gstrWithVideo = ""
             WriteRegistry("Settings", "VideoUse", gstrWithVideo)
         End If
-        gstrVideoStreamPath = CStr(ReadRegistry("Settings", "VideoStreamPath", "none").ToLower)
+        gstrVideoStreamPath = CStr(ReadRegistry("Settings", "VideoStreamPath", "none"))
         If gstrVideoStreamPath = "none" Then
             gstrVideoStreamPath = "rtsp://203.0.113.46/stream1"
             WriteRegistry("Settings", "VideoStreamPath", gstrVideoStreamPath)
@@ -127,7 +127,7 @@ Module modJS
             gstrSecondHalf = "true"
             WriteRegistry("Settings", "SecondHalf", gstrSecondHalf)
         End If
-        gstrSecondHalfText = CStr(ReadRegistry("Settings", "SecondHalfText", "none").ToLower)
+        gstrSecondHalfText = CStr(ReadRegistry("Settings", "SecondHalfText", "none"))
         If gstrSecondHalfText = "none" Then
             gstrSecondHalfText = "2nd Half."
             WriteRegistry("Settings", "SecondHalfText", gstrSecondHalfText)
@@ -166,7 +166,7 @@ Module modJS
     End Sub
 
     ''' <summary>
-    ''' Ends with ReadConfig, so after saving, the globals are reloaded lowercased and any key left
+    ''' Ends with ReadConfig, so after saving, the globals are reloaded, mostly lowercased, and any key left
     ''' empty of meaning is defaulted again.
     ''' </summary>
     Public Sub WriteConfig()
