@@ -730,7 +730,7 @@ Module modJudge
                 .btnPcTitle(intI).Enabled = bolFlag
             Next intI
 
-            For intI = 0 To 6
+            For intI = 0 To 10
 
                 .btnGOE(intI).Enabled = bolFlag
 
@@ -1073,7 +1073,7 @@ Module modJudge
 
     ''' <summary>
     ''' Returns False when the first slot of Elements, GOE or PCS has never been written ("none").
-    ''' Otherwise it returns True as soon as any element entry is not exactly ":0", or any GOE or
+    ''' Otherwise it returns True as soon as any element entry is neither ":0" nor ":", or any GOE or
     ''' PCS entry is not empty.
     ''' </summary>
     Public Function checkElmAndGoeAndPcs() As Boolean
@@ -1095,7 +1095,7 @@ Module modJudge
         End Select
 
         For i = 1 To MAX_ELEMENT
-            If ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":0" Then
+            If ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":0" And ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":" Then
                 Return True
             End If
             If ReadRegistry("GOE", "No" & Format(i, "00"), "none") <> "" Then
