@@ -34,7 +34,11 @@ Module modRegistry
         If key Is Nothing Then
             Return strDefault
         End If
-        work = CStr(key.GetValue(strKey))
+        Try
+            work = CStr(key.GetValue(strKey))
+        Finally
+            key.Close()
+        End Try
         If work Is Nothing Then
             Return strDefault
         End If
@@ -44,13 +48,13 @@ Module modRegistry
 
     ' レジストリ削除
     Public Sub DeleteRegistry(ByVal strSection As String, ByVal strKey As String)
-        ' A missing section or value raises inside the Try and is ignored, so deleting something
-        ' absent does nothing.
+        ' A missing section raises inside the Try and is ignored, and a missing value is skipped,
+        ' so deleting something absent does nothing.
         Try
             Dim key As RegistryKey
 
             key = Registry.CurrentUser.OpenSubKey(RegRoot + "\" + strSection, True)
-            key.DeleteValue(strKey)
+            key.DeleteValue(strKey, False)
             key.Close()
         Catch ex As Exception
 
