@@ -75,9 +75,17 @@ Module modStrings
         If intMaxLen < ilen Then
             Dim arrByte() As Byte
             arrByte = System.Text.Encoding.GetEncoding(932).GetBytes(txtObject.Text)
-            ' The text is cut to its first intMaxLen bytes and decoded back, then the caret is
-            ' placed at intMaxLen.
-            txtObject.Text = New String(System.Text.Encoding.GetEncoding(932).GetChars(arrByte, 0, intMaxLen))
+            Dim intChars As Integer = 0
+            Dim intBytes As Integer = 0
+            Do While intChars < txtObject.Text.Length
+                Dim intNext As Integer = System.Text.Encoding.GetEncoding(932).GetByteCount(txtObject.Text.Substring(intChars, 1))
+                If intBytes + intNext > intMaxLen Then Exit Do
+                intBytes += intNext
+                intChars += 1
+            Loop
+            ' The text is cut to at most intMaxLen bytes, ending on a whole character, and decoded
+            ' back, then the caret is placed at intMaxLen.
+            txtObject.Text = New String(System.Text.Encoding.GetEncoding(932).GetChars(arrByte, 0, intBytes))
             txtObject.SelectionStart = intMaxLen
         End If
     End Sub
