@@ -244,7 +244,7 @@ Partial Public Class frmScreen
 
   End Sub
 
-  Private Sub InfoClear(g As Graphics)
+  Private Sub InfoClear(ByRef g As Graphics)
     With PicScreen
       If .Image IsNot Nothing Then
         .Image.Dispose()
@@ -275,7 +275,7 @@ Partial Public Class frmScreen
     End Try
   End Sub
 
-  Private Sub InfoClearGreen(g As Graphics)
+  Private Sub InfoClearGreen(ByRef g As Graphics)
     With PicScreen
       If .Image IsNot Nothing Then
         .Image.Dispose()
@@ -306,7 +306,7 @@ Partial Public Class frmScreen
   End Sub
 
 
-  Private Sub InfoBlack(g As Graphics)
+  Private Sub InfoBlack(ByRef g As Graphics)
     With PicScreen
       If .Image IsNot Nothing Then
         .Image.Dispose()
@@ -351,7 +351,7 @@ Partial Public Class frmScreen
     Using fnt2
       Using bm As New Bitmap(1920, 300)
         Try
-          Dim g2 As Graphics = Graphics.FromImage(bm)
+          Using g2 As Graphics = Graphics.FromImage(bm)
           g2.TextRenderingHint = TextRenderingHint.AntiAliasGridFit
 
           intWidth2 = MeasureString(g2, s, fnt2, 1000)
@@ -376,6 +376,7 @@ Partial Public Class frmScreen
 
           ' The whole 1920x300 bitmap is copied to x,y, so any text beyond that area is cut off.
           g.DrawImage(bm, x, y)
+          End Using
         Catch ex As Exception
         End Try
       End Using
@@ -447,6 +448,7 @@ Partial Public Class frmScreen
     ' フォームにかわる、ダミーピクチャーボックス
     With picDummy
       ' A new bitmap replaces picDummy's image on every call, and only its width is used.
+      If .Image IsNot Nothing Then .Image.Dispose()
       .Image = New Bitmap(.Width, .Height)
       g2 = Graphics.FromImage(picDummy.Image)
 
