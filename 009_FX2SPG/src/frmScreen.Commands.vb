@@ -215,7 +215,7 @@ Partial Public Class frmScreen
                 EventData(EventWriteCt) = strCmd
             Case "results"
                 For lngTemp = 1 To 99
-                    For lngTemp2 = 1 To 4
+                    For lngTemp2 = 1 To 6
                         gstrResults(lngTemp, lngTemp2) = ""
                     Next
                 Next
