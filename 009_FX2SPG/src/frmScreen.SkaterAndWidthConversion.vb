@@ -27,6 +27,7 @@ Partial Public Class frmScreen
         Dim pintFlag_Top_Gap As Integer
         Dim pintFlag_Right_Gap As Integer
         Dim pintFlag_Zoom As Integer
+        Dim pblnOwnG As Boolean = False
         '
         pintFlag_Top_Gap = Val(IniReadStr("SkaterInfo", "Flag_Top_Gap")) * gdblScreenForceFactor
         pintFlag_Right_Gap = Val(IniReadStr("SkaterInfo", "Flag_Right_Gap")) * gdblScreenForceFactor
@@ -46,6 +47,7 @@ Partial Public Class frmScreen
                     ' holds.
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    pblnOwnG = True
                 Catch ex As Exception
                 End Try
                 '
@@ -312,6 +314,7 @@ Partial Public Class frmScreen
                 '
             End If
         End If
+        If pblnOwnG Then g.Dispose()
     End Sub
     '
     Private Function ReplaceSpace(strTgt As String) As String
