@@ -33,6 +33,7 @@ Partial Public Class frmScreen
 
         Dim mstrFlagName As String
         Dim mstrFilePicture As String
+        Dim mblnOwnGraphics As Boolean
 
         ' LCase makes DispClub case-insensitive. The other yes/no settings below are compared
         ' exactly.
@@ -55,6 +56,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    mblnOwnGraphics = True
                 Catch ex As Exception
 
                 End Try
@@ -177,6 +179,7 @@ Partial Public Class frmScreen
                     GetPosition(IniReadStr("List", "OrderClub_Position"), mintNoX, mintNoY)
                     GetSize(IniReadStr("List", "OrderClub_Size"), mintWidtnNo, mintHeightNo)
                     mcolColor = Color.FromName(IniReadStr("List", "OrderClub_ForeColor"))
+                    mfntList.Dispose()
                     If gstrLang = "E" Then
                         mfntList = New Font(FontAlfa, mlngFontSize)
                     Else
@@ -193,6 +196,7 @@ Partial Public Class frmScreen
             mintCurrentPositionY = mintCurrentPositionY + mintClearance
             mfntList.Dispose()
         Next
+        If mblnOwnGraphics Then g.Dispose()
     End Sub
 
     ''' <summary>
@@ -245,6 +249,7 @@ Partial Public Class frmScreen
         Dim mstrFlagFile As String
 
         Dim mbrushColor As SolidBrush
+        Dim mblnOwnGraphics As Boolean
 
         mstrClubList = LCase(IniReadStr("List", "DispClub"))
 
@@ -310,6 +315,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    mblnOwnGraphics = True
                 Catch ex As Exception
 
                 End Try
@@ -379,7 +385,7 @@ Partial Public Class frmScreen
 
         For mintNo = 1 To 7
             ' The stop test reads gstrResults at the slot number, not the copied strResults row.
-            If gstrResults(mintNo, 1) = "" Then Exit Sub
+            If gstrResults(mintNo, 1) = "" Then Exit For
 
             Dim mstrQ1 As String
             ' The qualification marker travels inside the rank text. It must be read here, before
@@ -402,7 +408,7 @@ Partial Public Class frmScreen
 
             ' The brush is disposed after its first use. This relies on column 0 rank numbers
             ' being unique, so at most one row matches gintCurrentPos.
-            If gintCurrentPos = Val(strResults(mintNo, 0)) Then
+            If gintCurrentPos = Val(strResults(mintNo, 0)) AndAlso mbrushColor IsNot Nothing Then
                 g.FillRectangle(mbrushColor, 0, mintCurrentPositionY + 3, PicScreen.Width, mintClearance)
                 mbrushColor.Dispose()
             End If
@@ -492,6 +498,7 @@ Partial Public Class frmScreen
                 mcolColor = Color.FromName(IniReadStr("List", "ResultClub_ForeColor"))
                 ' The club column always uses the Kanji font and full width, whatever the
                 ' language.
+                mfntList.Dispose()
                 mfntList = New Font(FontKanji, mlngFontSize)
                 PrintTextCho(g, Conv2Wide(strResults(mintNo, 4)), mfntList, mcolColor, mintNoX, mintCurrentPositionY,
                         mintWidtnNo)
@@ -553,6 +560,7 @@ Partial Public Class frmScreen
             mintCurrentPositionY = mintCurrentPositionY + mintClearance
         Next
 
+        If mblnOwnGraphics Then g.Dispose()
 
     End Sub
 
