@@ -8,6 +8,7 @@ Partial Public Class frmScreen
 #Region " Display Data "
 
     Private Sub DispVictoryCeremony(ByVal g As Graphics, ByVal strData As String, ByVal strTitle As String)
+        Dim bolOwnGraphics As Boolean
         '
         '   Victory Ceremony
         '
@@ -49,6 +50,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -173,6 +175,7 @@ Partial Public Class frmScreen
         PrintTextCho(g, Position(RankIndex), infont, infontcolor, x, y, w)
         infont.Dispose()
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 #End Region
 
@@ -183,7 +186,7 @@ Partial Public Class frmScreen
         timTcpConnect.Enabled = False
         ComnetSocket.Close()
 
-        Dim frm As New frmStart
+        Dim frm As frmStart = frmStart
         frm.lblStatus.Text = "Network: Unconnected"
         frm.lblStatus.BackColor = Color.LightGray
 
@@ -246,7 +249,8 @@ Partial Public Class frmScreen
         If EventWriteCt = EventReadCt Then Exit Sub
 
         Dim e_Completed As String = ""
-        Dim gTimer As Graphics
+        Dim gTimer As Graphics = Nothing
+        Static ScreenFont As New Font("メイリオ", 30)
 
         If EventWriteCt <> EventReadCt Then
             Do
@@ -256,11 +260,14 @@ Partial Public Class frmScreen
                 '   Screen Buff Clear
                 '
                 With PicTimer
+                    Dim oldImage As Image = .Image
                     .Image = New Bitmap(.Width, .Height)
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
+                    If gTimer IsNot Nothing Then gTimer.Dispose()
                     gTimer = Graphics.FromImage(PicTimer.Image)
                 End With
                 With PicScreen
-                    .Font = New Font("メイリオ", 30)
+                    .Font = ScreenFont
 
                     EventReadCt += 1
                     If EventReadCt > 200 Then EventReadCt = 1
@@ -371,6 +378,7 @@ Partial Public Class frmScreen
                 End With
 
             Loop
+            If gTimer IsNot Nothing Then gTimer.Dispose()
         End If
 
 
