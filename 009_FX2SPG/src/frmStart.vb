@@ -3,7 +3,9 @@ Public Class frmStart
   Private pstrLayoutFile As String
 
   Private Sub btnStart_Click(sender As Object, e As EventArgs) Handles btnStart.Click
-    gstrMyFunction = CType(cboMyFunction.SelectedItem, String)
+    If cboMyFunction.SelectedItem IsNot Nothing Then
+      gstrMyFunction = CType(cboMyFunction.SelectedItem, String)
+    End If
     IniWriteStr("Settings", "MyFunction", gstrMyFunction)
     gstrLang = IniReadStr2("InitialSettings", "Language").ToLower
     ' Val reads only the leading number. For example, "2" or "2x" gives 2, and text with no
@@ -29,7 +31,9 @@ Public Class frmStart
     menuテストパターンの表示.Enabled = True
     menuテストパターンの消去.Enabled = True
     menu描画領域確認ツール.Enabled = True
-    gstrDelaySec = CType(cboDelay.SelectedItem, String)
+    If cboDelay.SelectedItem IsNot Nothing Then
+      gstrDelaySec = CType(cboDelay.SelectedItem, String)
+    End If
 
     ' Switch gstrIniFile to the main ini only for this write, then restore it, so DelaySec always
     ' lands in FX2Spg.ini whatever gstrIniFile points at.
