@@ -201,6 +201,8 @@ Module modComnetFTP
 
             Dim totalRead As Int64 = 0
             Strm = FtpResponse.GetResponseStream()
+            outStrm = Nothing
+            Try
             outStrm = New FileStream(strDownloadPath, FileMode.Create, FileAccess.Write)
             ' The VB upper bound is inclusive, so the buffer holds 8193 bytes.
             ReDim readBuffer(8192)
@@ -253,6 +255,12 @@ Module modComnetFTP
 
             outStrm.Close()
             Strm.Close()
+            Catch
+                Strm.Close()
+                FtpResponse.Close()
+                If outStrm IsNot Nothing Then outStrm.Close()
+                Throw
+            End Try
 
             If status = cFTP_NONE Then
                 ' StatusDescription holds the server's final reply text once the data stream is
@@ -306,7 +314,9 @@ Module modComnetFTP
         Dim startDate As DateTime = Now()
 
         Dim strm As Stream = FtpRequest.GetRequestStream()
-        Dim infStrm As FileStream = New FileStream(strUploadPath, FileMode.Open, FileAccess.Read)
+        Dim infStrm As FileStream = Nothing
+        Try
+        infStrm = New FileStream(strUploadPath, FileMode.Open, FileAccess.Read)
         Dim readBuffer() As Byte
         ReDim readBuffer(8192)
 
@@ -326,6 +336,11 @@ Module modComnetFTP
                 Exit Do
             End If
         Loop
+        Catch
+            If infStrm IsNot Nothing Then infStrm.Close()
+            FtpRequest.Abort()
+            Throw
+        End Try
 
         infStrm.Close()
         strm.Close()
@@ -432,6 +447,7 @@ Module modComnetFTP
                 cFtpMakeDirectory = status
                 Exit Function
             End If
+            status = cFTP_MKDIR_ERROR
         End Try
 
         If status = cFTP_NONE Then
@@ -444,7 +460,7 @@ Module modComnetFTP
             status = cFTP_MKDIR_ERROR
         End If
 
-        FtpResponse.Close()
+        If FtpResponse IsNot Nothing Then FtpResponse.Close()
 
         cFtpMakeDirectory = status
 
@@ -559,7 +575,14 @@ Module modComnetFTP
                 End If
             Next
         Catch ex As Exception
-            lngStatus = cFTP_TIMEOUT
+            messageFTP = ex.Message.ToString()
+            If messageFTP.IndexOf("550") >= 0 Then
+                lngStatus = cFTP_NO_FILE
+            ElseIf messageFTP.IndexOf("530") >= 0 Then
+                lngStatus = cFTP_LOGIN_ERROR
+            Else
+                lngStatus = cFTP_TIMEOUT
+            End If
         End Try
 
         cFtpExistDirectory = lngStatus
