@@ -43,6 +43,7 @@ Module modRegistry
             Else
                 ReadRegistry = strValue
             End If
+            aSubKey1.Close()
         End If
     End Function
 
