@@ -49,6 +49,7 @@ Public Class frmEnvironment
 
 		txtPort.Text = gstrPort
 		txtIpURL.Text = gstrIpURL
+		txtVideoFramerate.Text = gstrVideoFramerate
 
 		cboLanguage.SelectedItem = gstrLang
 		Dim i As Integer
@@ -109,13 +110,13 @@ Public Class frmEnvironment
 	Private Sub txtIP1_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtPort.LostFocus, txtIP4.LostFocus, txtIP3.LostFocus, txtIP2.LostFocus, txtIP1.LostFocus
 		' Round-tripping through CInt drops leading zeros. For example, "007" becomes "7" and the
 		' designer default "000" becomes "0".
-		sender.Text = CInt(sender.Text).ToString
+		sender.Text = CInt("0" & sender.Text).ToString
 	End Sub
 
 	Private Sub btnApply_Click(sender As System.Object, e As System.EventArgs) Handles btnApply.Click
 		gstrVCName = cboTitle.Text
 		gstrIP = txtIP1.Text & "." & txtIP2.Text & "." & txtIP3.Text & "." & txtIP4.Text
-		gstrIP2 = txtIP11.Text & "." & txtIP12.Text & "." & txtIP13.Text & "." & txtIP14.Text
+		If gstrUser = "service@0000" Then gstrIP2 = txtIP11.Text & "." & txtIP12.Text & "." & txtIP13.Text & "." & txtIP14.Text
 		gstrPort = txtPort.Text
 
 		gstrSharedFolder = "\\" & gstrIP & "\" & "FigureExtremeEx2SQL"
