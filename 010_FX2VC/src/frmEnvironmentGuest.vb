@@ -23,6 +23,8 @@ Public Class frmEnvironmentGuest
 
         txtIpURL.Text = FX2VC.modCutter.gstrIpURL
 
+        txtVideoFramerate.Text = FX2VC.modCutter.gstrVideoFramerate
+
         txtRevInterval.Text = FX2VC.modCutter.gstrPlayReverseInterval
         txtSlow.Text = FX2VC.modCutter.gstrSlowPlayRate
         txtSuperSlow.Text = FX2VC.modCutter.gstrSuperSlowPlayRate
