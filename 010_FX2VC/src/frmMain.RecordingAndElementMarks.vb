@@ -421,8 +421,9 @@ Partial Public Class frmMain
         ' RecordStartStopProc.
         If pintStatus = VC_RECORDING Then
             Debug.Print("on First Frame Received  " & Now.ToString("HH:mm:ss.fff"))
-            lblRecStartTime.Text = Now.ToString("HH:mm:ss") & "." & Now.Millisecond.ToString("000")
-            SockOutBufferWrite("FrVcFirstFrameReceived:" & Now.ToString("HH:mm:ss") & "." & Now.Millisecond.ToString("000"))
+            Dim dtFrameTime As DateTime = Now
+            lblRecStartTime.Text = dtFrameTime.ToString("HH:mm:ss") & "." & dtFrameTime.Millisecond.ToString("000")
+            SockOutBufferWrite("FrVcFirstFrameReceived:" & dtFrameTime.ToString("HH:mm:ss") & "." & dtFrameTime.Millisecond.ToString("000"))
         End If
     End Sub
     Private Sub VideoGrabber_OnFrameProgress2(ByVal sender As Object, ByVal e As VidGrab.TOnFrameProgress2EventArgs) Handles VideoGrabber.OnFrameProgress2
