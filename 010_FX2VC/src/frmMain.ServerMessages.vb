@@ -374,7 +374,7 @@ Partial Public Class frmMain
                     lblHalfs(intI).Visible = False
                 Next intI
 
-                For intI = 1 To UBound(strToken) - 1
+                For intI = 1 To (UBound(strToken) + 1) \ 2
                     If (intI <= MAX_ELEMENT) Then
                         btnElements(intI).Text = strToken((intI - 1) * 2 + 1)
                     End If
