@@ -97,6 +97,10 @@ Partial Public Class frmMain
 
     Delegate Sub ResetProcInvoker()
     Public Sub ResetProc()
+        If Me.InvokeRequired Then
+            Me.Invoke(New ResetProcInvoker(AddressOf ResetProc), New Object() {})
+            Exit Sub
+        End If
         lblRecStartTime.Text = ""
 
         btnLive.Visible = True
@@ -420,6 +424,10 @@ Partial Public Class frmMain
         DispNetworkStatus("Primary", "P-Network Connecting...", Color.Green)
     End Sub
 
+    ' Each socket keeps its own decoder, so a character split across two reads is completed by the next one.
+    Private ReadOnly pdecRecv As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+    Private ReadOnly pdecRecv2 As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+
     ' データ受信したとき
     Private Sub ComnetSocket_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As System.Int32) Handles ComnetSocket.DataArrival
         Dim strRecv, strData As String
@@ -428,7 +436,9 @@ Partial Public Class frmMain
 
         pintAliveCount = 0  ' 応答がきた＝生きているので0に
 
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)  '文字コードの変換(UTF-8)
+        Dim chrRecv(pdecRecv.GetCharCount(recv_data, 0, recv_data.Length) - 1) As Char
+        pdecRecv.GetChars(recv_data, 0, recv_data.Length, chrRecv, 0)
+        strRecv = New String(chrRecv)  '文字コードの変換(UTF-8)
 
         strData = pstrRecvRemain + strRecv 'つなげる
 
@@ -517,7 +527,9 @@ Partial Public Class frmMain
 
         pintAliveCount2 = 0  ' 応答がきた＝生きているので0に
 
-        strRecv = System.Text.Encoding.GetEncoding("UTF-8").GetString(recv_data)  '文字コードの変換(UTF-8)
+        Dim chrRecv(pdecRecv2.GetCharCount(recv_data, 0, recv_data.Length) - 1) As Char
+        pdecRecv2.GetChars(recv_data, 0, recv_data.Length, chrRecv, 0)
+        strRecv = New String(chrRecv)  '文字コードの変換(UTF-8)
 
         strData = pstrRecvRemain2 + strRecv 'つなげる
 
@@ -846,10 +858,10 @@ Partial Public Class frmMain
     Private Sub btnDeviceInitial_Click(sender As Object, e As EventArgs) Handles btnDeviceInitial.Click
         ' Start/stop and live stay hidden until recording reports ready. OnRecordingReadyToStart
         ' then shows btnStartStop again.
+        ResetProc()
         btnStartStop.Visible = False
         btnLive.Visible = False
 
-        ResetProc()
         InitialVideo(VideoGrabber, "RECORDER")
         ' HoldRecording is set before StartRecording so recording is prepared but held. Readiness
         ' arrives through OnRecordingReadyToStart.
