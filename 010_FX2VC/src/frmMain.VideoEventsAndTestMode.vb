@@ -157,12 +157,13 @@ Partial Public Class frmMain
                 timReverse.Enabled = False
                 Dim x, y As Integer
                 Dim p As System.Drawing.Point
-                ' Dragging is measured against the timeline itself, not the label. Only positions
-                ' left of it are clamped.
+                ' Dragging is measured against the timeline itself, not the label. Positions
+                ' outside it are clamped.
                 p = picTime.PointToClient(Cursor.Position)
                 x = p.X
                 y = p.Y
                 If x < 0 Then x = 0
+                If x > picTime.Width Then x = picTime.Width
                 picCurrentLine.Left = x
                 VideoPlayer.SetPlayerTimePosition(x / picTime.Width * VideoPlayer.GetPlayerDuration)
         End Select
