@@ -26,13 +26,13 @@ Module modAutoUpdaterProc
 
         ''dotnet 3.5 exeにするなら下をコメントアウトする
         If System.IO.File.Exists(Application.StartupPath & "\FX2SelfUpdater.exe") Then
-            processBat.StartInfo.FileName = "FX2SelfUpdater.exe"      'Updieの実行ファイル名
+            processBat.StartInfo.FileName = Application.StartupPath & "\FX2SelfUpdater.exe"      'Updieの実行ファイル名
         Else
-            processBat.StartInfo.FileName = "FxSelfUpdater.exe"      'Updieの実行ファイル名
+            processBat.StartInfo.FileName = Application.StartupPath & "\FxSelfUpdater.exe"      'Updieの実行ファイル名
         End If
 
 
-        processBat.StartInfo.Arguments = strExeName & " " & strNewExeFolder & " FigureExtremeEX2_VC" 'Updieに渡す引数
+        processBat.StartInfo.Arguments = strExeName & " """ & strNewExeFolder & """ FigureExtremeEX2_VC" 'Updieに渡す引数
 
         Try
             ' If Start throws, the error is dropped and the old build keeps running.
