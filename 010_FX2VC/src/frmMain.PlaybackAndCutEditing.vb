@@ -223,9 +223,12 @@ Partial Public Class frmMain
                 p = picTime.PointToClient(Cursor.Position)
                 intX = p.X
                 intY = p.Y
-                ' Left-drag scrubs the video. A cursor left of the timeline is held at x = 0.
+                ' Left-drag scrubs the video. A cursor outside the timeline is held at its edge.
                 If intX < 0 Then
                     intX = 0
+                End If
+                If intX > picTime.Width Then
+                    intX = picTime.Width
                 End If
                 picCurrentLine.Left = intX
                 VideoPlayer.SetPlayerTimePosition((intX / picTime.Width) * VideoPlayer.GetPlayerDuration)
