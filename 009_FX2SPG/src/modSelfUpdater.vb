@@ -68,9 +68,9 @@ Module modSelfUpdater
         WriteAppLog("Exeの更新処理に移行します。")
         Dim ps As New Process
         If File.Exists(Application.StartupPath & "/FX2SelfUpdater.exe") Then
-            ps.StartInfo.FileName = "FX2SelfUpdater.exe"
+            ps.StartInfo.FileName = Application.StartupPath & "/FX2SelfUpdater.exe"
         Else
-            ps.StartInfo.FileName = "FxSelfUpdater.exe"
+            ps.StartInfo.FileName = Application.StartupPath & "/FxSelfUpdater.exe"
         End If
         ps.StartInfo.Arguments = strExeName & " " & NEW_EXE_ROOT & " FigureExtremeEX2_SPG"
         Try
