@@ -12,6 +12,7 @@ Partial Public Class frmScreen
 
 
     Private Sub DispTeamResults(g As Graphics, strData As String)
+        Dim bolOwnGraphics As Boolean
 
         ' pstrPrevDisplay records which screen was drawn last.
         pstrPrevDisplay = "DispTeamResults"
@@ -40,6 +41,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -201,6 +203,7 @@ Partial Public Class frmScreen
             iRowPos = iRowPos + ilngCleaStep
         Next
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 
@@ -332,6 +335,8 @@ Partial Public Class frmScreen
         Application.DoEvents()
 
         fntText.Dispose()
+        g1.Dispose()
+        bmpTimer.Dispose()
 
         ' A blank time hides the timer box, which is how the timer is cleared.
         If Trim(strTime) = "" Then
@@ -340,6 +345,7 @@ Partial Public Class frmScreen
     End Sub
 
     Private Sub DispOfficial(g As Graphics, strData As String)
+        Dim bolOwnGraphics As Boolean
 
         pstrPrevDisplay = "DispOfficial"
 
@@ -413,6 +419,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -568,9 +575,11 @@ Partial Public Class frmScreen
             End Try
         End If
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
     Private Sub DispSystemInfo(g As Graphics)
+        Dim bolOwnGraphics As Boolean
         pstrPrevDisplay = "DispSystemInfo"
 
         '_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/_/
@@ -586,6 +595,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -651,9 +661,11 @@ Partial Public Class frmScreen
 
         ftFunction.Dispose()
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
     Private Sub DispTitle(g As Graphics, strData As String)
+        Dim bolOwnGraphics As Boolean
         pstrPrevDisplay = "DispTitle"
         Dim ixPos As Integer
         Dim iyPos As Integer
@@ -677,6 +689,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -758,6 +771,7 @@ Partial Public Class frmScreen
         PrintTextCho(g, vntDataArray(2), fntText, iColor, ixPos, iyPos, iXSize)
         fntText.Dispose()
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 End Class
