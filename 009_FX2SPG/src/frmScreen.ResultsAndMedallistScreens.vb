@@ -5,6 +5,7 @@ Partial Public Class frmScreen
     '   競技結果表示
     '---------------------------------------------------
     Private Sub DispResults(ByVal g As Graphics, ByVal strData As String, ByVal strTitle As String)
+        Dim bolOwnGraphics As Boolean
         Dim strItems() As String
         Dim strSubNo As String  '   Level No. iff is one or more
         Dim strSubItem() As String
@@ -51,6 +52,7 @@ Partial Public Class frmScreen
                     ' passed in.
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ee
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -220,6 +222,7 @@ Partial Public Class frmScreen
 
         Next ii
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 
@@ -228,6 +231,7 @@ Partial Public Class frmScreen
     '              Use Line_StartX & Line_EndX for grid line
     '---------------------------------------------------
     Private Sub DispResultsJO(ByVal g As Graphics, ByVal strData As String, ByVal strTitle As String)
+        Dim bolOwnGraphics As Boolean
         Dim strItems() As String
         Dim strSubItem() As String
         Dim intX As Integer
@@ -262,6 +266,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ee
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -362,6 +367,7 @@ Partial Public Class frmScreen
 
         Next ii
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 
@@ -369,6 +375,7 @@ Partial Public Class frmScreen
     '   Displaying medallist 
     '---------------------------------------------------
     Private Sub DispMedallist(ByVal g As Graphics, ByVal strData As String, ByVal strTitle As String)
+        Dim bolOwnGraphics As Boolean
         Dim strTitleRecord As String
         Dim strItems() As String
         Dim strSubItem() As String
@@ -420,6 +427,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ee
                 End Try
                 .BackColor = Color.FromName(IniReadStr("Basic", "BackColor"))
@@ -503,6 +511,7 @@ Partial Public Class frmScreen
             f = New Font(FontKanji, intTmp)
         End If
         PrintTextCho(g, strTitle2Show, f, colFore, intX, intRowY, intW)
+        f.Dispose()
         '   Shift to next line
         intRowY = intRowY + intClearance
 
@@ -578,6 +587,7 @@ Partial Public Class frmScreen
 
         Next ii
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 End Class
