@@ -159,6 +159,7 @@ Partial Public Class frmScreen
     End Sub
 
     Private Sub DispCurrent(g As Graphics, strData As String)
+        Dim bolOwnGraphics As Boolean
 
         ' This records which screen was drawn last.
         pstrPrevDisplay = "DispCurrent"     'added on 2021/04/09
@@ -198,6 +199,7 @@ Partial Public Class frmScreen
                 Try
                     g.Dispose()
                     g = Graphics.FromImage(PicScreen.Image)
+                    bolOwnGraphics = True
                 Catch ex As Exception
 
                 End Try
@@ -281,6 +283,7 @@ Partial Public Class frmScreen
                              fontSmall, colText, intX + intNationalFlagWidth, intY, intW)
 
         End Select
+        fontSmall.Dispose()
 
 
 
@@ -520,6 +523,7 @@ Partial Public Class frmScreen
 
         End If
 
+        If bolOwnGraphics Then g.Dispose()
     End Sub
 
 #End Region
