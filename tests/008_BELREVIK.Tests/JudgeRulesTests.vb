@@ -44,6 +44,7 @@ Public Class JudgeRulesTests
     <Fact>
     Public Sub MarksAreRecoveredFromTheRegistry()
         CallModule("modJudge", "resetTitleRegistry")
+        Assert.False(CBool(CallModule("modJudge", "checkElmAndGoeAndPcs")))    ' a reset sheet holds nothing
         CallModule("modRegistry", "WriteRegistry", "Elements", "No01", "3Lz+3T<:1")
         CallModule("modRegistry", "WriteRegistry", "GOE", "No01", "-2")
         CallModule("modRegistry", "WriteRegistry", "PCS", "No03", "7.75")

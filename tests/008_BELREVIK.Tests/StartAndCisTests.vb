@@ -38,7 +38,7 @@ Public Class StartAndCisTests
 
     <Fact>
     Public Sub EnvironmentSettingsSaveToTheRegistryAndReadBack()
-        KeepSettings(AddressOf EnvironmentRoundTrip, "IP", "Port")
+        KeepSettings(AddressOf EnvironmentRoundTrip, "IP", "Port", "VideoStreamPath")
     End Sub
 
     Private Sub EnvironmentRoundTrip()
@@ -48,6 +48,7 @@ Public Class StartAndCisTests
                 env.Show()
                 Find(Of TextBox)(env, "txtIP").Text = "127.0.0.2"
                 Find(Of TextBox)(env, "txtPort").Text = "24077"
+                Find(Of TextBox)(env, "txtVideoStreamPath").Text = "rtsp://Cam01/Stream1"
                 Find(Of Button)(env, "btnOK").PerformClick()
                 Assert.Equal("127.0.0.2", Settings().GetValue("IP"))
                 Assert.Equal("24077", Settings().GetValue("Port"))
@@ -55,6 +56,7 @@ Public Class StartAndCisTests
                 Dim env2 As New BELREVIK.frmEnvironment()
                 env2.Show()
                 Assert.Equal("24077", Find(Of TextBox)(env2, "txtPort").Text)
+                Assert.Equal("rtsp://Cam01/Stream1", Find(Of TextBox)(env2, "txtVideoStreamPath").Text)
                 env2.Dispose()
             End Sub)
     End Sub
