@@ -76,6 +76,28 @@ Public Class ElementTests
     End Sub
 
     <Fact>
+    Public Sub Dance_TwizzleStartsItsLineAndKeepsS()
+        H.Setup("D", 3)
+        Assert.EndsWith("+ExEl", Press("frmMainDance", "btnSpin_Spin4", "btnSpin_ExEl"))
+        ' A twizzle after that line starts a fresh one; a new level keeps the "S".
+        Assert.Equal("SqTwM4", Press("frmMainDance", "btnTwizM4"))
+        Assert.Equal("SqTwM4S", Press("frmMainDance", "btnS_in_Tw"))
+        Assert.Equal("SqTwM3S", Press("frmMainDance", "btnTwizM3"))
+    End Sub
+
+    <Fact>
+    Public Sub PatternDance_KeyPointsKeepMarkOnceAndInTheirSlot()
+        H.Setup("D", 1)
+        Press("frmMainPatternDance", "btnSq1_2")
+        Assert.Equal("FO1Sq2<", Press("frmMain", "btnCtrlUnder"))
+        ' The mark stays once, after the key points; a key point goes only in its own slot.
+        Assert.Equal("FO1Sq2<", Press("frmMainPatternDance", "btnKP2_N"))
+        Assert.Equal("FO1Sq2+kpY<", Press("frmMainPatternDance", "btnKP1_Y"))
+        Assert.Equal("FO1Sq2+kpY<", Press("frmMainPatternDance", "btnKP3_N"))
+        Assert.Equal("FO1Sq2+kpYN<", Press("frmMainPatternDance", "btnKP2_N"))
+    End Sub
+
+    <Fact>
     Public Sub Lines_Commands_AndElementsFromRs()
         H.Setup("M", 2)
         Dim u As String = Unique()
