@@ -147,7 +147,9 @@ Partial Public Class frmMain
         gLogger.WriteAppLog("Main screen is closing.", gclsInitRS.IdentificationCode)
         If pbolQuit = False Then
             Dim objForm As New frmMessageBox()
-            If objForm.ShowDialog() = DialogResult.No Then
+            Dim intDialogResult As DialogResult = objForm.ShowDialog()
+            objForm.Dispose()
+            If intDialogResult = DialogResult.No Then
                 e.Cancel = True
                 gLogger.WriteAppLog("Cancel to close Main screan.", gclsInitRS.IdentificationCode)
                 Return
@@ -990,7 +992,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ComnetSocket_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As Integer) Handles ComnetSocket.DataArrival
-        pstrRecvRemain = SplitReceived(pstrRecvRemain, recv_data, "Socket1", AddressOf SockInBuffer)
+        pstrRecvRemain = SplitReceived(pstrRecvRemain, recv_data, pdecRecv, "Socket1", AddressOf SockInBuffer)
     End Sub
 
     Private Sub ComnetSocket_SendComplete(ByVal sender As Object, ByVal send_bytes As Integer) Handles ComnetSocket.SendComplete
@@ -1019,7 +1021,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ComnetSocket2_DataArrival(ByVal sender As Object, ByVal recv_data() As Byte, ByVal recv_bytes As Integer) Handles ComnetSocket2.DataArrival
-        pstrRecvRemain2 = SplitReceived(pstrRecvRemain2, recv_data, "Socket2", AddressOf SockInBuffer2)
+        pstrRecvRemain2 = SplitReceived(pstrRecvRemain2, recv_data, pdecRecv2, "Socket2", AddressOf SockInBuffer2)
     End Sub
 
     Private Sub ComnetSocket2_SendComplete(ByVal sender As Object, ByVal send_bytes As Integer) Handles ComnetSocket2.SendComplete
@@ -1042,12 +1044,18 @@ Partial Public Class frmMain
         gLogger.WriteSocketLog(strLog, gclsInitRS.IdentificationCode)
     End Sub
 
+    Private ReadOnly pdecRecv As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+    Private ReadOnly pdecRecv2 As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+
     ''' <summary>
     ''' Same framing as the CIS screen: a chunk is split only when it ends on LF, and only lines
-    ''' ending CR are queued. Returns what is left for the next chunk.
+    ''' ending CR are queued. Returns what is left for the next chunk. Each socket keeps its own
+    ''' decoder, so a character split across two chunks is completed by the next one.
     ''' </summary>
-    Private Function SplitReceived(ByVal strRemain As String, ByVal recv_data() As Byte, ByVal strName As String, ByVal queue As Action(Of String)) As String
-        Dim strTmp As String = strRemain & System.Text.Encoding.UTF8.GetString(recv_data)
+    Private Function SplitReceived(ByVal strRemain As String, ByVal recv_data() As Byte, ByVal dec As System.Text.Decoder, ByVal strName As String, ByVal queue As Action(Of String)) As String
+        Dim chrRecv(dec.GetCharCount(recv_data, 0, recv_data.Length) - 1) As Char
+        dec.GetChars(recv_data, 0, recv_data.Length, chrRecv, 0)
+        Dim strTmp As String = strRemain & New String(chrRecv)
         If strTmp = "" OrElse Not strTmp.EndsWith(vbLf) Then Return strTmp
         For Each strLine As String In Split(strTmp, vbLf)
             If strLine <> "" AndAlso strLine.EndsWith(vbCr) Then
