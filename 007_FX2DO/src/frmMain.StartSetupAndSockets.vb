@@ -263,8 +263,14 @@ Partial Public Class frmMain
         timTcpConnect.Enabled = True
     End Sub
 
+    ' Each link keeps its own decoder, so a character split across two arrivals is completed by the next one.
+    Private ReadOnly pdecRecv As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+    Private ReadOnly pdecRecv2 As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
+
     Private Sub ComnetSocket_DataArrival(sender As Object, recv_data() As Byte, recv_bytes As Integer) Handles ComnetSocket.DataArrival
-        pstrRecvRemain = SplitReceived(pstrRecvRemain & System.Text.Encoding.UTF8.GetString(recv_data, 0, recv_bytes), 1)
+        Dim chrRecv(pdecRecv.GetCharCount(recv_data, 0, recv_bytes) - 1) As Char
+        pdecRecv.GetChars(recv_data, 0, recv_bytes, chrRecv, 0)
+        pstrRecvRemain = SplitReceived(pstrRecvRemain & New String(chrRecv), 1)
     End Sub
 
     Private Sub ComnetSocket_SendComplete(sender As Object, send_bytes As Integer) Handles ComnetSocket.SendComplete
@@ -305,7 +311,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ComnetSocket2_DataArrival(sender As Object, recv_data() As Byte, recv_bytes As Integer) Handles ComnetSocket2.DataArrival
-        pstrRecvRemain2 = SplitReceived(pstrRecvRemain2 & System.Text.Encoding.UTF8.GetString(recv_data, 0, recv_bytes), 2)
+        Dim chrRecv(pdecRecv2.GetCharCount(recv_data, 0, recv_bytes) - 1) As Char
+        pdecRecv2.GetChars(recv_data, 0, recv_bytes, chrRecv, 0)
+        pstrRecvRemain2 = SplitReceived(pstrRecvRemain2 & New String(chrRecv), 2)
     End Sub
 
     Private Sub ComnetSocket2_SendComplete(sender As Object, send_bytes As Integer) Handles ComnetSocket2.SendComplete
