@@ -117,13 +117,18 @@ Public Class StartAndCisTests
                                 rs.StandardInput.WriteLine("@CIS01 tojspc:all:2:1:0:Composition")
                                 rs.StandardInput.WriteLine("@CIS01 results:1:1:Anna A::USA:x:99.50:2:2:Taro YAMADA::JPN:x:88.10:2")
                                 rs.StandardInput.WriteLine("@CIS01 point1:40.00:35.12:1.00:0.00/x/74.12:1:74.12:1/80.00:80.00:82.00:82.00")
+                                ' Ten placements, then nine: the tenth row must not keep the first list's entry.
+                                rs.StandardInput.WriteLine("@CIS01 results:" & String.Join(":", Enumerable.Range(1, 10).Select(Function(i) i & ":" & i & ":Skater " & i & "::FRA:x:" & (100 - i) & ".00")) & ":2")
+                                rs.StandardInput.WriteLine("@CIS01 results:1:1:Anna A::USA:x:99.50:2:2:Taro YAMADA::JPN:x:88.10:" & String.Join(":", Enumerable.Range(3, 6).Select(Function(i) i & ":" & i & ":Skater " & i & "::FRA:x:" & (100 - i) & ".00")) & ":9:9:Nina NINE::FRA:x:50.00:2")
                                 rs.StandardInput.Flush()
                                 phase = 1
                             ElseIf phase = 1 Then
                                 Dim texts = AllLabels(cis).Select(Function(l) l.Text).ToList()
-                                If texts.Contains("3Lz+3T<") AndAlso texts.Contains("Taro YAMADA" & vbCrLf & "JPN") AndAlso texts.Contains("Composition") AndAlso Find(Of Label)(cis, "lblSegmentPoint").Text <> "" Then
+                                If texts.Contains("3Lz+3T<") AndAlso texts.Contains("Taro YAMADA" & vbCrLf & "JPN") AndAlso texts.Contains("Composition") AndAlso Find(Of Label)(cis, "lblSegmentPoint").Text <> "" AndAlso texts.Any(Function(t) t.StartsWith("Nina NINE")) Then
                                     seen.Add(Find(Of Label)(cis, "lblName1").Text)
                                     seen.Add(Find(Of Label)(cis, "lblSegmentPoint").Text)
+                                    seen.Add(If(texts.Any(Function(t) t.StartsWith("Skater 10")), "stale row 10", "row 10 blank"))
+                                    seen.Add(If(Find(Of Button)(cis, "btnUp").Visible, "scroll buttons", "no scroll buttons"))
                                     phase = 2
                                     closing = True
                                     cis.BeginInvoke(New MethodInvoker(AddressOf cis.Close))
@@ -135,6 +140,7 @@ Public Class StartAndCisTests
                     tmr.Stop()
                     Assert.Equal(2, phase)
                     Assert.Equal({"P-Network: Connected.", "C.I.S. No.01", "Taro YAMADA", "74.12"}, seen.Take(4))
+                    Assert.Equal({"row 10 blank", "no scroll buttons"}, seen.Skip(4))
                     Assert.True(start.Visible)
                     start.Hide()
                 End Sub)
@@ -240,5 +246,30 @@ Public Class StartAndCisTests
         Assert.Empty(Directory.EnumerateFileSystemEntries(dir))
         Directory.Delete(dir)
         BELREVIK.Logging.LogDirectory = old
+    End Sub
+
+    <Fact>
+    Public Sub SweepKeepsThirtyDaysWhenTheRetentionSettingIsEmpty()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "belrevik-log-" & Guid.NewGuid().ToString("N"))
+        Dim recent As String = Path.Combine(dir, "AppLog", "recent.txt")
+        Dim stale As String = Path.Combine(dir, "AppLog", "stale.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(recent))
+        IO.File.WriteAllText(recent, "")
+        IO.File.SetLastWriteTime(recent, Date.Today.AddDays(-2))
+        IO.File.WriteAllText(stale, "")
+        IO.File.SetLastWriteTime(stale, Date.Today.AddDays(-40))
+        Run(Sub()
+                Dim logger As BELREVIK.Logger = DirectCast(ModuleField("modJudge", "gLogger"), BELREVIK.Logger)
+                Dim keptDir As String = logger.LogDirectory
+                Dim keptDays As Object = ModuleField("modJS", "gstrLoggingDay")
+                logger.LogDirectory = dir
+                SetModuleField("modJS", "gstrLoggingDay", "")
+                logger.SweepLogs()
+                SetModuleField("modJS", "gstrLoggingDay", keptDays)
+                logger.LogDirectory = keptDir
+            End Sub)
+        Assert.True(IO.File.Exists(recent))
+        Assert.False(IO.File.Exists(stale))
+        Directory.Delete(dir, True)
     End Sub
 End Class
