@@ -10,7 +10,7 @@ Public Class SetupTests
 
     ' Runs one setup in a fresh working folder; SETUP.EXE is on PATH only when withSetup.
     ' Returns the form's result texts and the log lines it wrote.
-    Private Shared Function RunSetup(withSetup As Boolean, Optional installed As String = Nothing) As Dictionary(Of String, String)
+    Private Shared Function RunSetup(withSetup As Boolean, Optional installed As String = Nothing, Optional closeBox As Boolean = False) As Dictionary(Of String, String)
         Dim work As String = Path.Combine(Path.GetTempPath(), "fx2sqlsetup-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(work)
         If installed IsNot Nothing Then File.WriteAllText(Path.Combine(work, "instances"), installed & vbLf)
@@ -28,7 +28,19 @@ Public Class SetupTests
                     f.Show()
                     Application.DoEvents()
                     Dim c = Function(n As String) f.Controls.Find(n, True)(0)
-                    CType(c("btnStart"), Button).PerformClick()
+                    ' the title-bar close box, clicked while the setup runs
+                    Dim closer As New Timer With {.Interval = 10, .Enabled = closeBox}
+                    AddHandler closer.Tick, Sub()
+                                                closer.Stop()
+                                                f.Close()
+                                            End Sub
+                    Try
+                        CType(c("btnStart"), Button).PerformClick()
+                    Catch ex As Exception
+                        r("error") = ex.GetType().Name
+                        Return
+                    End Try
+                    r("closed") = f.IsDisposed.ToString()
                     For Each n In {"lblResult1", "lblResult2", "lblResult3", "lblMessage"}
                         r(n) = c(n).Text
                     Next
@@ -64,6 +76,14 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub CloseBoxWhileSettingUpKeepsTheWindowToTheEnd()
+        Dim r = RunSetup(True, closeBox:=True)
+        Assert.False(r.ContainsKey("error"), If(r.ContainsKey("error"), r("error"), ""))
+        Assert.Equal("False", r("closed"))
+        Assert.Equal({"成功", "成功", "成功"}, {r("lblResult1"), r("lblResult2"), r("lblResult3")})
+    End Sub
+
+    <Fact>
     Public Sub NoSetupExeShowsErrorAndLogsWhy()
         Dim r = RunSetup(False)
         Assert.Equal({"成功", "失敗", "失敗"}, {r("lblResult1"), r("lblResult2"), r("lblResult3")})
@@ -77,7 +97,7 @@ Public Class SetupTests
     Public Sub InstanceWithAnotherPasswordFailsTheConnection()
         ' SETUP.EXE refuses an instance name already in use, so sa keeps the old password.
         Dim r = RunSetup(True, "SQLEXPRESSFSK" & vbTab & "SQL" & vbTab & "other")
-        Assert.Equal({"成功", "成功", "失敗"}, {r("lblResult1"), r("lblResult2"), r("lblResult3")})
+        Assert.Equal({"成功", "失敗", "失敗"}, {r("lblResult1"), r("lblResult2"), r("lblResult3")})
         Assert.Contains("SQLServer 接続エラー[6]回目.", r("log"))
         Assert.Contains("SQLServer 接続確認失敗.", r("log"))
         Assert.StartsWith("インストール時にエラーが発生したようです", r("lblMessage"))
