@@ -164,12 +164,22 @@ Friend Class SpgApp
     End Function
 
     Public Function UI(Of T)(f As Func(Of T)) As T
-        Return DirectCast(mStart.Invoke(f), T)
+        Return DirectCast(OnUi(f), T)
     End Function
 
     Public Sub UI(a As Action)
-        mStart.Invoke(a)
+        OnUi(a)
     End Sub
+
+    ' Invoke, except that an exception which ends the UI thread (the program, as run) fails the call
+    ' instead of leaving it waiting.
+    Private Function OnUi(d As [Delegate]) As Object
+        Dim r As IAsyncResult = mStart.BeginInvoke(d)
+        While Not r.AsyncWaitHandle.WaitOne(100)
+            If Not mUi.IsAlive Then Throw New Exception("SPG's UI thread ended")
+        End While
+        Return mStart.EndInvoke(r)
+    End Function
 
     Public Shared Function Ctl(Of T As Control)(frm As Object, name As String) As T
         Return DirectCast(DirectCast(frm, Form).Controls.Find(name, True)(0), T)
@@ -196,6 +206,19 @@ Friend Class SpgApp
                           Next
                       Next
                       Return h
+                  End Function)
+    End Function
+
+    ''' <summary>Whether anything is drawn inside area of frmScreen's picture (a new one is transparent).</summary>
+    Public Function Drawn(area As Rectangle) As Boolean
+        Return UI(Function()
+                      Dim bmp As Bitmap = DirectCast(Ctl(Of PictureBox)(DefaultForm("frmScreen"), "PicScreen").Image, Bitmap)
+                      For y As Integer = area.Top To area.Bottom - 1
+                          For x As Integer = area.Left To area.Right - 1
+                              If bmp.GetPixel(x, y).A <> 0 Then Return True
+                          Next
+                      Next
+                      Return False
                   End Function)
     End Function
 

@@ -41,6 +41,30 @@ Public Class SpgTests
     End Sub
 
     <Fact>
+    Public Sub Leading_HighlightAlphaOutOfRangeStillDrawsTheRows()
+        Using app As New SpgApp(21006, "")
+            Dim layout As String = Path.Combine(app.WorkDir, "c:", "FX2Spg", "Spg2Layout_kyoto.ini")
+            File.WriteAllText(layout, File.ReadAllText(layout).Replace("ResultCurrentAlfa=80", "ResultCurrentAlfa=300"))
+            app.StartScreen()
+            Dim before As Long = app.Picture()
+            app.Rs.Send("results:1:1:TANAKA Hanako::JPN::75.12:1")
+            app.Rs.Send("infocurrent:3")
+            Assert.True(app.PictureChanges(before), "infocurrent:3 draws")
+            ' No highlight brush, but the current competitor's row (No_Position 20,140; Clearance 75) is drawn.
+            Assert.True(app.Drawn(New Rectangle(0, 140, 400, 75)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Start_KeepsDelaySecInTheIni()
+        Using app As New SpgApp(21007, "")
+            app.StartScreen()
+            ' Guest mode's fixed delay is written, not deleted.
+            Assert.Contains("DelaySec=0.00" & vbCrLf, File.ReadAllText(Path.Combine(app.WorkDir, "c:", "FX2Spg", "Exe", "FX2Spg.ini")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Time_RepliesPowerStatusOnOneLine()
         Using app As New SpgApp(21003, "")
             app.StartScreen()
