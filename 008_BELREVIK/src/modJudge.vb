@@ -1095,7 +1095,8 @@ Module modJudge
         End Select
 
         For i = 1 To MAX_ELEMENT
-            If ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":0" And ReadRegistry("Elements", "No" & Format(i, "00"), "none") <> ":" Then
+            Dim strElement As String = ReadRegistry("Elements", "No" & Format(i, "00"), "none")
+            If strElement <> ":0" And strElement <> ":" Then
                 Return True
             End If
             If ReadRegistry("GOE", "No" & Format(i, "00"), "none") <> "" Then
