@@ -150,12 +150,7 @@ Partial Public Class frmMain
         '------------------------------------------------
         ' 内部情報をリセット
         '------------------------------------------------
-        If Me.InvokeRequired Then
-            Dim inv As New ResetProcInvoker(AddressOf ResetProc)
-            Me.Invoke(inv, New Object() {})
-        Else
-            ResetProcSub()
-        End If
+        ResetProcSub()
 
         pbolForceStopByReset = False
         ' The second Collect reclaims objects whose finalizers ran during the wait.
